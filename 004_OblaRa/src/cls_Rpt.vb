@@ -25,7 +25,7 @@ Class cls_Rpt
             ' The first form in OpenForms must be the MDI container. If it is not, setting
             ' MdiParent throws ArgumentException.
             PrintForm.MdiParent = System.Windows.Forms.Application.OpenForms(0)
-            PrintForm.Text = "Arbeidskort ordre: " & OrdreNrAvID(TSkjemaID)
+            PrintForm.Text = "Arbeidskort ordre: " & Skjema.NoAvID(TSkjemaID)
             PrintForm.Show()
         Else
             rpt.Run()

@@ -141,7 +141,7 @@ Public Class frm_BatchOversikt
             If IsDate(e.Row.Cells("HoldDato").Value) Then
                 ' A row turns yellow when fewer than 7 days remain, which includes past dates. For
                 ' example, a HoldDato 3 days ahead gives 3, so the row is yellow.
-                If DateDiff(DateInterval.Day, dFormat(Now()), e.Row.Cells("HoldDato").Value) < 7 Then
+                If DateDiff(DateInterval.Day, CDate(dFormat(Now())), e.Row.Cells("HoldDato").Value) < 7 Then
                     FormatStyle.BackColor = Color.Yellow
                     e.Row.RowStyle = FormatStyle
                 End If
@@ -175,7 +175,7 @@ Public Class frm_BatchOversikt
             Dim FormatStyle As New GridEXFormatStyle
 
             If IsDate(e.Row.Cells("HoldDato").Value) Then
-                If DateDiff(DateInterval.Day, dFormat(Now()), e.Row.Cells("HoldDato").Value) < 7 Then
+                If DateDiff(DateInterval.Day, CDate(dFormat(Now())), e.Row.Cells("HoldDato").Value) < 7 Then
                     FormatStyle.BackColor = Color.Yellow
                     e.Row.RowStyle = FormatStyle
                 End If

@@ -110,7 +110,7 @@ Public Class frm_Bruker
 
         If ID = 0 Then
             rs.AddNew()
-            rs.Fields("ID").Value = Wkr.LagOgSjekkBID
+            rs.Fields("ID").Value = LagOgSjekkBID
             rs.Fields("Nr").Value = WkrNo()
         End If
 

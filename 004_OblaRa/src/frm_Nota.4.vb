@@ -149,7 +149,7 @@ Partial Public Class frm_Nota
 
     End Sub
 
-    Private Sub txtPasRef_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPasRef.KeyDown
+    Private Sub txtPasRef_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPasRef.KeyDown, txtPasNavn.KeyDown
         Try
             ' 40 is the Down arrow key. It moves focus into the visible match list.
             If e.KeyValue = 40 Then
@@ -348,4 +348,242 @@ Partial Public Class frm_Nota
 
     End Sub
 
+    ''' <summary>
+    ''' After adding products, both grids are rebound because a product can bring materials with it.
+    ''' </summary>
+    Private Sub cmdPNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPNew.Click
+        Dim f As New frm_ProduktVelg
+
+        f.TSkjemaID = ID
+        f.KundeID = KID
+        f.ShowDialog()
+
+        GridP.HoldFields()
+        GridP.Rebind()
+        GridM.HoldFields()
+        GridM.Rebind()
+
+        ' txtPID holds the selected product ID, and 0 means that no row is chosen.
+        txtPID.Text = 0
+        Summer()
+    End Sub
+
+    Private Sub cmdPDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPDelete.Click
+        If CDbl(txtPID.Text) > 0 Then
+            If MessageBox.Show("Skal valgt produkt slettes fra ordre?", "Slett produkt?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
+                ' The product row and its materials, which are linked by LinkID to Journal.ID, are
+                ' deleted in one transaction so that no materials are left pointing at a removed
+                ' line.
+                LabCon.BeginTrans()
+                LabCon.Execute("Delete From Journal Where ID=" & CLng(txtPID.Text))
+                LabCon.Execute("Delete From JournalMatr Where LinkID=" & CLng(txtPID.Text))
+                LabCon.CommitTrans()
+
+                GridP.HoldFields()
+                GridP.Rebind()
+                GridM.HoldFields()
+                GridM.Rebind()
+            End If
+
+            ' The selection is cleared even when the user answers No, so the next action needs a
+            ' new row click.
+            txtPID.Text = 0
+            Summer()
+        End If
+    End Sub
+
+    Private Sub cmdPEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPEdit.Click
+        If CDbl(txtPID.Text) > 0 Then
+            Dim f As New frm_ProduktNotaEndre
+            f.ID = txtPID.Text
+            f.ShowDialog()
+
+            GridP.HoldFields()
+            GridP.Rebind()
+            GridM.HoldFields()
+            GridM.Rebind()
+
+            txtPID.Text = 0
+            Summer()
+        End If
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdMEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMEdit.Click
+        'Endre platemateriale
+        If CDbl(txtMID.Text) > 0 Then
+            Dim f As New frm_MatEndre
+            f.ID = txtMID.Text
+            f.ShowDialog()
+
+            GridM.HoldFields()
+            GridM.Rebind()
+            Summer()
+        End If
+    End Sub
+
+    Private Sub cmdMDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMDelete.Click
+        'Slett plate eller tipp
+        If CDbl(txtMID.Text) > 0 Then
+            If MessageBox.Show("Skal valgt materiale slettes fra ordre?", "Slett produkt?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
+                ' Removes only the material row and leaves its product line in place.
+                LabCon.Execute("Delete From JournalMatr Where ID=" & CLng(txtMID.Text))
+
+                GridP.HoldFields()
+                GridP.Rebind()
+                GridM.HoldFields()
+                GridM.Rebind()
+            End If
+
+            txtMID.Text = 0
+            Summer()
+        End If
+
+    End Sub
+
+    Private Sub cmdANew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdANew.Click
+        Dim f As New frm_AvvikReg
+        ' ID 0 opens the form for a new deviation tied to this order and customer.
+        f.ID = 0
+        f.NotaID = ID
+        f.KundeID = KID
+        f.ShowDialog()
+
+        GridA.HoldFields()
+        GridA.Rebind()
+
+        txtAID.Text = 0
+        Summer()
+    End Sub
+
+    Private Sub cmdAEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAEdit.Click
+        Dim f As New frm_AvvikReg
+
+        If CDbl(txtAID.Text) > 0 Then
+            f.ID = txtAID.Text
+            f.NotaID = ID
+            f.KundeID = KID
+            f.ShowDialog()
+
+            GridA.HoldFields()
+            GridA.Rebind()
+
+            txtAID.Text = 0
+            Summer()
+        End If
+    End Sub
+
+    Private Sub cboStatus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboStatus.SelectedIndexChanged
+        IsDirty = True
+    End Sub
+
+    Private Sub cboFerdig_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFerdig.ValueChanged
+        IsDirty = True
+    End Sub
+
+    Private Sub txtNotat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNotater.TextChanged
+        IsDirty = True
+    End Sub
+
+    Private Sub txtNotaTekst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNotaTekst.TextChanged
+        IsDirty = True
+    End Sub
+
+    Private Sub txtArbBesk_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtArbBesk.TextChanged
+        IsDirty = True
+    End Sub
+
+    Private Sub txtKlokke_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtKlokke.ButtonClick
+        Dim f As New frm_VelgFerdig
+        f.ShowDialog()
+        ' frm_VelgFerdig returns its choice in shared values. The time 00:00:00 means that nothing
+        ' was chosen, so the current value is kept.
+        If Ferdig_Dato <> CDate("00:00:00") Then cboFerdig.Value = Ferdig_Dato : txtFerdigTid.Text = Ferdig_Dato
+        If Ferdig_Klokke <> CDate("00:00:00") Then txtKlokke.Text = Ferdig_Klokke
+        If Ferdig_Timebok Then txtTimebok.Text = Ferdig_Timebok
+        ' The new date and time reach TSkjema only when Lagre runs, since rsNota is not written
+        ' here.
+        Skjema.OppTimebok(ID)
+        IsDirty = True
+    End Sub
+
+    Private Sub txtKlokke_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtKlokke.Click
+        IsDirty = True
+    End Sub
+
+    ''' <summary>
+    ''' Saves Ferdig and Ut to the row at once, without waiting for Lagre. The other edits on the
+    ''' form are still written only when Lagre runs.
+    ''' </summary>
+    Private Sub txtFerdig_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFerdig.ButtonClick
+        Dim f As New frm_VelgFerdig
+        f.ShowDialog()
+        If Ferdig_Dato <> CDate("00:00:00") Then cboFerdig.Value = Ferdig_Dato : txtFerdigTid.Text = Ferdig_Dato
+        If Ferdig_Klokke <> CDate("00:00:00") Then txtKlokke.Text = Ferdig_Klokke
+        If Ferdig_Timebok Then txtTimebok.Text = Ferdig_Timebok
+        ' The readable text is rebuilt only when both a date and a time were chosen. It is made of
+        ' the capitalised weekday name, the long date and the short time.
+        If Ferdig_Dato <> CDate("00:00:00") And Ferdig_Klokke <> CDate("00:00:00") Then
+            txtFerdig.Text = StrConv(Format(Ferdig_Dato, "dddd"), VbStrConv.ProperCase) & " " & Format(Ferdig_Dato, "Long Date") & " " & Format(Ferdig_Klokke, "Short Time")
+        End If
+        If rsNota Is Nothing Then Exit Sub
+        LabCon.BeginTrans()
+        If IsDate(txtFerdigTid.Text) Then
+            rsNota.Fields("Ferdig").Value = CDate(txtFerdigTid.Text)
+        Else
+            rsNota.Fields("Ferdig").Value = System.DBNull.Value
+        End If
+        If IsDate(txtKlokke.Text) Then
+            rsNota.Fields("Ut").Value = Format(txtKlokke.Text, "Short Time")
+        Else
+            rsNota.Fields("Ut").Value = System.DBNull.Value
+        End If
+        rsNota.Update()
+        LabCon.CommitTrans()
+        Skjema.OppTimebok(ID)
+        IsDirty = True
+
+        'Oppdater TimebokSkjema
+        If CheckIfIsLoaded("Timebok", False) Then
+            System.Threading.Thread.Sleep(1000)
+            bUpdateTimebok = True
+        End If
+    End Sub
+
+    Private Sub txtPasNavn_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPasNavn.ButtonClick
+        Dim f As New frm_PasientSok, rs As Recordset
+
+        f.ShowDialog()
+        ' SokPasID is shared with the search form and is reset to 0 after use, so a later search
+        ' that is cancelled does not bring back this patient.
+        If SokPasID > 0 Then
+            rs = New Recordset
+            rs.Open("Select ID, Ref, Navn From Pasient Where ID=" & SokPasID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+            GettingData = True
+            If Not rs.EOF Then
+                txtPasNavn.Text = IIf(IsDBNull(rs.Fields("Navn").Value), "", rs.Fields("Navn").Value)
+                txtPasRef.Text = IIf(IsDBNull(rs.Fields("Ref").Value), "", rs.Fields("Ref").Value)
+                PasientID = SokPasID
+            Else
+                txtPasNavn.Text = ""
+                txtPasRef.Text = ""
+                PasientID = 0
+            End If
+
+            SokPasID = 0
+            GettingData = False
+        End If
+    End Sub
+
+    Private Sub txtPasNavn_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPasNavn.LostFocus
+    End Sub
+
+    Private Sub txtPasNavn_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPasNavn.TextChanged
+        'Velg ny pasient
+        IsDirty = True
+        HentPasListe()
+    End Sub
 End Class

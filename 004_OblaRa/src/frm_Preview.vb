@@ -16,3 +16,11 @@ Partial Public Class frm_Preview
         InitializeComponent()
     End Sub
 End Class
+
+''' <summary>The preview window the reports open: frm_Preview showing a finished report document.</summary>
+Public Class PreviewForm
+    Inherits frm_Preview
+    Public Sub New(doc As DataDynamics.ActiveReports.Document.Document)
+        arv.Document = doc
+    End Sub
+End Class

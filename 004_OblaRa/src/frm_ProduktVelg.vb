@@ -158,7 +158,7 @@ Public Class frm_ProduktVelg
                         From_rs.Fields("KID").Value = KundeID
                         From_rs.Fields("WID").Value = Wkr.ID
                         From_rs.Fields("TSkjemaID").Value = TSkjemaID
-                        From_rs.Fields("Jobbnr").Value = FinnJobbNr(TSkjemaID)
+                        From_rs.Fields("Jobbnr").Value = Skjema.NoAvID(TSkjemaID)
                         From_rs.Fields("Kode").Value = 110000L
                         From_rs.Fields("Dato").Value = dFormat(Now)
                         From_rs.Fields("Status").Value = "U"
@@ -306,7 +306,7 @@ Public Class frm_ProduktVelg
                     From_rs.Fields("KID").Value = KundeID
                     From_rs.Fields("WID").Value = Wkr.ID
                     From_rs.Fields("TSkjemaID").Value = TSkjemaID
-                    From_rs.Fields("Jobbnr").Value = FinnJobbNr(TSkjemaID)
+                    From_rs.Fields("Jobbnr").Value = Skjema.NoAvID(TSkjemaID)
                     From_rs.Fields("Kode").Value = 110000L
                     From_rs.Fields("Dato").Value = dFormat(Now)
                     From_rs.Fields("Status").Value = "U"

@@ -10,6 +10,8 @@ Friend Class frm_Skrivere
 	''' and every Leave and CheckStateChanged handler saves under it.
 	''' </summary>
 	Dim strKey As String
+	''' <summary>Win32 DeviceCapabilities (winspool): counts and names a printer's paper bins and sizes.</summary>
+	Private Declare Function DeviceCapabilities Lib "winspool.drv" Alias "DeviceCapabilitiesA" (ByVal lpDeviceName As String, ByVal lpPort As IntPtr, ByVal iIndex As Integer, ByVal lpOutput As String, ByVal lpDevMode As IntPtr) As Integer
 	
 	''' <summary>
 	''' Writes a full set of defaults for each document type whose PrinterName is empty, using the

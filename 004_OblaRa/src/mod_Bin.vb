@@ -152,7 +152,7 @@ Module mod_Bin
 
             isDemo = True
             Tmp_String = deCrypt(Mid(varBin, iPos, lCt))
-            IsDemoUtløpt = DateDiff(DateInterval.Day, dFormat(Now), CDate(Tmp_String))
+            IsDemoUtløpt = DateDiff(DateInterval.Day, CDate(dFormat(Now)), CDate(Tmp_String))
 
             If IsDemoUtløpt <= 10 And IsDemoUtløpt >= 0 Then
 

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports ADOX
 
-Module mod_CreateDB_ADO
+Partial Module mod_CreateDB_ADO
     ''' <summary>
     ''' Builds the Company table in the database Cat is connected to. The Jet OLEDB property names
     ''' assume a Jet provider.

@@ -1,4 +1,4 @@
-Module mod_CreateDB_ADO
+Partial Module mod_CreateDB_ADO
 
     ''' <summary>
     ''' Builds the Journal table in memory and creates it in the database that Cat is bound to. Cat

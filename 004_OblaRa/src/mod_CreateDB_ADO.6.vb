@@ -1,4 +1,4 @@
-Module mod_CreateDB_ADO
+Partial Module mod_CreateDB_ADO
     ''' <summary>
     ''' Builds the Kontakt table, with its columns and indexes, inside the catalog passed in as Cat.
     ''' Because of On Error Resume Next, any statement that fails is skipped and the next one runs.

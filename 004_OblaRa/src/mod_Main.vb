@@ -540,4 +540,72 @@ L0:
 
     End Function
 
+    ''' <summary>
+    ''' frm_VelgFerdig's choice: the finish date and time, the time alone and the appointment book.
+    ''' </summary>
+    Public FERDIG_Dato As Date
+    Public FERDIG_Klokke As Date
+    Public FERDIG_Timebok As Integer
+
+    ''' <summary>
+    ''' The access levels stored in Worker.Access.
+    ''' </summary>
+    Public Enum Access
+        Administrator = 1
+    End Enum
+
+    ''' <summary>
+    ''' Opens SQL, whose one ? parameter is set to ID, as an updatable recordset on LabCon.
+    ''' </summary>
+    Function rsAvID(ByVal SQL As String, ByVal ID As Long) As ADODB.Recordset
+        Dim Cmd As New ADODB.Command
+        rsAvID = New ADODB.Recordset
+        Cmd.ActiveConnection = LabCon
+        Cmd.CommandText = SQL
+        Cmd.Parameters.Append(Cmd.CreateParameter("ID", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 4, ID))
+        rsAvID.Open(Cmd, , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+    End Function
+
+    Sub SettNotaStatus(ByVal TSkjemaID As Long, ByVal Status As Ordrestatus)
+        Dim R As ADODB.Recordset = rsAvID("Select ID, StatusID From TSkjema Where ID=?", TSkjemaID)
+        If Not R.EOF Then
+            R.Fields("StatusID").Value = Status
+            R.Update()
+        End If
+        R.Close()
+    End Sub
+
+    Function GetNotaStatus(ByVal TSkjemaID As Long) As Integer
+        Dim R As ADODB.Recordset = rsAvID("Select StatusID From TSkjema Where ID=?", TSkjemaID)
+        If Not R.EOF Then GetNotaStatus = BNum(R.Fields("StatusID").Value)
+        R.Close()
+    End Function
+
+    ''' <summary>
+    ''' A colour from the text "A,R,G,B" that frm_Bruker stores in Worker.TimebokFarge; black when the
+    ''' text holds none.
+    ''' </summary>
+    Function ARGBFromText(ByVal Tekst As String) As Color
+        Dim V() As String = Split(Tekst, ",")
+        If UBound(V) <> 3 Then Return Color.FromArgb(255, 0, 0, 0)
+        Return Color.FromArgb(Val(V(0)), Val(V(1)), Val(V(2)), Val(V(3)))
+    End Function
+
+    ''' <summary>
+    ''' The worker's appointment book colour; black when the worker has none.
+    ''' </summary>
+    Function ARGBFromWID(ByVal WID As Long) As Color
+        Dim R As ADODB.Recordset = rsAvID("Select TimebokFarge From Worker Where ID=?", WID)
+        If R.EOF Then ARGBFromWID = Color.FromArgb(255, 0, 0, 0) Else ARGBFromWID = ARGBFromText(BStr(R.Fields("TimebokFarge").Value))
+        R.Close()
+    End Function
+
+    ''' <summary>
+    ''' The worker's colour as a back colour for lists: white when the worker has none.
+    ''' </summary>
+    Function ARGBComboFromWID(ByVal WID As Long) As Color
+        ARGBComboFromWID = ARGBFromWID(WID)
+        If ARGBComboFromWID = Color.FromArgb(255, 0, 0, 0) Then ARGBComboFromWID = Color.White
+    End Function
+
 End Module

@@ -15,7 +15,7 @@ Public Class rpt_ArbKort
 
 		dim R as ADODB.Recordset
 		R = New ADODB.Recordset
-		R.Open("Select * From TSkjema Where ID=" & TSkjemaID , LabCon, adOpenKeyset, adLockOptimistic)
+		R.Open("Select * From TSkjema Where ID=" & TSkjemaID , LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 		' With no matching TSkjema row, the header fields stay blank.
 		If R.EOF = false Then  
 			Jobbnr.Text = BStr(R.Fields("Jobbnr").Value)
@@ -27,7 +27,7 @@ Public Class rpt_ArbKort
 		R=Nothing
 
 		Dim SubRep as New rpt_Kundeinfo
-		SubRep.KID = Skjema.KIDAvID(TSkjemaID)
+		SubRep.KID = Kunde.KundeIDAvTSkjemaID(TSkjemaID)
 		SubReport1.Report = SubRep
 
 		'Sett opp datasource

@@ -2,6 +2,7 @@ Public Class rpt_Arbgruppe
 
     Public Fra As Date
     Public Til As Date
+    Public AVDNR As Long = oKodeVare
     Private TotalSum As Double
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
 

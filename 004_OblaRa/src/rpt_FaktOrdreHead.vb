@@ -24,6 +24,11 @@ Public Class rpt_FaktOrdreHead
     Public KID As Long
     Private DiskFile As String
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
         End If

@@ -3,7 +3,7 @@ Partial Public Class rpt_Nota
 
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
         Dim rpt As New rpt_FaktOrdreHead
-        rpt.KID = Skjema.KIDAvID(TSkjemaID)
+        rpt.KID = Kunde.KundeIDAvTSkjemaID(TSkjemaID)
 
         SubReport.Report = rpt
 
@@ -150,6 +150,38 @@ Partial Public Class rpt_Nota
                 ' Any code not listed falls back to the default icon.
                 oTann.Image = My.Resources.ico110.ToBitmap
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' The tooth chart (ReportFooter1) prints only for users who work with the graphics.
+    ''' </summary>
+    Private Sub VisGrafikk(ByVal Vis As Boolean)
+        ReportFooter1.Visible = Vis
+    End Sub
+
+    Private Sub GroupHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupHeader1.Format
+        Dim Rs As ADODB.Recordset = rsAvID("Select ID, PasNavn, Arbeid From TSkjema Where ID=?", TSkjemaID)
+        If Not Rs.EOF Then
+            txtPasient.Text = BStr(Rs.Fields("PasNavn").Value)
+            txtArbeid.Text = BStr(Rs.Fields("Arbeid").Value)
+        End If
+        Rs.Close()
+        ' The discount column head shows when any line of the order has a discount.
+        Label5.Visible = HarRabatt
+    End Sub
+
+    Private Sub ReportFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportFooter1.Format
+        If Not ReportFooter1.Visible Then Exit Sub
+        SettGrafikk(Picture1, oKodeBroledd)
+        SettGrafikk(Picture2, oKodeBropillar)
+        SettGrafikk(Picture3, oKodeImplantat)
+        SettGrafikk(Picture4, oKodeKrone)
+        SettGrafikk(Picture5, oKodePorselen)
+        SettGrafikk(Picture6, oKodeGull)
+        SettGrafikk(Picture7, oKodeProtese)
+        SettGrafikk(Picture8, oKodeEx)
+        SettGrafikk(Picture9, oKodeManglende)
+        SettTenner()
     End Sub
 
 End Class

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frm_FaktOversikt
+Partial Class frm_FakturaListe
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -29,10 +29,10 @@ Partial Class frm_FaktOversikt
         Dim ButtonTool5 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Lukk")
         Dim ButtonTool6 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Skriv ut")
         Me.tBar = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
         Me.UiGroupBox1 = New Janus.Windows.EditControls.UIGroupBox
         Me.cboHentUtvalg = New System.Windows.Forms.Button
         Me.cboTilKunde = New System.Windows.Forms.ComboBox
@@ -44,6 +44,7 @@ Partial Class frm_FaktOversikt
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.GridEX1 = New Janus.Windows.GridEX.GridEX
+        Me.GridPrint = New Janus.Windows.GridEX.GridEXPrintDocument
         CType(Me.tBar, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UiGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UiGroupBox1.SuspendLayout()
@@ -81,49 +82,49 @@ Partial Class frm_FaktOversikt
         ButtonTool6.SharedProps.DisplayStyle = Infragistics.Win.UltraWinToolbars.ToolDisplayStyle.TextOnlyAlways
         Me.tBar.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool5, ButtonTool6})
         '
-        '_frm_FaktOversikt_Toolbars_Dock_Area_Left
+        '_frm_FakturaListe_Toolbars_Dock_Area_Left
         '
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 24)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.Name = "_frm_FaktOversikt_Toolbars_Dock_Area_Left"
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 582)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Left.ToolbarsManager = Me.tBar
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 24)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.Name = "_frm_FakturaListe_Toolbars_Dock_Area_Left"
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 582)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Left.ToolbarsManager = Me.tBar
         '
-        '_frm_FaktOversikt_Toolbars_Dock_Area_Right
+        '_frm_FakturaListe_Toolbars_Dock_Area_Right
         '
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(911, 24)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.Name = "_frm_FaktOversikt_Toolbars_Dock_Area_Right"
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 582)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Right.ToolbarsManager = Me.tBar
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(911, 24)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.Name = "_frm_FakturaListe_Toolbars_Dock_Area_Right"
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 582)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Right.ToolbarsManager = Me.tBar
         '
-        '_frm_FaktOversikt_Toolbars_Dock_Area_Top
+        '_frm_FakturaListe_Toolbars_Dock_Area_Top
         '
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.Name = "_frm_FaktOversikt_Toolbars_Dock_Area_Top"
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(911, 24)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Top.ToolbarsManager = Me.tBar
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.Name = "_frm_FakturaListe_Toolbars_Dock_Area_Top"
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(911, 24)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Top.ToolbarsManager = Me.tBar
         '
-        '_frm_FaktOversikt_Toolbars_Dock_Area_Bottom
+        '_frm_FakturaListe_Toolbars_Dock_Area_Bottom
         '
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 606)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.Name = "_frm_FaktOversikt_Toolbars_Dock_Area_Bottom"
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(911, 0)
-        Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.tBar
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 606)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.Name = "_frm_FakturaListe_Toolbars_Dock_Area_Bottom"
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(911, 0)
+        Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.tBar
         '
         'UiGroupBox1
         '
@@ -239,24 +240,30 @@ Partial Class frm_FaktOversikt
         '
         'GridEX1
         '
+        Me.GridEX1.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.[False]
+        Me.GridEX1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GridEX1.Location = New System.Drawing.Point(62, 160)
         Me.GridEX1.Name = "GridEX1"
         Me.GridEX1.Size = New System.Drawing.Size(400, 376)
         Me.GridEX1.TabIndex = 5
         '
-        'frm_FaktOversikt
+        'GridPrint
+        '
+        Me.GridPrint.GridEX = Me.GridEX1
+        '
+        'frm_FakturaListe
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(911, 606)
         Me.Controls.Add(Me.GridEX1)
         Me.Controls.Add(Me.UiGroupBox1)
-        Me.Controls.Add(Me._frm_FaktOversikt_Toolbars_Dock_Area_Left)
-        Me.Controls.Add(Me._frm_FaktOversikt_Toolbars_Dock_Area_Right)
-        Me.Controls.Add(Me._frm_FaktOversikt_Toolbars_Dock_Area_Top)
-        Me.Controls.Add(Me._frm_FaktOversikt_Toolbars_Dock_Area_Bottom)
-        Me.Name = "frm_FaktOversikt"
-        Me.Text = "Fakturaoversikt"
+        Me.Controls.Add(Me._frm_FakturaListe_Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._frm_FakturaListe_Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._frm_FakturaListe_Toolbars_Dock_Area_Top)
+        Me.Controls.Add(Me._frm_FakturaListe_Toolbars_Dock_Area_Bottom)
+        Me.Name = "frm_FakturaListe"
+        Me.Text = "Fakturaliste"
         CType(Me.tBar, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UiGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.UiGroupBox1.ResumeLayout(False)
@@ -265,10 +272,10 @@ Partial Class frm_FaktOversikt
 
     End Sub
     Friend WithEvents tBar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
-    Friend WithEvents _frm_FaktOversikt_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents _frm_FaktOversikt_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents _frm_FaktOversikt_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Friend WithEvents _frm_FaktOversikt_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frm_FakturaListe_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frm_FakturaListe_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frm_FakturaListe_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frm_FakturaListe_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Friend WithEvents UiGroupBox1 As Janus.Windows.EditControls.UIGroupBox
     Friend WithEvents cboHentUtvalg As System.Windows.Forms.Button
     Friend WithEvents cboTilKunde As System.Windows.Forms.ComboBox
@@ -280,4 +287,5 @@ Partial Class frm_FaktOversikt
     Public WithEvents Label2 As System.Windows.Forms.Label
     Public WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents GridEX1 As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GridPrint As Janus.Windows.GridEX.GridEXPrintDocument
 End Class

@@ -1,0 +1,64 @@
+Imports System.Reflection
+Imports OblaRa
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helper: a new catalog Lab built from the program's schema (Database/Lab.sql) in a folder of
+''' its own, connected as frmOLEDBLogin and frm_Main connect (ConStr, LabCon).
+''' </summary>
+Module TestDb
+    Function NyDatabase() As String
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("nb-NO")
+        Dim Mappe As String = IO.Path.Combine(IO.Path.GetTempPath(), "oblara-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Mappe)
+        Dim P As Process = Process.Start(New ProcessStartInfo("sh", "-c ""sqlite3 '" & Mappe & "/Lab.mdb' < '" & AppDomain.CurrentDomain.BaseDirectory & "Database/Lab.sql'""") With {.UseShellExecute = False})
+        P.WaitForExit()
+        ConStr = "Provider=SQLOLEDB;Data Source=" & Mappe & ";Persist Security Info=True;Password=;User ID=Lab;Initial Catalog=Lab"
+        wc = "%"
+        LabCon = New ADODB.Connection
+        LabCon.ConnectionString = ConStr
+        LabCon.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        LabCon.Open()
+        Return Mappe
+    End Function
+
+    ''' <summary>The database as the start leaves it: upgraded, the seeded worker logged in.</summary>
+    Function StartetDatabase() As String
+        StartetDatabase = NyDatabase()
+        StartBase(ConStr)
+        Firm.rs = New ADODB.Recordset
+        Firm.rs.Open("Select * From Company", LabCon, 1, 3)
+        Firm.SettFirmaInfo()
+        Wkr.rs = New ADODB.Recordset
+        Wkr.rs.Open("Select * From Worker", LabCon, 1, 3)
+        Jr.rs = New ADODB.Recordset
+        Jr.rs.Open("Select * From Journal", LabCon, 1, 3)
+        Sjekk_OrdreStatus()
+        Wkr.SettBruker(111111)
+    End Function
+
+    Function Verdi(ByVal SQL As String) As Object
+        Dim rs As New ADODB.Recordset
+        rs.Open(SQL, LabCon, 1, 3)
+        If rs.EOF Then Return Nothing
+        Return rs.Fields(0).Value
+    End Function
+
+    ''' <summary>Adds a row as the program does (AddNew, Fields, Update) and gives its new ID.</summary>
+    Function Ny(ByVal Tabell As String, ByVal ParamArray NavnOgVerdi() As Object) As Integer
+        Dim rs As New ADODB.Recordset
+        rs.Open("Select * From " & Tabell & " Where 1=0", LabCon, 1, 3)
+        rs.AddNew()
+        For i As Integer = 0 To UBound(NavnOgVerdi) Step 2
+            rs.Fields(NavnOgVerdi(i)).Value = NavnOgVerdi(i + 1)
+        Next
+        rs.Update()
+        Return rs.Fields("ID").Value
+    End Function
+
+    ''' <summary>Calls a private member of the program the way its event handlers do.</summary>
+    Function Kall(ByVal Obj As Object, ByVal Navn As String, ByVal ParamArray Args() As Object) As Object
+        Return Obj.GetType().GetMethod(Navn, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).Invoke(Obj, Args)
+    End Function
+End Module
