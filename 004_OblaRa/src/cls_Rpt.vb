@@ -10,9 +10,9 @@ Class cls_Rpt
     ''' looked up from TSkjemaID.
     ''' </summary>
     Public Sub ArbeidsKort(ByRef TSkjemaID As Integer)
-        Dim rpt As New rpt_Arbeidskort
+        Dim rpt As New rpt_ArbKort
 
-        rpt.ID = TSkjemaID
+        rpt.TSkjemaID = TSkjemaID
 
         ' GetSetting returns a string, and the default True means a report is previewed when
         ' nothing has been saved. The stored value is converted to Boolean implicitly, so a value

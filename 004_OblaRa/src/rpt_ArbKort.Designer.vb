@@ -42,7 +42,6 @@ Partial Public Class rpt_ArbKort
 	End Sub
 	
 	Private Sub InitializeComponent()
-		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rpt_ArbKort))
 		Me.Detail = New DataDynamics.ActiveReports.Detail
 		Me.Utfort2 = New DataDynamics.ActiveReports.Label
 		Me.Dato2 = New DataDynamics.ActiveReports.Label
@@ -112,7 +111,7 @@ Partial Public Class rpt_ArbKort
 		Me.Utfort2.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Utfort2.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold)
 		Me.Utfort2.HyperLink = Nothing
-		Me.Utfort2.Location = CType(resources.GetObject("Utfort2.Location"), System.Drawing.PointF)
+		Me.Utfort2.Location = New System.Drawing.PointF(4.95!, 0.02!)
 		Me.Utfort2.Name = "Utfort2"
 		Me.Utfort2.Size = New System.Drawing.SizeF(0.6888889!, 0.1965278!)
 		Me.Utfort2.Text = "Utført av:"
@@ -125,7 +124,7 @@ Partial Public Class rpt_ArbKort
 		Me.Dato2.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Dato2.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold)
 		Me.Dato2.HyperLink = Nothing
-		Me.Dato2.Location = CType(resources.GetObject("Dato2.Location"), System.Drawing.PointF)
+		Me.Dato2.Location = New System.Drawing.PointF(6!, 0.02!)
 		Me.Dato2.Name = "Dato2"
 		Me.Dato2.Size = New System.Drawing.SizeF(0.4923611!, 0.1965278!)
 		Me.Dato2.Text = "Dato"
@@ -139,7 +138,7 @@ Partial Public Class rpt_ArbKort
 		Me.Varenr2.DataField = "Journal_1.VareNr"
 		Me.Varenr2.DistinctField = Nothing
 		Me.Varenr2.Font = New System.Drawing.Font("Arial", 8.0!)
-		Me.Varenr2.Location = CType(resources.GetObject("Varenr2.Location"), System.Drawing.PointF)
+		Me.Varenr2.Location = New System.Drawing.PointF(0.3!, 0.02!)
 		Me.Varenr2.Name = "Varenr2"
 		Me.Varenr2.OutputFormat = Nothing
 		Me.Varenr2.Size = New System.Drawing.SizeF(0.9840278!, 0.1965278!)
@@ -154,7 +153,7 @@ Partial Public Class rpt_ArbKort
 		Me.Tekst2.DataField = "Journal_1.Tekst"
 		Me.Tekst2.DistinctField = Nothing
 		Me.Tekst2.Font = New System.Drawing.Font("Arial", 8.0!)
-		Me.Tekst2.Location = CType(resources.GetObject("Tekst2.Location"), System.Drawing.PointF)
+		Me.Tekst2.Location = New System.Drawing.PointF(1.35!, 0.02!)
 		Me.Tekst2.Name = "Tekst2"
 		Me.Tekst2.OutputFormat = Nothing
 		Me.Tekst2.Size = New System.Drawing.SizeF(3.543056!, 0.1965278!)
@@ -174,7 +173,7 @@ Partial Public Class rpt_ArbKort
 		Me.Label1.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Label1.Font = New System.Drawing.Font("Arial", 14.0!)
 		Me.Label1.HyperLink = Nothing
-		Me.Label1.Location = CType(resources.GetObject("Label1.Location"), System.Drawing.PointF)
+		Me.Label1.Location = New System.Drawing.PointF(0.1!, 0!)
 		Me.Label1.Name = "Label1"
 		Me.Label1.Size = New System.Drawing.SizeF(1.870139!, 0.2951389!)
 		Me.Label1.Text = "Arbeidskort"
@@ -186,7 +185,7 @@ Partial Public Class rpt_ArbKort
 		Me.SubReport1.Border.RightStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.SubReport1.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.SubReport1.CloseBorder = False
-		Me.SubReport1.Location = CType(resources.GetObject("SubReport1.Location"), System.Drawing.PointF)
+		Me.SubReport1.Location = New System.Drawing.PointF(0.1!, 0.35!)
 		Me.SubReport1.Name = "SubReport1"
 		Me.SubReport1.Report = Nothing
 		Me.SubReport1.Size = New System.Drawing.SizeF(3.444444!, 1.18125!)
@@ -212,7 +211,7 @@ Partial Public Class rpt_ArbKort
 		Me.Label2.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Label2.Font = New System.Drawing.Font("Arial", 10.0!)
 		Me.Label2.HyperLink = Nothing
-		Me.Label2.Location = CType(resources.GetObject("Label2.Location"), System.Drawing.PointF)
+		Me.Label2.Location = New System.Drawing.PointF(4!, 0.35!)
 		Me.Label2.Name = "Label2"
 		Me.Label2.Size = New System.Drawing.SizeF(0.7875!, 0.1965278!)
 		Me.Label2.Text = "Jobb nr.:"
@@ -225,7 +224,7 @@ Partial Public Class rpt_ArbKort
 		Me.Label3.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Label3.Font = New System.Drawing.Font("Arial", 10.0!)
 		Me.Label3.HyperLink = Nothing
-		Me.Label3.Location = CType(resources.GetObject("Label3.Location"), System.Drawing.PointF)
+		Me.Label3.Location = New System.Drawing.PointF(4!, 0.6!)
 		Me.Label3.Name = "Label3"
 		Me.Label3.Size = New System.Drawing.SizeF(0.7875!, 0.1972222!)
 		Me.Label3.Text = "Dato:"
@@ -239,7 +238,7 @@ Partial Public Class rpt_ArbKort
 		Me.Label4.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Label4.Font = New System.Drawing.Font("Arial", 10.0!)
 		Me.Label4.HyperLink = Nothing
-		Me.Label4.Location = CType(resources.GetObject("Label4.Location"), System.Drawing.PointF)
+		Me.Label4.Location = New System.Drawing.PointF(4!, 0.85!)
 		Me.Label4.Name = "Label4"
 		Me.Label4.Size = New System.Drawing.SizeF(0.7875!, 0.1972222!)
 		Me.Label4.Text = "Ferdig:"
@@ -252,7 +251,7 @@ Partial Public Class rpt_ArbKort
 		Me.Label5.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Label5.Font = New System.Drawing.Font("Arial", 10.0!)
 		Me.Label5.HyperLink = Nothing
-		Me.Label5.Location = CType(resources.GetObject("Label5.Location"), System.Drawing.PointF)
+		Me.Label5.Location = New System.Drawing.PointF(4!, 1.1!)
 		Me.Label5.Name = "Label5"
 		Me.Label5.Size = New System.Drawing.SizeF(0.7875!, 0.1965278!)
 		Me.Label5.Text = "Klokken:"
@@ -265,7 +264,7 @@ Partial Public Class rpt_ArbKort
 		Me.Jobbnr.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Jobbnr.DistinctField = Nothing
 		Me.Jobbnr.Font = New System.Drawing.Font("Arial", 10.0!)
-		Me.Jobbnr.Location = CType(resources.GetObject("Jobbnr.Location"), System.Drawing.PointF)
+		Me.Jobbnr.Location = New System.Drawing.PointF(4.85!, 0.35!)
 		Me.Jobbnr.Name = "Jobbnr"
 		Me.Jobbnr.OutputFormat = Nothing
 		Me.Jobbnr.Size = New System.Drawing.SizeF(1.082639!, 0.1965278!)
@@ -279,7 +278,7 @@ Partial Public Class rpt_ArbKort
 		Me.Dato.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Dato.DistinctField = Nothing
 		Me.Dato.Font = New System.Drawing.Font("Arial", 10.0!)
-		Me.Dato.Location = CType(resources.GetObject("Dato.Location"), System.Drawing.PointF)
+		Me.Dato.Location = New System.Drawing.PointF(4.85!, 0.6!)
 		Me.Dato.Name = "Dato"
 		Me.Dato.OutputFormat = Nothing
 		Me.Dato.Size = New System.Drawing.SizeF(1.082639!, 0.1972222!)
@@ -294,7 +293,7 @@ Partial Public Class rpt_ArbKort
 		Me.Ferdig.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Ferdig.DistinctField = Nothing
 		Me.Ferdig.Font = New System.Drawing.Font("Arial", 10.0!)
-		Me.Ferdig.Location = CType(resources.GetObject("Ferdig.Location"), System.Drawing.PointF)
+		Me.Ferdig.Location = New System.Drawing.PointF(4.85!, 0.85!)
 		Me.Ferdig.Name = "Ferdig"
 		Me.Ferdig.OutputFormat = Nothing
 		Me.Ferdig.Size = New System.Drawing.SizeF(1.082639!, 0.1972222!)
@@ -308,7 +307,7 @@ Partial Public Class rpt_ArbKort
 		Me.Klokke.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Klokke.DistinctField = Nothing
 		Me.Klokke.Font = New System.Drawing.Font("Arial", 10.0!)
-		Me.Klokke.Location = CType(resources.GetObject("Klokke.Location"), System.Drawing.PointF)
+		Me.Klokke.Location = New System.Drawing.PointF(4.85!, 1.1!)
 		Me.Klokke.Name = "Klokke"
 		Me.Klokke.OutputFormat = Nothing
 		Me.Klokke.Size = New System.Drawing.SizeF(1.082639!, 0.1965278!)
@@ -322,7 +321,7 @@ Partial Public Class rpt_ArbKort
 		Me.Label6.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Label6.Font = New System.Drawing.Font("Arial", 10.0!)
 		Me.Label6.HyperLink = Nothing
-		Me.Label6.Location = CType(resources.GetObject("Label6.Location"), System.Drawing.PointF)
+		Me.Label6.Location = New System.Drawing.PointF(0.1!, 1.7!)
 		Me.Label6.Name = "Label6"
 		Me.Label6.Size = New System.Drawing.SizeF(1.18125!, 0.1972222!)
 		Me.Label6.Text = "Pasient/referanse:"
@@ -335,7 +334,7 @@ Partial Public Class rpt_ArbKort
 		Me.PasRef.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.PasRef.DistinctField = Nothing
 		Me.PasRef.Font = New System.Drawing.Font("Arial", 10.0!)
-		Me.PasRef.Location = CType(resources.GetObject("PasRef.Location"), System.Drawing.PointF)
+		Me.PasRef.Location = New System.Drawing.PointF(1.35!, 1.7!)
 		Me.PasRef.Name = "PasRef"
 		Me.PasRef.OutputFormat = Nothing
 		Me.PasRef.Size = New System.Drawing.SizeF(5.511806!, 0.1972222!)
@@ -382,7 +381,7 @@ Partial Public Class rpt_ArbKort
 		Me.Sidenr.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Sidenr.DistinctField = Nothing
 		Me.Sidenr.Font = New System.Drawing.Font("Arial", 8.0!)
-		Me.Sidenr.Location = CType(resources.GetObject("Sidenr.Location"), System.Drawing.PointF)
+		Me.Sidenr.Location = New System.Drawing.PointF(5.1!, 0.03!)
 		Me.Sidenr.Name = "Sidenr"
 		Me.Sidenr.OutputFormat = Nothing
 		Me.Sidenr.Size = New System.Drawing.SizeF(1.870139!, 0.1965278!)
@@ -396,7 +395,7 @@ Partial Public Class rpt_ArbKort
 		Me.Firma.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Firma.DistinctField = Nothing
 		Me.Firma.Font = New System.Drawing.Font("Arial", 8.0!)
-		Me.Firma.Location = CType(resources.GetObject("Firma.Location"), System.Drawing.PointF)
+		Me.Firma.Location = New System.Drawing.PointF(0.1!, 0.03!)
 		Me.Firma.Name = "Firma"
 		Me.Firma.OutputFormat = Nothing
 		Me.Firma.Size = New System.Drawing.SizeF(3.050694!, 0.1965278!)
@@ -432,7 +431,7 @@ Partial Public Class rpt_ArbKort
 		Me.Varenr1.DataField = "Journal.VareNr"
 		Me.Varenr1.DistinctField = Nothing
 		Me.Varenr1.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold)
-		Me.Varenr1.Location = CType(resources.GetObject("Varenr1.Location"), System.Drawing.PointF)
+		Me.Varenr1.Location = New System.Drawing.PointF(0.1!, 0.05!)
 		Me.Varenr1.Name = "Varenr1"
 		Me.Varenr1.OutputFormat = Nothing
 		Me.Varenr1.Size = New System.Drawing.SizeF(0.9840278!, 0.1965278!)
@@ -447,7 +446,7 @@ Partial Public Class rpt_ArbKort
 		Me.Tekst1.DataField = "Journal.Tekst"
 		Me.Tekst1.DistinctField = Nothing
 		Me.Tekst1.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold)
-		Me.Tekst1.Location = CType(resources.GetObject("Tekst1.Location"), System.Drawing.PointF)
+		Me.Tekst1.Location = New System.Drawing.PointF(1.15!, 0.05!)
 		Me.Tekst1.Name = "Tekst1"
 		Me.Tekst1.OutputFormat = Nothing
 		Me.Tekst1.Size = New System.Drawing.SizeF(3.149306!, 0.1965278!)
@@ -461,7 +460,7 @@ Partial Public Class rpt_ArbKort
 		Me.Utfort1.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Utfort1.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold)
 		Me.Utfort1.HyperLink = Nothing
-		Me.Utfort1.Location = CType(resources.GetObject("Utfort1.Location"), System.Drawing.PointF)
+		Me.Utfort1.Location = New System.Drawing.PointF(4.95!, 0.05!)
 		Me.Utfort1.Name = "Utfort1"
 		Me.Utfort1.Size = New System.Drawing.SizeF(0.6888889!, 0.1965278!)
 		Me.Utfort1.Text = "Utført av:"
@@ -474,7 +473,7 @@ Partial Public Class rpt_ArbKort
 		Me.Dato1.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.None
 		Me.Dato1.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Bold)
 		Me.Dato1.HyperLink = Nothing
-		Me.Dato1.Location = CType(resources.GetObject("Dato1.Location"), System.Drawing.PointF)
+		Me.Dato1.Location = New System.Drawing.PointF(6!, 0.05!)
 		Me.Dato1.Name = "Dato1"
 		Me.Dato1.Size = New System.Drawing.SizeF(0.4923611!, 0.1965278!)
 		Me.Dato1.Text = "Dato"

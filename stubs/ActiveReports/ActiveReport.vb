@@ -14,6 +14,11 @@ Namespace DataDynamics.ActiveReports
 
     Public Class ActiveReport
         Inherits System.ComponentModel.Component
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Sections As New SectionCollection
         Public ReadOnly Property PageSettings As New PageSettings
         Public ReadOnly Property StyleSheet As New List(Of Object)

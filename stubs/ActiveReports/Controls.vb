@@ -162,7 +162,7 @@ Namespace DataDynamics.ActiveReports
         Public Property LineWeight As Single
         Friend Overrides Sub Render(p As Page, r As RectangleF)
             If Image Is Nothing Then Return
-            Dim w = Image.Width / Image.HorizontalResolution, h = Image.Height / Image.VerticalResolution
+            Dim w = Image.Width / If(Image.HorizontalResolution > 0, Image.HorizontalResolution, 96), h = Image.Height / If(Image.VerticalResolution > 0, Image.VerticalResolution, 96)
             If SizeMode = SizeModes.Zoom Then
                 Dim f = Math.Min(r.Width / w, r.Height / h) : w *= f : h *= f
             End If

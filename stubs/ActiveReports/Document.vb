@@ -97,6 +97,7 @@ Namespace DataDynamics.ActiveReports.Document
                     first = Math.Max(0, pd.PrinterSettings.FromPage - 1) : last = Math.Min(last, pd.PrinterSettings.ToPage - 1)
                 End If
             End If
+            If first > last Then Return False
             Dim n = first
             Dim h As PrintPageEventHandler =
                 Sub(s, e)
@@ -106,6 +107,7 @@ Namespace DataDynamics.ActiveReports.Document
                 End Sub
             pd.PrintController = If(showPrintProgressDialog, New System.Windows.Forms.PrintControllerWithStatusDialog(New StandardPrintController), New StandardPrintController)
             If Not pd.PrinterSettings.IsValid Then Throw New InvalidPrinterException(pd.PrinterSettings)
+            pd.DefaultPageSettings.Landscape = Pages(first).Width > Pages(first).Height
             AddHandler pd.PrintPage, h
             Try
                 pd.Print()

@@ -14,14 +14,14 @@ Namespace AxTechTeethctrl
         Implements ISupportInitialize
 
         ''' <summary>The Kode values in click order (0 = no mark), as rpt_Nota knows them.</summary>
-        Public Shared ReadOnly Codes As Integer() = {0, 26500, 26400, 28200, 26300, 26100, 26000, 26200, 28000, 10300}
+        Private Shared ReadOnly Codes As Integer() = {0, 26500, 26400, 28200, 26300, 26100, 26000, 26200, 28000, 10300}
         Private Shared ReadOnly CodeColors As Color() = {Color.White, Color.LightSkyBlue, Color.Khaki, Color.LightGreen,
             Color.Plum, Color.LightSalmon, Color.LightGray, Color.PaleTurquoise, Color.Pink, Color.Wheat}
         ''' <summary>Teeth in screen order: upper row then lower row, patient's right on the left.</summary>
-        Public Shared ReadOnly Teeth As Integer() = {18, 17, 16, 15, 14, 13, 12, 11, 21, 22, 23, 24, 25, 26, 27, 28,
+        Private Shared ReadOnly Teeth As Integer() = {18, 17, 16, 15, 14, 13, 12, 11, 21, 22, 23, 24, 25, 26, 27, 28,
                                                      48, 47, 46, 45, 44, 43, 42, 41, 31, 32, 33, 34, 35, 36, 37, 38}
 
-        Public Class Mark
+        Private Class Mark
             Public Kode As Integer
             Public Imp, Klamme, Feste As Boolean
             Public ReadOnly Property IsEmpty As Boolean
@@ -47,7 +47,7 @@ Namespace AxTechTeethctrl
         End Sub
 
         ''' <summary>The mark of tooth Tann (an empty one when it has none).</summary>
-        Public Function GetMark(ByVal Tann As Integer) As Mark
+        Private Function GetMark(ByVal Tann As Integer) As Mark
             Dim m As Mark = Nothing
             Return If(m_Marks.TryGetValue(Tann, m), m, New Mark())
         End Function
@@ -153,7 +153,7 @@ Namespace AxTechTeethctrl
             Return New Rectangle(x + 1, y, w - 2, h)
         End Function
 
-        Public Function ToothAt(ByVal p As Point) As Integer
+        Private Function ToothAt(ByVal p As Point) As Integer
             For i = 0 To Teeth.Length - 1
                 If ToothRect(i).Contains(p) Then Return Teeth(i)
             Next

@@ -7,10 +7,6 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 
     Public Class Printer
         Private ReadOnly m_Name As String
-        ''' <summary>The default printer.</summary>
-        Public Sub New()
-            m_Name = New PrinterSettings().PrinterName
-        End Sub
         Friend Sub New(ByVal name As String)
             m_Name = name
         End Sub

@@ -34,10 +34,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             m_Len = MaxChars
             m_Value = New String(ChrW(0), MaxChars)
         End Sub
-        Public Sub New(ByVal MaxChars As Integer, ByVal InitialValue As String)
-            Me.New(MaxChars)
-            Value = InitialValue
-        End Sub
         Public Property Value() As String
             Get
                 Return m_Value
@@ -54,9 +50,14 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Module Support
 
-        ''' <summary>The item at Index of a ComboBox/ListBox or a control with an Items collection (late bound).</summary>
+        ''' <summary>The item at Index of a ComboBox/ListBox or of a control whose Items shadows theirs.</summary>
         Private Function ItemAt(ByVal ctl As Object, ByVal Index As Integer) As Object
-            Return ctl.Items(Index)
+            Dim t = ctl.GetType()
+            Do
+                Dim p = t.GetProperty("Items", Global.System.Reflection.BindingFlags.Public Or Global.System.Reflection.BindingFlags.Instance Or Global.System.Reflection.BindingFlags.DeclaredOnly)
+                If p IsNot Nothing Then Dim items As Object = p.GetValue(ctl, Nothing) : Return items(Index)
+                t = t.BaseType
+            Loop
         End Function
 
         Private Function Prop(ByVal o As Object, ByVal name As String) As Object

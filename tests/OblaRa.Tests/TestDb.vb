@@ -12,8 +12,11 @@ Module TestDb
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("nb-NO")
         Dim Mappe As String = IO.Path.Combine(IO.Path.GetTempPath(), "oblara-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Mappe)
-        Dim P As Process = Process.Start(New ProcessStartInfo("sh", "-c ""sqlite3 '" & Mappe & "/Lab.mdb' < '" & AppDomain.CurrentDomain.BaseDirectory & "Database/Lab.sql'""") With {.UseShellExecute = False})
+        Dim Ut As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim P As Process = Process.Start(New ProcessStartInfo("sh", "-c ""sqlite3 '" & Mappe & "/Lab.mdb' < '" & IO.Path.Combine(Ut, "Database", "Lab.sql") & "'""") With {.UseShellExecute = False})
         P.WaitForExit()
+        ' The program finds Options.mdb at App_Path() & "Options.mdb"; the test domain's base has no final slash.
+        If Not IO.File.Exists(App_Path() & "Options.mdb") Then IO.File.Copy(IO.Path.Combine(Ut, "Options.mdb"), App_Path() & "Options.mdb")
         ConStr = "Provider=SQLOLEDB;Data Source=" & Mappe & ";Persist Security Info=True;Password=;User ID=Lab;Initial Catalog=Lab"
         wc = "%"
         LabCon = New ADODB.Connection
