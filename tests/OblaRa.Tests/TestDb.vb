@@ -60,6 +60,25 @@ Module TestDb
         Return rs.Fields("ID").Value
     End Function
 
+    ''' <summary>
+    ''' Answers the next modal dialog the program shows (a message box, or a form shown with
+    ''' ShowDialog after Forbered runs on it) with Svar, as a user would.
+    ''' </summary>
+    Sub SvarNesteDialog(ByVal Svar As DialogResult, Optional ByVal Forbered As Action(Of Form) = Nothing)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If F.Modal Then
+                                       T.Stop()
+                                       If Forbered IsNot Nothing Then Forbered(F)
+                                       F.DialogResult = Svar
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+    End Sub
+
     ''' <summary>Calls a private member of the program the way its event handlers do.</summary>
     Function Kall(ByVal Obj As Object, ByVal Navn As String, ByVal ParamArray Args() As Object) As Object
         Return Obj.GetType().GetMethod(Navn, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).Invoke(Obj, Args)
