@@ -39,15 +39,21 @@ Namespace Janus.Windows.EditControls
         Public Property VisualStyle As UI.VisualStyle
     End Class
 
-    ''' <summary>A container; FrameStyle None leaves out the frame.</summary>
+    ''' <summary>A container. Without a caption its children use the whole box; FrameStyle None leaves out the frame.</summary>
     Public Class UIGroupBox
         Inherits GroupBox
         Implements ISupportInitialize
         Public Property VisualStyle As UI.Dock.PanelVisualStyle
         Public Property BackgroundStyle As BackgroundStyle
         Public Property FrameStyle As FrameStyle = FrameStyle.Double
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Return If(Text = "", ClientRectangle, MyBase.DisplayRectangle)
+            End Get
+        End Property
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            If FrameStyle <> FrameStyle.None Then MyBase.OnPaint(e)
+            If FrameStyle = FrameStyle.None Then Return
+            If Text = "" Then ControlPaint.DrawBorder3D(e.Graphics, ClientRectangle, Border3DStyle.Etched) Else MyBase.OnPaint(e)
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
