@@ -25,6 +25,19 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Sub FørsteStartHenterFasteDataFraOptions()
+        NyDatabase()
+        Dim f As New frm_Options
+        f.FirstTime = True
+        f.Show()
+        Kall(f, "frm_Options_Activated", f, EventArgs.Empty)
+        Assert.True(CInt(Verdi("Select Count(*) From PostNr")) > 0)
+        Assert.True(CInt(Verdi("Select Count(*) From Fylke")) > 0)
+        Assert.True(CInt(Verdi("Select Count(*) From FargeSkala")) > 0)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Sub KundegridetListerKunderPerGruppe()
         StartetDatabase()
         Dim rs As New ADODB.Recordset
