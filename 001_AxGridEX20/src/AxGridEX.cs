@@ -38,13 +38,14 @@ namespace AxGridEX20
 
 		internal __GridEX_BeforeDeleteEventHandler beforeDelete;
 		/// <summary>
-		/// Whether a grid let the user delete rows was set in its OcxState, which is missing; here the Delete key deletes
-		/// while a BeforeDelete handler is attached (the forms that handle BeforeDelete are the ones that delete).
+		/// Whether a grid let the user edit, add and delete rows was set in its OcxState, which is missing; here it does
+		/// while a BeforeDelete handler is attached (the forms that handle BeforeDelete, frm_Prosedyrer and
+		/// frm_VareGruppe, are the registers edited in their grid alone).
 		/// </summary>
 		public event __GridEX_BeforeDeleteEventHandler BeforeDelete
 		{
-			add { beforeDelete += value; grid.AllowDelete = beforeDelete != null; }
-			remove { beforeDelete -= value; grid.AllowDelete = beforeDelete != null; }
+			add { beforeDelete += value; grid.AllowEdit = beforeDelete != null; }
+			remove { beforeDelete -= value; grid.AllowEdit = beforeDelete != null; }
 		}
 	}
 }

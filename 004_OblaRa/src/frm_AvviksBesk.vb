@@ -15,7 +15,7 @@ Friend Class frm_AvviksBesk
         If BNum(txtID.Text) > 0 Then
             ' DefaultButton2 makes No the default, so pressing Enter does not delete.
             If MsgBox("Slett linje?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-                LabCon.Execute("Delete From AvvikType Where ID=" & Val(txtID.Text))
+                LabCon.Execute("Delete From AvvikBesk Where ID=" & Val(txtID.Text))
                 ' HoldFields before Rebind keeps the current grid columns while the grid reloads
                 ' its rows.
                 Grid.HoldFields()
@@ -127,7 +127,7 @@ ErrorHandler:
                 ' Sletter en AvviksType
                 If BNum(txtID.Text) > 0 Then
                     If MsgBox("Slett linje?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-                        LabCon.Execute("Delete From AvvikType Where ID=" & Val(txtID.Text))
+                        LabCon.Execute("Delete From AvvikBesk Where ID=" & Val(txtID.Text))
                         Grid.HoldFields()
                         Grid.Rebind()
                     End If

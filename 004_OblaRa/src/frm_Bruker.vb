@@ -108,17 +108,16 @@ Public Class frm_Bruker
             Exit Sub
         End If
 
-        If ID = 0 Then
-            rs.AddNew()
-            rs.Fields("ID").Value = LagOgSjekkBID
-            rs.Fields("Nr").Value = WkrNo()
-        End If
-
         If Len(txtPassord.Text) = 0 And Len(txtGjentaPassord.Text) = 0 Then '18.5.09 opprettet for å unngå at passord ikke utfylles med samme passord.
         ElseIf txtPassord.Text <> txtGjentaPassord.Text Then
             MessageBox.Show("Passord er ikke like, prøv igjen!", "Sjekk passord", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtPassord.Focus()
             Exit Sub
+        End If
+        If ID = 0 Then
+            rs.AddNew()
+            rs.Fields("ID").Value = LagOgSjekkBID
+            rs.Fields("Nr").Value = WkrNo()
         End If
         rs.Fields("FNavn").Value = BStr(txtFNavn.Text)
         rs.Fields("ENavn").Value = BStr(txtENavn.Text)

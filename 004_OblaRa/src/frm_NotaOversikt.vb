@@ -557,7 +557,7 @@ Public Class frm_NotaOversikt
         Dim oGridItem As GridEXSelectedItem
         For Each oGridItem In Me.oGrid.SelectedItems
             Me.txtID.Text = oGridItem.GetRow.Cells(0).Value
-            Me.txtStatusID.Text = oGridItem.GetRow.Cells(12).Value
+            Me.txtStatusID.Text = oGridItem.GetRow.Cells("StatusID").Value
         Next
     End Sub
     ''' <summary>
@@ -569,11 +569,11 @@ Public Class frm_NotaOversikt
         Dim oGridItem As GridEXSelectedItem
         For Each oGridItem In Me.oGrid.SelectedItems
             Me.txtID.Text = oGridItem.GetRow.Cells(0).Value
-            Me.txtStatusID.Text = oGridItem.GetRow.Cells(12).Value
+            Me.txtStatusID.Text = oGridItem.GetRow.Cells("StatusID").Value
             If BNum(Me.txtID.Text) > 0 Then
-                If Not CheckIfIsLoaded("Ordre" & oGridItem.GetRow.Cells(2).Value, True) Then
+                If Not CheckIfIsLoaded("Ordre" & oGridItem.GetRow.Cells(0).Value, True) Then
                     oNota.MdiParent = System.Windows.Forms.Application.OpenForms(0)
-                    oNota.Tag = "Ordre" & oGridItem.GetRow.Cells(2).Value
+                    oNota.Tag = "Ordre" & oGridItem.GetRow.Cells(0).Value
                     oNota.ID = oGridItem.GetRow.Cells(0).Value
                     oNota.Show()
                     Me.txtID.Text = 0

@@ -38,6 +38,7 @@ Friend Class frm_NyFakturaT
         Dim MvaRabHon As Double
         Dim NonMvaRabHon As Double
         Dim Gebyr As Double
+        Dim MvaHon As Double
     End Structure
 
     Private Sub cmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClose.Click
@@ -836,6 +837,7 @@ feil:
                         SamleRec3.MoveFirst()
 
                         TotHon = TotMvaHon + TotNonMvaHon
+                        FaktIDHon(r).MvaHon = TotMvaHon
 
                         'Finne om det er noen rabatt på Hon og legge den rabatten inn mot den kallender HonRab kontoen av faktisk utvalg
                         '15.01.04
@@ -992,7 +994,7 @@ feil:
                                 SamleRec.Fields("Dato").Value = dFormat(Now)
                                 SamleRec.Fields("Pris").Value = BNum(mod_Main.Firm.FaktGebyr)
                                 SamleRec.Fields("Hon").Value = BNum(mod_Main.Firm.FaktGebyr)
-                                If TotMvaHon > 0 Then
+                                If FaktIDHon(j).MvaHon > 0 Then
                                     SamleRec.Fields("MvaBel").Value = mod_Main.Firm.FaktGebyr / 100 * mod_Main.Firm.MvaSats
                                     SamleRec.Fields("Mva").Value = True
                                     SamleRec.Fields("MvaSats").Value = mod_Main.Firm.MvaSats
@@ -1006,7 +1008,7 @@ feil:
                                 SamleRec.Fields("Tekst").Value = "Gebyr på Faktura nr. " & WFakt.Fields("Nr").Value & " " & Format(mod_Main.Firm.FaktGebyr, "Currency")
                                 SamleRec.Update()
 
-                                If TotMvaHon > 0 Then
+                                If FaktIDHon(j).MvaHon > 0 Then
                                     ' Example with FaktHon 1305, fee 50, MvaSats 25 and AkontoHon
                                     ' -500: Hon is 1305 + 50 + 12.5 = 1367.5, and RestBel is
                                     ' 867.5.
@@ -1031,11 +1033,11 @@ feil:
                             SamleRec.Fields("Fakturert").Value = -1
                             SamleRec.Fields("Status").Value = "F"
                             SamleRec.Fields("Dato").Value = dFormat(Now)
-                            ' The invoice line carries FaktHon without the fee, because the fee
-                            ' has its own code 2500 line. The text shows WFakt Hon, which does
-                            ' include the fee.
-                            SamleRec.Fields("Pris").Value = BNum(FaktIDHon(j).FaktHon)
-                            SamleRec.Fields("Hon").Value = BNum(FaktIDHon(j).FaktHon)
+                            ' The invoice line carries the invoice total WFakt Hon, fee included,
+                            ' so that the account balance (which has no 2500 lines) and RestBel
+                            ' agree.
+                            SamleRec.Fields("Pris").Value = BNum(WFakt.Fields("Hon").Value)
+                            SamleRec.Fields("Hon").Value = BNum(WFakt.Fields("Hon").Value)
                             SamleRec.Fields("KID").Value = WFakt.Fields("KID").Value
                             SamleRec.Fields("Kode").Value = 3100L
                             SamleRec.Fields("Tekst").Value = "Spesifisert Faktura nr. " & WFakt.Fields("Nr").Value & " " & Format(WFakt.Fields("Hon").Value, "Currency")

@@ -1,5 +1,3 @@
-Imports AR = DataDynamics.ActiveReports
-
 ''' <summary>
 ''' The specification of a collective invoice: every order on invoice FaktID (its SamleFaktura
 ''' rows) with its product lines (Journal Kode 110000) and sum, and the sum of all, before VAT.
@@ -33,7 +31,7 @@ Public Class rptSamleNota
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Dim ID As Long
         txtOrdre.Visible = (Linje = 0)
-        For Each c As AR.ARControl In New AR.ARControl() {txtVareNr, txtTekst, txtAnt, txtPris, txtRabatt, txtHon}
+        For Each c As DataDynamics.ActiveReports.ARControl In New DataDynamics.ActiveReports.ARControl() {txtVareNr, txtTekst, txtAnt, txtPris, txtRabatt, txtHon}
             c.Visible = (Linje = 1)
         Next
         txtOrdreTekst.Visible = (Linje = 2)
@@ -41,7 +39,7 @@ Public Class rptSamleNota
         If rs.EOF And Linje = 0 Then
             ' An invoice without order lines: the one Detail pass says so.
             txtOrdre.Text = "Ingen ordrelinjer på fakturaen"
-            LayoutAction = AR.LayoutAction.MoveLayout Or AR.LayoutAction.PrintSection Or AR.LayoutAction.NextRecord
+            LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection Or DataDynamics.ActiveReports.LayoutAction.NextRecord
             Exit Sub
         End If
         Select Case Linje
@@ -74,9 +72,9 @@ Public Class rptSamleNota
         ' Leaving out NextRecord makes the engine format Detail again for the next line; the
         ' report ends after the last order's sum.
         If rs.EOF And Linje = 0 Then
-            LayoutAction = AR.LayoutAction.MoveLayout Or AR.LayoutAction.PrintSection Or AR.LayoutAction.NextRecord
+            LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection Or DataDynamics.ActiveReports.LayoutAction.NextRecord
         Else
-            LayoutAction = AR.LayoutAction.MoveLayout Or AR.LayoutAction.PrintSection
+            LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection
         End If
     End Sub
 

@@ -20,7 +20,7 @@ Public Class rpt_ArbKort
 		If R.EOF = false Then  
 			Jobbnr.Text = BStr(R.Fields("Jobbnr").Value)
 			Ferdig.Text = BStr(dFormat(R.Fields("Ferdig").Value))
-			Klokke.Text = BStr(Format(R.Fields("Ut").Value, "HH:mm"))
+			If IsDate(R.Fields("Ut").Value) Then Klokke.Text = BStr(Format(R.Fields("Ut").Value, "HH:mm"))
 			PasRef.Text = BStr(R.Fields("PasNavn").Value)
 		End If
 		R.Close
@@ -34,7 +34,8 @@ Public Class rpt_ArbKort
 		iDataSource.ConnectionString = ConStr
 		' Code 120000 rows come with their linked rows; codes 110000 and 112000 only when LinkID
 		' is 0.
-		iDataSource.SQL = "SELECT Journal.VareNr, Journal.Tekst, Journal_1.VareNr, Journal_1.Tekst " & _
+		' ADO names both VareNr (and Tekst) columns alike; the linked row's get the names its fields bind.
+		iDataSource.SQL = "SELECT Journal.VareNr, Journal.Tekst, Journal_1.VareNr AS [Journal_1.VareNr], Journal_1.Tekst AS [Journal_1.Tekst] " & _
 						"FROM Journal LEFT JOIN Journal AS Journal_1 ON Journal.ID = Journal_1.LinkID " & _
 						"WHERE (((Journal.TSkjemaID)=" & TSkjemaID & ") " & _
 						"AND ((Journal.Kode)=" & 120000 & ")) " & _

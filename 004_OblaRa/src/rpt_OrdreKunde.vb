@@ -1,5 +1,3 @@
-Imports AR = DataDynamics.ActiveReports
-
 ''' <summary>
 ''' Orders per customer: every order registered (Innmeldt) from Fra to Til, both days whole, under
 ''' a heading per customer, with each customer's count and sum and the period's total. Fra and Til
@@ -34,7 +32,7 @@ Public Class rpt_OrdreKunde
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Dim KID As Long
         txtKunde.Visible = (Linje = 0)
-        For Each c As AR.ARControl In New AR.ARControl() {txtJobbNr, txtInnmeldt, txtFerdig, txtPasNavn, txtStatus, txtSum}
+        For Each c As DataDynamics.ActiveReports.ARControl In New DataDynamics.ActiveReports.ARControl() {txtJobbNr, txtInnmeldt, txtFerdig, txtPasNavn, txtStatus, txtSum}
             c.Visible = (Linje = 1)
         Next
         txtKundeAnt.Visible = (Linje = 2)
@@ -42,7 +40,7 @@ Public Class rpt_OrdreKunde
         If rs.EOF And Linje = 0 Then
             ' No orders in the period: the one Detail pass says so.
             txtKunde.Text = "Ingen ordrer i perioden"
-            LayoutAction = AR.LayoutAction.MoveLayout Or AR.LayoutAction.PrintSection Or AR.LayoutAction.NextRecord
+            LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection Or DataDynamics.ActiveReports.LayoutAction.NextRecord
             Exit Sub
         End If
         Select Case Linje
@@ -78,9 +76,9 @@ Public Class rpt_OrdreKunde
         ' Leaving out NextRecord makes the engine format Detail again for the next line; the
         ' report ends after the last customer's sum.
         If rs.EOF And Linje = 0 Then
-            LayoutAction = AR.LayoutAction.MoveLayout Or AR.LayoutAction.PrintSection Or AR.LayoutAction.NextRecord
+            LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection Or DataDynamics.ActiveReports.LayoutAction.NextRecord
         Else
-            LayoutAction = AR.LayoutAction.MoveLayout Or AR.LayoutAction.PrintSection
+            LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection
         End If
     End Sub
 

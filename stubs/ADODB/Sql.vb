@@ -118,14 +118,16 @@ Namespace ADODB
     ''' stays as written; this rewrites what SQLite lacks on the way in.</summary>
     Friend Module SqlText
         Private Const Ci As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
-        ' sqlDato / sqlDatoTid literals: 'MM/dd/yyyy[ HH:mm[:ss]]' (or #...# in Access SQL).
-        Private ReadOnly DateLit As New Regex("^['#](\d{1,2})/(\d{1,2})/(\d{4})(?:\s+(\d{1,2}):(\d{2})(?::(\d{2}))?)?['#]$")
+        ' sqlDato / sqlDatoTid literals: 'MM/dd/yyyy[ HH:mm[:ss]]' (or #...# in Access SQL); Mono's nb-NO
+        ' separates the time with ".", which sqlDatoTid turns into "/" with the date's.
+        Private ReadOnly DateLit As New Regex("^['#](\d{1,2})/(\d{1,2})/(\d{4})(?:\s+(\d{1,2})[:/](\d{2})(?:[:/](\d{2}))?)?['#]$")
         ' Outside string literals: pattern, replacement.
         Private ReadOnly Rules As String(,) = {
             {"#\d{1,2}/\d{1,2}/\d{4}(?:\s+\d{1,2}:\d{2}(?::\d{2})?)?#", Nothing},
             {"\bDELETE\s+\*\s+FROM\b", "DELETE FROM"},
             {"\bCONVERT\s*\(\s*\w+\s*(?:\(\s*\d+\s*\))?\s*,", "("},
             {"\bLEFT\s*\(([^(),]+),", "substr($1, 1,"},
+            {"(?<![\w.@])(\d+)(?=[A-Z_])", "$1 "}, ' "Prioritet=2Where": a number run into a keyword
             {"\bmsdb\.dbo\.backupset\b", "(SELECT NULL AS backup_finish_date, NULL AS database_name WHERE 0)"}}
 
         Private Function IsoDate(m As Match) As String

@@ -67,13 +67,13 @@ Namespace DataDynamics.ActiveReports
                     _sums(t) = Nothing
                 Next
             Next
-            NewPage()
-            Emit(Sections.OfType(Of ReportHeader).FirstOrDefault())
-            Dim keys(ghs.Count - 1) As Object, rec = 0
-            Do
-                Dim fe As New FetchEventArgs With {.EOF = _rows Is Nothing OrElse rec >= _rows.Count}
-                RaiseEvent FetchData(Me, fe)
-                If If(_rows Is Nothing, fe.EOF AndAlso (rec > 0 OrElse FetchDataEvent IsNot Nothing), rec >= _rows.Count) Then Exit Do
+            ' The first record is read before any section is formatted (NoData when there is none);
+            ' the report header goes above the page header on page 1.
+            Dim keys(ghs.Count - 1) As Object, rec = 0, more = Fetch(rec)
+            If more AndAlso _rows IsNot Nothing Then _cur = _rows(0)
+            If Not more Then RaiseEvent NoData(Me, EventArgs.Empty)
+            NewPage(Sections.OfType(Of ReportHeader).FirstOrDefault())
+            Do While more
                 Dim row = If(_rows Is Nothing, Nothing, _rows(rec)), g0 = -1
                 For i = 0 To ghs.Count - 1
                     If rec = 0 OrElse Not Object.Equals(Field(ghs(i).DataField, row), keys(i)) Then g0 = i : Exit For
@@ -104,11 +104,9 @@ Namespace DataDynamics.ActiveReports
                         If (la And LayoutAction.NextRecord) <> 0 Then Exit Do
                     Loop
                 End If
-                rec += 1
+                rec += 1 : more = Fetch(rec)
             Loop
-            If rec = 0 Then
-                RaiseEvent NoData(Me, EventArgs.Empty)
-            Else
+            If rec > 0 Then
                 For i = ghs.Count - 1 To 0 Step -1
                     If i < gfs.Count Then Emit(gfs(i))
                 Next
@@ -117,6 +115,14 @@ Namespace DataDynamics.ActiveReports
             EndPage()
             RaiseEvent ReportEnd(Me, EventArgs.Empty)
         End Sub
+
+        ''' <summary>Raises FetchData for record rec; True when there is one (a report without data
+        ''' source has one unless its FetchData handler says otherwise).</summary>
+        Private Function Fetch(rec As Integer) As Boolean
+            Dim fe As New FetchEventArgs With {.EOF = _rows Is Nothing OrElse rec >= _rows.Count}
+            RaiseEvent FetchData(Me, fe)
+            Return Not If(_rows Is Nothing, fe.EOF AndAlso (rec > 0 OrElse FetchDataEvent IsNot Nothing), rec >= _rows.Count)
+        End Function
 
         ''' <summary>The value of a field of row by name; "Table.Field" also matches "Field" and back.</summary>
         Private Function Field(name As String, row As Object(), Optional ByRef found As Boolean = False) As Object
@@ -169,11 +175,12 @@ Namespace DataDynamics.ActiveReports
             Return Paper.Height - PageSettings.Margins.Bottom - If(_pf IsNot Nothing AndAlso _pf.Visible, _pf.Height, 0)
         End Function
 
-        Private Sub NewPage()
+        Private Sub NewPage(Optional first As Section = Nothing)
             _pageNo += 1
             _page = New Page(Paper.Width, Paper.Height) : Document.Pages.Add(_page)
             _y = If(_sub, 0, PageSettings.Margins.Top)
             _col = 0 : _colTop = _y : _maxY = _y
+            Emit(first)
             If Not _sub AndAlso _ph IsNot Nothing Then Emit(_ph)
         End Sub
 

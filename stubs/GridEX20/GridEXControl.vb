@@ -2,11 +2,12 @@
 ' hosts. Rebind runs RecordSource on DatabaseName through the ADODB stand-in and shows the rows in a read-only,
 ' full-row-select DataGridView. The grid calls its sink (GridEX20.__GridEX, the wrapper's event multicaster) for
 ' Click, DblClick, SelectionChange, RowFormat (once a row is first shown; the handler may set DisplayValue) and, on the
-' Delete key when AllowDelete, BeforeDelete (cancellable) and AfterDelete. Rows and columns count from 1.
+' Delete key when AllowEdit, BeforeDelete (cancellable) and AfterDelete. Rows and columns count from 1.
+' When AllowEdit, cells but the first (the key) are edited in place and a blank last row adds a record: each edited
+' cell is written at once through the recordset of RecordSource.
 Imports System.Collections
 Imports System.Collections.Generic
 Imports System.Drawing
-Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports GridEX20
 
@@ -21,12 +22,22 @@ Namespace GridEX20Control
         Private names As New List(Of String), data As New List(Of Object())
         Private formatted As New Dictionary(Of Integer, RowData)
         Private held, loading As Boolean
+        Private cn As ADODB.Connection, rs As ADODB.Recordset, mEdit As Boolean
 
         Public Property Sink As __GridEX
         Public Property DatabaseName As String = ""
         Public Property RecordSource As String = ""
-        ''' <summary>Whether the Delete key deletes the selected rows from the table of RecordSource.</summary>
-        Public Property AllowDelete As Boolean
+        ''' <summary>Whether the user edits cells, adds rows (the blank last row) and deletes rows (the Delete key).</summary>
+        Public Property AllowEdit As Boolean
+            Get
+                Return mEdit
+            End Get
+            Set(value As Boolean)
+                mEdit = value
+                g.ReadOnly = Not value
+                g.RowCount = data.Count + If(value AndAlso names.Count > 0, 1, 0)
+            End Set
+        End Property
 
         Public Sub New()
             Controls.Add(g)
@@ -39,7 +50,7 @@ Namespace GridEX20Control
             End Get
         End Property
 
-        ''' <summary>Keeps the column layout (the widths, by column name) over the next Rebind.</summary>
+        ''' <summary>Keeps the column layout (the widths, by column name) over the next Rebind; a column is widened to its new values.</summary>
         Public Sub HoldFields()
             held = True
         End Sub
@@ -47,22 +58,20 @@ Namespace GridEX20Control
         ''' <summary>Runs RecordSource again and shows its rows; no source or no connection shows an empty grid.</summary>
         Public Sub Rebind()
             Dim n As New List(Of String), r As New List(Of Object())
+            cn = Nothing : rs = Nothing
             If DatabaseName <> "" AndAlso RecordSource <> "" Then
-                Dim cn As New ADODB.Connection, rs As New ADODB.Recordset
-                cn.ConnectionString = DatabaseName
+                cn = New ADODB.Connection With {.ConnectionString = DatabaseName}
+                rs = New ADODB.Recordset
                 cn.Open()
                 Try
                     rs.Open(RecordSource, cn, 1, 3)
                     For i = 0 To rs.Fields.Count - 1 : n.Add(rs.Fields(i).Name) : Next
                     Do Until rs.EOF
-                        Dim v(n.Count - 1) As Object
-                        For i = 0 To n.Count - 1 : v(i) = rs.Fields(i).Value : Next
-                        r.Add(v)
+                        r.Add(Values())
                         rs.MoveNext()
                     Loop
-                    rs.Close()
                 Finally
-                    cn.Close()
+                    cn.Close() ' the recordset stays, for edits
                 End Try
             End If
             Dim widths As New Dictionary(Of String, Integer)
@@ -75,16 +84,13 @@ Namespace GridEX20Control
                 g.Columns.Clear()
                 names = n : data = r : formatted.Clear()
                 For Each f In n
-                    g.Columns.Add(New DataGridViewTextBoxColumn With {.HeaderText = f, .SortMode = DataGridViewColumnSortMode.NotSortable})
+                    g.Columns.Add(New DataGridViewTextBoxColumn With {.HeaderText = f, .SortMode = DataGridViewColumnSortMode.NotSortable, .ReadOnly = g.ColumnCount = 0})
                 Next
-                g.RowCount = r.Count
-                If widths.Count = 0 Then
-                    g.AutoResizeColumns(If(r.Count > 500, DataGridViewAutoSizeColumnsMode.ColumnHeader, DataGridViewAutoSizeColumnsMode.AllCells))
-                Else
-                    For Each c As DataGridViewColumn In g.Columns
-                        If widths.ContainsKey(c.HeaderText) Then c.Width = widths(c.HeaderText)
-                    Next
-                End If
+                g.RowCount = r.Count + If(mEdit AndAlso n.Count > 0, 1, 0)
+                g.AutoResizeColumns(If(r.Count > 500, DataGridViewAutoSizeColumnsMode.ColumnHeader, DataGridViewAutoSizeColumnsMode.AllCells))
+                For Each c As DataGridViewColumn In g.Columns
+                    If widths.ContainsKey(c.HeaderText) Then c.Width = Math.Max(c.Width, widths(c.HeaderText))
+                Next
             Finally
                 loading = False
             End Try
@@ -133,7 +139,9 @@ Namespace GridEX20Control
         Public ReadOnly Property SelectedItems As JSSelectedItems
             Get
                 Dim l As New List(Of Integer)
-                For Each r As DataGridViewRow In g.SelectedRows : l.Add(r.Index + 1) : Next
+                For Each r As DataGridViewRow In g.SelectedRows
+                    If r.Index < data.Count Then l.Add(r.Index + 1)
+                Next
                 l.Sort()
                 Return New SelectedItems(l)
             End Get
@@ -155,7 +163,10 @@ Namespace GridEX20Control
             Dim rd As RowData = Nothing
             If Not formatted.TryGetValue(e.RowIndex, rd) Then
                 Dim buffer As JSRowData = New RowData(data(e.RowIndex))
-                Sink.RowFormat(buffer)
+                Try ' a handler's error stops at the ActiveX event boundary (COM returns it as an HRESULT the grid ignores)
+                    Sink.RowFormat(buffer)
+                Catch ex As Exception
+                End Try
                 rd = TryCast(buffer, RowData)
                 formatted(e.RowIndex) = rd
             End If
@@ -163,6 +174,11 @@ Namespace GridEX20Control
                 e.Value = rd.Shown(e.ColumnIndex)
                 e.FormattingApplied = True
             End If
+        End Sub
+
+        ' A click focuses the grid, so that its keys (Delete, typing) reach it after a message box.
+        Private Sub g_MouseDown(sender As Object, e As MouseEventArgs) Handles g.MouseDown
+            If Not g.Focused Then g.Focus()
         End Sub
 
         Private Sub g_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles g.CellClick
@@ -177,41 +193,66 @@ Namespace GridEX20Control
             If Not loading AndAlso Sink IsNot Nothing Then Sink.SelectionChange()
         End Sub
 
+        ' An edited cell is written at once: to its record, or, on the blank last row, to a new one.
+        Private Sub g_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs) Handles g.CellValuePushed
+            If rs Is Nothing OrElse e.RowIndex > data.Count Then Return
+            Dim v = If(e.Value Is Nothing OrElse (TypeOf e.Value Is String AndAlso CStr(e.Value).Trim() = ""), DBNull.Value, e.Value)
+            If e.RowIndex < data.Count AndAlso Equals(v, data(e.RowIndex)(e.ColumnIndex)) Then Return
+            cn.Open()
+            Try
+                If e.RowIndex = data.Count Then rs.AddNew() Else MoveTo(e.RowIndex + 1)
+                rs.Fields(e.ColumnIndex).Value = v
+                rs.Update()
+                If e.RowIndex = data.Count Then
+                    data.Add(Values())
+                    BeginInvoke(New MethodInvoker(Sub() g.RowCount = data.Count + 1))
+                Else
+                    data(e.RowIndex) = Values()
+                    formatted.Remove(e.RowIndex)
+                End If
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "GridEX", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                BeginInvoke(New MethodInvoker(Sub()
+                                                   HoldFields()
+                                                   Rebind()
+                                               End Sub))
+            Finally
+                cn.Close()
+            End Try
+        End Sub
+
+        Private Function Values() As Object()
+            Dim v(rs.Fields.Count - 1) As Object
+            For i = 0 To v.Length - 1 : v(i) = rs.Fields(i).Value : Next
+            Return v
+        End Function
+
+        ' Puts the recordset on row RowIndex (1-based); its rows are the grid's, in the same order.
+        Private Sub MoveTo(RowIndex As Integer)
+            rs.MoveFirst()
+            For i = 2 To RowIndex : rs.MoveNext() : Next
+        End Sub
+
         Private Sub g_KeyDown(sender As Object, e As KeyEventArgs) Handles g.KeyDown
-            If e.KeyCode = Keys.Delete AndAlso AllowDelete Then
+            If e.KeyCode = Keys.Delete AndAlso mEdit AndAlso Not g.IsCurrentCellInEditMode Then
                 e.Handled = True
                 DeleteSelected()
             End If
         End Sub
 
-        ''' <summary>
-        ''' Deletes the selected rows after BeforeDelete, unless cancelled: from the first table after FROM in
-        ''' RecordSource, by the first column of RecordSource (the key, such as ID in "Select * From VareGruppe").
-        ''' </summary>
+        ''' <summary>Deletes the selected rows through the recordset of RecordSource after BeforeDelete, unless cancelled.</summary>
         Public Sub DeleteSelected()
             Dim items As New List(Of Integer)
             For Each it As JSSelectedItem In SelectedItems : items.Add(it.RowPosition) : Next
-            Dim m = Regex.Match(RecordSource, "\bFROM\s+([\w\.\[\]]+)", RegexOptions.IgnoreCase)
-            If items.Count = 0 OrElse Not m.Success OrElse names.Count = 0 Then Return
+            If items.Count = 0 OrElse rs Is Nothing Then Return
             Dim cancel As New RetBoolean
             If Sink IsNot Nothing Then Sink.BeforeDelete(cancel)
             If cancel.Value Then Return
-            Dim cn As New ADODB.Connection
-            cn.ConnectionString = DatabaseName
             cn.Open()
             Try
-                For Each i In items
-                    Dim key = data(i - 1)(0)
-                    Dim cmd As New ADODB.Command
-                    cmd.ActiveConnection = cn
-                    cmd.CommandText = "DELETE FROM " & m.Groups(1).Value & " WHERE " & names(0) & " = ?"
-                    If TypeOf key Is Integer OrElse TypeOf key Is Short OrElse TypeOf key Is Long Then
-                        cmd.Parameters.Append(cmd.CreateParameter("Key", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, key))
-                    Else
-                        cmd.Parameters.Append(cmd.CreateParameter("Key", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(CStr(key))), key))
-                    End If
-                    Dim rs As New ADODB.Recordset
-                    rs.Open(cmd, Nothing, 1, 3)
+                For k = items.Count - 1 To 0 Step -1
+                    MoveTo(items(k))
+                    rs.Delete()
                 Next
             Finally
                 cn.Close()

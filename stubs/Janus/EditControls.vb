@@ -164,6 +164,7 @@ Namespace Janus.Windows.CalendarCombo
         Inherits DateTimePicker
         Public Sub New()
             Format = DateTimePickerFormat.Short
+            MyBase.Value = Date.Today ' a date, as the calendar gives it (DateTimePicker starts at Now)
         End Sub
         Public ReadOnly Property DropDownCalendar As New DropDownCalendar
         Public Property VisualStyle As VisualStyle

@@ -127,10 +127,11 @@ Namespace Janus.Windows.GridEX
             End Set
         End Property
 
-        ''' <summary>Number of data rows.</summary>
+        ''' <summary>Number of rows: the data rows and, with TotalRow on, the total row after them, as Janus counts it
+        ''' (frm_NyFakturaT selects positions 0 To RowCount - 2). No total row is drawn here.</summary>
         Public Shadows ReadOnly Property RowCount As Integer
             Get
-                Return If(mView Is Nothing, 0, mView.Count)
+                Return If(mView Is Nothing, 0, mView.Count + If(TotalRow = InheritableBoolean.True, 1, 0))
             End Get
         End Property
 
@@ -149,7 +150,7 @@ Namespace Janus.Windows.GridEX
             End Set
         End Property
 
-        ''' <summary>The row at a position, or Nothing outside 0..RowCount-1.</summary>
+        ''' <summary>The data row at a position, or Nothing elsewhere (the total row included).</summary>
         Public Function GetRow(position As Integer) As GridEXRow
             If mView Is Nothing OrElse position < 0 OrElse position >= mView.Count Then Return Nothing
             Return New GridEXRow(mView(position).Row)
@@ -413,7 +414,9 @@ Namespace Janus.Windows.GridEX
 
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
-            Dim g = e.Graphics, m = e.MarginBounds
+            ' Mono's printing drops text laid into a rectangle and places text in points unless the unit is Point: draw in points.
+            Dim g = e.Graphics, mb = e.MarginBounds, m As New RectangleF(mb.X * 0.72F, mb.Y * 0.72F, mb.Width * 0.72F, mb.Height * 0.72F)
+            g.PageUnit = GraphicsUnit.Point
             Dim f As Font = If(GridEX Is Nothing, Control.DefaultFont, GridEX.Font)
             Using bold As New Font(f, FontStyle.Bold), hf As New Font(f.FontFamily, f.Size + 4, FontStyle.Bold)
                 Dim y As Single = m.Top
@@ -427,7 +430,7 @@ Namespace Janus.Windows.GridEX
                     For i = 0 To cols.Count - 1
                         Dim name = cols(i).ColumnName
                         Dim gc = GridEX.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.DataPropertyName = name)
-                        w(i) = If(gc Is Nothing, g.MeasureString(name, bold).Width + 20, gc.Width)
+                        w(i) = If(gc Is Nothing, g.MeasureString(name, bold).Width + 15, gc.Width * 0.75F) ' pixels to points
                         total += w(i)
                     Next
                     Dim k = If(total > m.Width OrElse FitColumns = FitColumnsMode.FitPage, m.Width / Math.Max(total, 1), 1.0F)
@@ -440,7 +443,7 @@ Namespace Janus.Windows.GridEX
                                           If Not back.IsEmpty Then Using b As New SolidBrush(back) : g.FillRectangle(b, r) : End Using
                                           g.DrawRectangle(Pens.Gray, r.X, r.Y, r.Width, r.Height)
                                           Using b As New SolidBrush(If(fore.IsEmpty, Color.Black, fore))
-                                              g.DrawString(texts(i), fnt, b, New RectangleF(r.X + 2, r.Y + 2, r.Width - 4, r.Height - 2), cell)
+                                              g.SetClip(r) : g.DrawString(texts(i), fnt, b, New RectangleF(r.X + 2, r.Y + 2, r.Width - 4, r.Height - 2), cell) : g.ResetClip()
                                           End Using
                                           x += r.Width
                                       Next

@@ -224,7 +224,9 @@ Namespace Janus.Windows.Schedule
         End Property
 
         Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
-            Dim g = e.Graphics, m = e.MarginBounds, f = Control.DefaultFont
+            ' Mono's printing drops text laid into a rectangle and places text in points unless the unit is Point: draw in points.
+            Dim g = e.Graphics, mb = e.MarginBounds, m As New Rectangle(CInt(mb.X * 0.72), CInt(mb.Y * 0.72), CInt(mb.Width * 0.72), CInt(mb.Height * 0.72)), f = Control.DefaultFont
+            g.PageUnit = GraphicsUnit.Point
             Using hf As New Font(f.FontFamily, f.Size + 4, FontStyle.Bold)
                 g.DrawString(HeaderCenter, hf, Brushes.Black, New RectangleF(m.Left, m.Top, m.Width, hf.Height), New StringFormat With {.Alignment = StringAlignment.Center})
                 Dim fy = m.Bottom - f.GetHeight(g)
