@@ -562,6 +562,7 @@ Partial Class rpt_Avvik_Kunde
         Me.PageSettings.Margins.Left = 0.5902778!
         Me.PageSettings.Margins.Right = 0.5902778!
         Me.PageSettings.Margins.Top = 0.5902778!
+        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Landscape
         Me.PageSettings.PaperHeight = 11.69!
         Me.PageSettings.PaperWidth = 8.27!
         Me.PrintWidth = 10.35433!

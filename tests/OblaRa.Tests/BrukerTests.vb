@@ -49,22 +49,24 @@ Public Class BrukerTests
     Sub BrukervalgetPåHovedvinduetByttesBareEtterBrukerensPassord()
         StartetDatabase()
         Dim Kari As Integer = Ny("Worker", "ID", 222222, "Nr", "2", "Navn", "Kari", "Passord", Hemmelig, "Access", 1, "Aktiv", True)
-        Dim f As New frm_Main
-        Kall(f, "Set_Users")
-        ' Avbryt in frm_Passord puts the combo back on the current user.
-        SvarNesteDialog(DialogResult.Cancel)
-        f.cboBrukere.SelectedIndex = Indeks(f.cboBrukere.Items, Kari)
-        Assert.Equal(111111, Wkr.ID)
-        Assert.Equal(111111, CInt(f.cboBrukere.Items(f.cboBrukere.SelectedIndex).Value))
-        SvarNesteDialog(DialogResult.OK, Sub(d)
-                                             Dim p As frm_Passord = d
-                                             Assert.Equal("Passord for Kari:", p.lblBruker.Text)
-                                             p.txtPassword.Text = "hemmelig"
-                                             Kall(p, "cmdOK_Click", p.cmdOK, EventArgs.Empty)
-                                         End Sub)
-        f.cboBrukere.SelectedIndex = Indeks(f.cboBrukere.Items, Kari)
-        Assert.Equal(Kari, Wkr.ID)
-        Assert.Equal("Kari", Wkr.Navn)
+        ' Disposed at the end: its Timer1 would otherwise tick on into later tests.
+        Using f As New frm_Main
+            Kall(f, "Set_Users")
+            ' Avbryt in frm_Passord puts the combo back on the current user.
+            SvarNesteDialog(DialogResult.Cancel)
+            f.cboBrukere.SelectedIndex = Indeks(f.cboBrukere.Items, Kari)
+            Assert.Equal(111111, Wkr.ID)
+            Assert.Equal(111111, CInt(f.cboBrukere.Items(f.cboBrukere.SelectedIndex).Value))
+            SvarNesteDialog(DialogResult.OK, Sub(d)
+                                                 Dim p As frm_Passord = d
+                                                 Assert.Equal("Passord for Kari:", p.lblBruker.Text)
+                                                 p.txtPassword.Text = "hemmelig"
+                                                 Kall(p, "cmdOK_Click", p.cmdOK, EventArgs.Empty)
+                                             End Sub)
+            f.cboBrukere.SelectedIndex = Indeks(f.cboBrukere.Items, Kari)
+            Assert.Equal(Kari, Wkr.ID)
+            Assert.Equal("Kari", Wkr.Navn)
+        End Using
     End Sub
 
     ''' <summary>

@@ -48,12 +48,13 @@ Public Class DatabaseTests
             rs.Fields("KundeGruppe").Value = Gruppe
             rs.Update()
         Next
-        Dim f As New frm_Main
+        Dim f As frm_Main = Hovedvindu()
         f.cboKundeGrp.Items.Add("Gruppe 2", 2)
         f.cboKundeGrp.SelectedIndex = 0
         Kall(f, "FillGrid")
         Assert.Equal(1, f.kGrid.RowCount)
         Assert.Equal("Tannlege 2", f.kGrid.GetRow(0).Cells("Firma").Value)
+        f.Dispose()
     End Sub
 
     <Fact>

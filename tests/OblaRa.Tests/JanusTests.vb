@@ -41,22 +41,26 @@ Public Class JanusTests
         StartetDatabase()
         Dim Hansen As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Hansen Ola", "FNavn", "Ola", "ENavn", "Hansen", "Post", "", "KundeGruppe", 1)
         Ny("Kontakt", "KundeNr", 1001, "Firma", "Berg Kari", "KundeGruppe", 2)
-        Dim f As New frm_Main
-        ' As Load leaves it: the group items (value -1 is all groups), then IsLoaded.
-        f.cboKundeGrp.Items.Add("<Alle Grupper>", -1)
-        f.cboKundeGrp.Items.Add("Gruppe 1", 1)
-        GetType(frm_Main).GetField("IsLoaded", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
-        f.cboKundeGrp.SelectedIndex = 1
-        Assert.Equal(1, f.kGrid.RowCount)
-        f.cboKundeGrp.SelectedIndex = 0
-        Assert.Equal(2, f.kGrid.RowCount)
-        f.kGrid.Row = 1
-        Kall(f, "kGrid_Click", f.kGrid, EventArgs.Empty)
-        Assert.Equal(Hansen, Kunde.ID)
-        Dim Kort As frm_Kontakt = Nothing
-        SvarNesteDialog(DialogResult.Cancel, Sub(k) Kort = k)
-        Kall(f, "kGrid_DoubleClick", f.kGrid, EventArgs.Empty)
-        Assert.Equal("Ola", Kort.txtFNavn.Text)
+        Dim f As frm_Main = Hovedvindu()
+        Try
+            ' As Load leaves it: the group items (value -1 is all groups), then IsLoaded.
+            f.cboKundeGrp.Items.Add("<Alle Grupper>", -1)
+            f.cboKundeGrp.Items.Add("Gruppe 1", 1)
+            GetType(frm_Main).GetField("IsLoaded", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
+            f.cboKundeGrp.SelectedIndex = 1
+            Assert.Equal(1, f.kGrid.RowCount)
+            f.cboKundeGrp.SelectedIndex = 0
+            Assert.Equal(2, f.kGrid.RowCount)
+            f.kGrid.Row = 1
+            Kall(f, "kGrid_Click", f.kGrid, EventArgs.Empty)
+            Assert.Equal(Hansen, Kunde.ID)
+            Dim Kort As frm_Kontakt = Nothing
+            SvarNesteDialog(DialogResult.Cancel, Sub(k) Kort = k)
+            Kall(f, "kGrid_DoubleClick", f.kGrid, EventArgs.Empty)
+            Assert.Equal("Ola", Kort.txtFNavn.Text)
+        Finally
+            f.Dispose() ' its timer stops
+        End Try
     End Sub
 
     <Fact>
@@ -90,6 +94,7 @@ Public Class JanusTests
             Assert.Equal(0, CInt(Verdi("Select Count(*) From Kontakt")))
         Finally
             f.Close()
+            bUpdateTannlegeGridMain = False ' the card's OK raised it for frm_Main's timer, which is not running here
         End Try
     End Sub
 
@@ -173,11 +178,10 @@ Public Class JanusTests
             Dim Fil As String = IO.Path.Combine(Mappe, "Produktstatistikk.xls")
             ' The user types the file's path in the save dialog and presses Save.
             SvarNesteDialog(DialogResult.OK, Sub(d)
-                                                 Dim Felt As New List(Of Control)({d})
-                                                 For i As Integer = 0 To Integer.MaxValue
-                                                     If i >= Felt.Count Then Exit For
-                                                     Felt.AddRange(Felt(i).Controls.Cast(Of Control))
-                                                 Next
+                                                 Dim Felt As New List(Of Control)({d}), i As Integer
+                                                 While i < Felt.Count
+                                                     Felt.AddRange(Felt(i).Controls.Cast(Of Control)) : i += 1
+                                                 End While
                                                  Felt.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Fil
                                                  d.AcceptButton.PerformClick()
                                              End Sub)

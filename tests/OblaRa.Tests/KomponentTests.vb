@@ -5,6 +5,13 @@ Imports OblaRa
 
 ''' <summary>The jobs that rest on the stand-ins of issue 8: printers, the tooth chart, the OCR reader.</summary>
 Public Class KomponentTests
+    Implements IDisposable
+
+    ''' <summary>Leaves the program unlicensed again, as it starts here, for the tests that follow.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        LisensStatus = eLisensstatus.lsNone
+    End Sub
+
     ''' <summary>Runs Handling, answering every modal dialog it shows with Svar; gives their captions.</summary>
     Private Shared Function SvarAlle(ByVal Handling As Action, Optional ByVal Svar As DialogResult = DialogResult.OK) As List(Of String)
         Dim Titler As New List(Of String)
@@ -97,7 +104,7 @@ Public Class KomponentTests
     <Fact>
     Sub OcrInnlesingeneOgOcrVerktøyetSvarer()
         StartetDatabase()
-        Dim m As New frm_Main
+        Dim m As frm_Main = Hovedvindu()
         Assert.Equal({"OCR"}, SvarAlle(Sub() Kall(m, "Toolbar_ToolClick", m.iToolbar, New ToolClickEventArgs(m.iToolbar.Tools("VisOcrinnlesninger")))))
         Dim i As New frm_Innbetaling
         i.Show()

@@ -38,7 +38,7 @@ Public Class MenyTests
     Sub HovedmenyenOgVerktøylinjeneÅpnerSkjemaene()
         StartetDatabase()
         LukkVinduer()
-        Dim f As New frm_Main
+        Dim f As frm_Main = Hovedvindu()
         Try
             Dim Meny As MenuStrip = Linjer(f).OfType(Of MenuStrip).Single()
             Assert.Equal({"Fil", "Innstillinger", "Rapporter", "Regnskap", "Ordre"}, Meny.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text.Replace("&", "")))
@@ -65,7 +65,7 @@ Public Class MenyTests
     Sub TimerenViserKundensVerktøyOgTannlegenOgStengerNyOrdreUtenLisens()
         StartetDatabase()
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola")
-        Dim f As New frm_Main
+        Dim f As frm_Main = Hovedvindu()
         Try
             Kunde.ID = 0
             LisensStatus = eLisensstatus.lsNone

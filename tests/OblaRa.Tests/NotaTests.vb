@@ -1,4 +1,3 @@
-Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
 ''' <summary>
@@ -6,7 +5,13 @@ Imports OblaRa
 ''' licence check, so each test begins where the check ends: LisensStatus lsOK.
 ''' </summary>
 Public Class NotaTests
+    Implements IDisposable
     Private Hoved As Form
+
+    ''' <summary>Leaves the program unlicensed again, as it starts here, for the tests that follow.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        LisensStatus = eLisensstatus.lsNone
+    End Sub
 
     ''' <summary>The main window the program opens orders and previews in (Application.OpenForms(0)).</summary>
     Private Sub NyttHovedvindu()
@@ -27,8 +32,19 @@ Public Class NotaTests
         Return f
     End Function
 
-    Private Shared Sub Verktøy(ByVal f As frm_Nota, ByVal Nøkkel As String)
-        Kall(f, "TBar_ToolClick", f.TBar, New ToolClickEventArgs(f.TBar.Tools(Nøkkel)))
+    ''' <summary>Clicks a tool of the form's toolbar as the user does.</summary>
+    Private Shared Sub Verktøy(ByVal f As Control, ByVal Nøkkel As String)
+        Strips(f).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).First(Function(t) t.Name = Nøkkel).PerformClick()
+    End Sub
+
+    Private Shared Function Strips(ByVal c As Control) As IEnumerable(Of ToolStrip)
+        Return c.Controls.OfType(Of ToolStrip).Concat(c.Controls.Cast(Of Control).SelectMany(Function(b) Strips(b)))
+    End Function
+
+    ''' <summary>Clicks a button (or the button of a text box) as the user does.</summary>
+    Private Shared Sub Klikk(ByVal c As Control)
+        If TypeOf c IsNot ButtonBase Then c = c.Controls.OfType(Of ButtonBase).Single()
+        Kall(c, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Shared Sub Knapp(ByVal f As Form, ByVal Navn As String)
@@ -107,9 +123,9 @@ Public Class NotaTests
         Ny("Vare", "VareNr", "M1", "Tekst", "Modell", "Pris1", 200, "ProduktPris", True)
         Dim f As frm_Nota = Åpne(O)
         SvarNesteDialog(DialogResult.OK, Sub(d) VelgProdukt(d, "K1", 2, 10))
-        Knapp(f, "cmdPNew_Click")
+        Klikk(f.cmdPNew)
         SvarNesteDialog(DialogResult.OK, Sub(d) VelgProdukt(d, "M1", 1, 0))
-        Knapp(f, "cmdPNew_Click")
+        Klikk(f.cmdPNew)
         Assert.Equal(2, f.GridP.RowCount)
         Assert.Equal({"2000", "200", "450", "2450"}, {f.txtNetto.Text, f.txtRabatt.Text, f.txtMva.Text, f.txtTotal.Text})
         ' Three models instead of one.
@@ -120,12 +136,12 @@ Public Class NotaTests
                                              Kall(d, "Calc")
                                              Knapp(d, "cmdOK_Click")
                                          End Sub)
-        Knapp(f, "cmdPEdit_Click")
+        Klikk(f.cmdPEdit)
         Assert.Equal({"2400", "2850"}, {f.txtNetto.Text, f.txtTotal.Text})
         f.GridP.Row = 1
         Kall(f, "GridP_ClickEvent", f.GridP, EventArgs.Empty)
         SvarNesteDialog(DialogResult.Yes)
-        Knapp(f, "cmdPDelete_Click")
+        Klikk(f.cmdPDelete)
         Assert.Equal(1, f.GridP.RowCount)
         Assert.Equal({"600", "0", "0", "600"}, {f.txtNetto.Text, f.txtRabatt.Text, f.txtMva.Text, f.txtTotal.Text})
         Hoved.Close()
@@ -147,7 +163,7 @@ Public Class NotaTests
                                              CType(d, frm_MatVelg).txtID.Text = Matr
                                              Knapp(d, "cmdSelect_Click")
                                          End Sub)
-        Knapp(f, "UiButton3_Click")
+        Klikk(f.UiButton3)
         Assert.Equal(1, f.GridM.RowCount)
         Assert.Equal(L, CInt(Verdi("Select LinkID From JournalMatr Where Tekst='Legering'")))
         SvarNesteDialog(DialogResult.OK, Sub(d)
@@ -157,7 +173,7 @@ Public Class NotaTests
                                              a.txtAarsak.Text = "Skygge A3 i stedet for A2"
                                              Knapp(a, "cmdOK_Click")
                                          End Sub)
-        Knapp(f, "cmdANew_Click")
+        Klikk(f.cmdANew)
         Assert.Equal(1, f.GridA.RowCount)
         Assert.Equal(Type, CInt(Verdi("Select AvvikID From Avvik Where NotaID=" & O & " And FeilType=1")))
         Hoved.Close()
@@ -180,12 +196,12 @@ Public Class NotaTests
                                              CType(d, frm_VelgFerdig).txtKlokke.Text = Format(Ferdig, "Short Time")
                                              Knapp(d, "cmdOK_Click")
                                          End Sub)
-        Knapp(f, "txtFerdig_ButtonClick")
+        Klikk(f.txtFerdig)
         SvarNesteDialog(DialogResult.OK, Sub(d)
                                              CType(d, frm_PasientSok).txtID.Text = P18
                                              Knapp(d, "cmdOK_Click")
                                          End Sub)
-        Knapp(f, "txtPasNavn_ButtonClick")
+        Klikk(f.txtPasNavn)
         Verktøy(f, "Lukk")
         Assert.Equal(Ferdig, Verdi("Select Dato From Timebok Where TSkjemaID=" & O))
         f = Åpne(O)

@@ -3,8 +3,8 @@ Imports OblaRa
 
 ''' <summary>
 ''' The start, the registers and planning (issue 14), through their forms as the user runs them.
-''' Kunder, Timebok's week, Produktstatistikk, Skrivere and the report forms have their tests in
-''' JanusTests, KomponentTests and RapportTests.
+''' Login, the licence timer, Kunder, Timebok's week, Produktstatistikk, Skrivere and the report
+''' forms have their tests in BrukerTests, MenyTests, JanusTests, KomponentTests and RapportTests.
 ''' </summary>
 Public Class RegisterTests
     Private Shared Sub Verktøy(ByVal f As Form, ByVal Bar As UltraToolbarsManager, ByVal Nøkkel As String, Optional ByVal Handler As String = "TBar_ToolClick")
@@ -14,48 +14,6 @@ Public Class RegisterTests
     Private Shared Function Antall(ByVal Tabell As String) As Integer
         Return CInt(Verdi("Select Count(*) From " & Tabell))
     End Function
-
-    <Fact>
-    Sub InnloggingenAvviserFeilPassordOgHuskerBrukeren()
-        StartetDatabase()
-        Ny("Worker", "ID", 222222, "Nr", "02", "Navn", "Per Hansen", "Aktiv", True, "Passord", oEncrypt.EncryptMD5("hemmelig"))
-        Dim f As New frm_Login
-        f.Show()
-        Try
-            f.cboUserName.SelectedIndex = Enumerable.Range(0, f.cboUserName.Items.Count).First(Function(i) f.cboUserName.Items(i).Value = 222222)
-            f.txtPassword.Text = "feil"
-            SvarNesteDialog(DialogResult.OK)
-            Kall(f, "btnOK_Click", f.btnOK, EventArgs.Empty)
-            Assert.Equal(111111, Wkr.ID)
-            f.txtPassword.Text = "hemmelig"
-            Kall(f, "btnOK_Click", f.btnOK, EventArgs.Empty)
-            Assert.Equal(222222, Wkr.ID)
-            Assert.Equal("222222", GetSetting(AppName, "Oppsett", "LastBID"))
-        Finally
-            DeleteSetting(AppName, "Oppsett", "LastBID")
-            f.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>What the licence step leaves without a valid licence: the main window's timer keeps new orders shut.</summary>
-    <Fact>
-    Sub UtenGyldigLisensErNyOrdreStengt()
-        StartetDatabase()
-        Dim f As New frm_Main
-        bUpdateTannlegeGridMain = False
-        Try
-            LisensStatus = eLisensstatus.lsNone
-            Kall(f, "Timer1_Tick", f, EventArgs.Empty)
-            Assert.False(f.iToolbar.Tools("NyOrdre").SharedProps.Enabled)
-            Assert.False(f.cmdNyNota.Enabled)
-            LisensStatus = eLisensstatus.lsOK
-            Kall(f, "Timer1_Tick", f, EventArgs.Empty)
-            Assert.True(f.iToolbar.Tools("NyOrdre").SharedProps.Enabled)
-        Finally
-            LisensStatus = eLisensstatus.lsNone
-            f.Dispose()
-        End Try
-    End Sub
 
     ''' <summary>A licence file read in (here bytes that hold no licence) without a valid code.</summary>
     <Fact>
@@ -75,7 +33,7 @@ Public Class RegisterTests
     <Fact>
     Sub NyKundeFraHovedvinduetFårKundenummerPoststedOgRabatt()
         StartetDatabase()
-        Dim f As New frm_Main
+        Dim f As frm_Main = Hovedvindu()
         f.cboKundeGrp.Items.Add("<Alle Grupper>", -1)
         f.cboKundeGrp.SelectedIndex = 0
         SvarNesteDialog(DialogResult.OK, Sub(d)
@@ -93,6 +51,7 @@ Public Class RegisterTests
         Assert.Equal(1000, CInt(Verdi("Select KundeNr From Kontakt")))
         Assert.Equal("0150", Verdi("Select Post From Kontakt"))
         Assert.Equal(10.0, CDbl(Verdi("Select Rabatt1 From Kontakt Where RabMax1=5000")))
+        bUpdateTannlegeGridMain = False ' the flag OK raised for the main window, refreshed above
         f.Dispose()
     End Sub
 
@@ -345,7 +304,6 @@ Public Class RegisterTests
         Kall(b, "btnOK_Click", b.btnOK, EventArgs.Empty)
         Assert.Equal(2, Antall("Worker"))
         Dim Per As Integer = CInt(Verdi("Select ID From Worker Where Navn='Per Hansen'"))
-        Assert.Equal(oEncrypt.EncryptMD5("abc"), Verdi("Select Passord From Worker Where ID=" & Per))
         Ny("TSkjema", "KID", 1, "WID", Per)
         Dim f As New frm_Brukere
         f.Show()

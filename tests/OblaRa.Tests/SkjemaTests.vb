@@ -94,13 +94,14 @@ Public Class SkjemaTests
     <Fact>
     Sub OmViserProgrammetsNavnOgVersjon()
         StartetDatabase()
-        Dim f As New frm_Main
         Dim Tekst As String = ""
-        SvarNesteDialog(DialogResult.OK, Sub(d)
-                                             Dim o As frm_About = d
-                                             Tekst = o.lblNavn.Text & " " & o.lblVersjon.Text
-                                         End Sub)
-        Verktøy(f, f.iToolbar, "Om", "Toolbar_ToolClick")
+        Using f As New frm_Main
+            SvarNesteDialog(DialogResult.OK, Sub(d)
+                                                 Dim o As frm_About = d
+                                                 Tekst = o.lblNavn.Text & " " & o.lblVersjon.Text
+                                             End Sub)
+            Verktøy(f, f.iToolbar, "Om", "Toolbar_ToolClick")
+        End Using
         Assert.Equal("OblaRa Versjon " & GetType(frm_About).Assembly.GetName().Version.ToString(), Tekst)
     End Sub
 

@@ -9,5 +9,6 @@ Public Class StartTests
         Dim Hoved As Object = GetType(Global.Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", Flagg).GetValue(App)
         Assert.IsType(Of Global.OblaRa.frm_Main)(Hoved)
         Assert.True(CType(Hoved, Form).IsMdiContainer)
+        CType(Hoved, Form).Dispose()
     End Sub
 End Class

@@ -8,7 +8,41 @@ Imports OblaRa
 ''' its own, connected as frmOLEDBLogin and frm_Main connect (ConStr, LabCon).
 ''' </summary>
 Module TestDb
+    Private ReadOnly Hovedvinduer As New List(Of Form)
+
+    ''' <summary>A new frm_Main, disposed (its timer stopped) when the next test makes its database.</summary>
+    Function Hovedvindu() As frm_Main
+        Hovedvindu = New frm_Main
+        Hovedvinduer.Add(Hovedvindu)
+    End Function
+
+    Private Vakt As Timer
+    Private ReadOnly Åpnet As New Dictionary(Of Form, Date)
+
+    ''' <summary>
+    ''' A dialog no test answers would hang the run: one left open for ten seconds is cancelled, so the
+    ''' test fails instead.
+    ''' </summary>
+    Private Sub StartVakt()
+        If Vakt IsNot Nothing Then Vakt.Dispose()
+        Åpnet.Clear()
+        Vakt = New Timer With {.Interval = 1000}
+        AddHandler Vakt.Tick, Sub()
+                                  For Each F As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                      If Not Åpnet.ContainsKey(F) Then Åpnet(F) = Now
+                                      If Now - Åpnet(F) > TimeSpan.FromSeconds(10) Then F.DialogResult = DialogResult.Cancel
+                                  Next
+                              End Sub
+        Vakt.Start()
+    End Sub
+
     Function NyDatabase() As String
+        ' Windows earlier tests left would go on reacting to the program's global flags and timers.
+        For Each F As Form In Hovedvinduer.Concat(Application.OpenForms.Cast(Of Form)()).ToList()
+            If Not F.IsDisposed Then F.Dispose()
+        Next
+        Hovedvinduer.Clear()
+        StartVakt()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("nb-NO")
         Dim Mappe As String = IO.Path.Combine(IO.Path.GetTempPath(), "oblara-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Mappe)

@@ -159,6 +159,9 @@ CREATE TABLE Worker (
   Passord nvarchar(50) COLLATE NOCASE, Stilling nvarchar(50) COLLATE NOCASE, Aktiv bit DEFAULT 0,
   FNavn nvarchar(50) COLLATE NOCASE, ENavn nvarchar(50) COLLATE NOCASE, GmlENavn nvarchar(50) COLLATE NOCASE,
   TimebokFarge nvarchar(20) COLLATE NOCASE);
+-- A new order written without a job number (frm_NyNota reads it back after the insert) takes the next one.
+CREATE TRIGGER TSkjema_JobbNr AFTER INSERT ON TSkjema WHEN IFNULL(NEW.JobbNr, 0) = 0
+BEGIN UPDATE TSkjema SET JobbNr = (SELECT IFNULL(MAX(JobbNr), 0) + 1 FROM TSkjema) WHERE ID = NEW.ID; END;
 -- Seed rows the start needs. Ini: the version row, no licence (Bin and YrCode stay NULL). Company: the one company
 -- row (counters start at 0). Worker: one active administrator (Access 1) with a blank password.
 INSERT INTO Ini (dbVer) VALUES (1);
