@@ -170,5 +170,5 @@ INSERT INTO Company (ID, Navn, Adr1, Adr2, Post, Sted, Telefon1, Telefon2, Telef
   VALUES (1, 'Demo Tannteknikk AS', 'Storgata 1', '', '0150', 'OSLO', '', '', '', '', '', '', '', 10, 1, 1, 25, 10, 10,
   7, 0.99, '');
 INSERT INTO Worker (ID, Nr, Navn, FNavn, ENavn, Passord, Access, Aktiv, Stilling, EPost, Telefon)
-  VALUES (111111, '1', 'Administrator', 'Administrator', '', '', 1, 1, '', '', '');
+  VALUES (111111, '01', 'Administrator', 'Administrator', '', '', 1, 1, '', '', '');
 COMMIT;
