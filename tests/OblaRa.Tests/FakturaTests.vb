@@ -360,20 +360,12 @@ Public Class FakturaTests
         StartetDatabase()
         NyttHovedvindu()
         Ny("Faktura", "KID", NyKunde(1000), "Nr", 1, "Dato", Today, "Forfall", Today, "Hon", 1000, "RestBel", 1000)
-        Dim Hjem As String = IO.File.ReadAllLines("/etc/passwd").Select(Function(L) L.Split(":"c)).First(Function(L) L(0) = Environment.UserName)(5)
-        Dim Mappe As String = IO.Path.Combine(Hjem, "PDF")
-        Dim Før As Date = Now.AddSeconds(-1)
+        Dim Før As Date = Now
         Dim f As frm_Innbetaling = Innbetaling(0)
         f.cboPas.SelectedIndex = 1
         Assert.Equal(1, f.iGrid.RowCount)
         Verktøy(f, f.Tbar, "Skriv ut")
-        Dim Pdf As IO.FileInfo = Nothing
-        For I As Integer = 1 To 60
-            If IO.Directory.Exists(Mappe) Then Pdf = New IO.DirectoryInfo(Mappe).GetFiles("*.pdf").Where(Function(P) P.LastWriteTime >= Før AndAlso P.Length > 0).FirstOrDefault()
-            If Pdf IsNot Nothing Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
-        Assert.NotNull(Pdf)
+        Assert.NotEqual("", Utskrift(Før))
     End Sub
 
     ''' <summary>Slett in Kundekonto reverses a credit note, a payment and an invoice; the balance

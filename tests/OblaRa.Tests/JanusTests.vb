@@ -20,22 +20,6 @@ Public Class JanusTests
         Kall(f, "Tbar_ToolClick", Tbar, New ToolClickEventArgs(Tbar.Tools(Nøkkel)))
     End Sub
 
-    ''' <summary>Whether a PDF that cups-pdf writes after Fra holds all the texts (ghostscript, which cups-pdf brings, reads it).</summary>
-    Private Shared Function Skrevet(ByVal Fra As Date, ByVal ParamArray Tekster() As String) As Boolean
-        Dim Mappe As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i As Integer = 1 To 60
-            Threading.Thread.Sleep(500)
-            If Not IO.Directory.Exists(Mappe) Then Continue For
-            For Each Fil In IO.Directory.GetFiles(Mappe, "*.pdf").Where(Function(p) IO.File.GetLastWriteTime(p) >= Fra.AddSeconds(-1))
-                Dim P As Process = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -dSAFER -sDEVICE=txtwrite -sOutputFile=- """ & Fil & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim Tekst As String = P.StandardOutput.ReadToEnd()
-                P.WaitForExit()
-                If Tekster.All(Function(t) Tekst.Contains(t)) Then Return True
-            Next
-        Next
-        Return False
-    End Function
-
     <Fact>
     Sub KundepaneletVelgerKundenOgÅpnerKortet()
         StartetDatabase()
@@ -87,7 +71,7 @@ Public Class JanusTests
             Assert.Equal("55443322", f.kGrid.GetRow(0).Cells("Tlf1").Value)
             Dim Start As Date = Now
             Verktøy(f, f.Tbar, "Skriv ut")
-            Assert.True(Skrevet(Start, "Kunder", "Berg Kari", "55443322"))
+            Assert.NotEqual("", Utskrift(Start, "Kunder", "Berg Kari", "55443322"))
             SvarNesteDialog(DialogResult.Yes)
             Verktøy(f, f.Tbar, "Slett")
             Assert.Equal(0, f.kGrid.RowCount)

@@ -61,14 +61,10 @@ Public Class KomponentTests
             Assert.Equal(Navn, GetSetting(AppName, "rptOrdre", "PrinterName"))
             ' The order print now goes to that printer instead of a preview.
             Dim Før As Integer = Hoved.MdiChildren.Length
-            Dim Mappe As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
             Dim Start As Date = Now
             Rpt.Nota(O, 1, False)
             Assert.Equal(Før, Hoved.MdiChildren.Length)
-            Assert.True(Enumerable.Range(1, 60).Any(Function(i)
-                                                        Threading.Thread.Sleep(500)
-                                                        Return IO.Directory.Exists(Mappe) AndAlso IO.Directory.GetFiles(Mappe, "*.pdf").Any(Function(p) IO.File.GetLastWriteTime(p) >= Start.AddSeconds(-1))
-                                                    End Function))
+            Assert.NotEqual("", Utskrift(Start))
         Finally
             DeleteSetting(AppName, "rptOrdre")
             Hoved.Close()

@@ -264,23 +264,6 @@ Public Class NotaTests
         Hoved.Close()
     End Sub
 
-    ''' <summary>The text of the PDFs cups-pdf writes after Fra.</summary>
-    Private Shared Function Utskrift(ByVal Fra As Date) As String
-        Dim Mappe As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i As Integer = 1 To 60
-            Threading.Thread.Sleep(500)
-            Dim Nye = If(IO.Directory.Exists(Mappe), IO.Directory.GetFiles(Mappe, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) >= Fra.AddSeconds(-1)).ToList(), New List(Of String))
-            If Nye.Count > 0 Then
-                Threading.Thread.Sleep(1000)
-                Dim P As Process = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -dSAFER -sDEVICE=txtwrite -sOutputFile=- """ & Nye(0) & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim T As String = P.StandardOutput.ReadToEnd()
-                P.WaitForExit()
-                Return T
-            End If
-        Next
-        Return ""
-    End Function
-
     ' --- The rules the sums and discounts rest on ---
 
     <Fact>

@@ -260,19 +260,7 @@ Public Class RapportTests
             DeleteSetting(AppName, "rptStandard", "Vis")
             DeleteSetting(AppName, "rptStandard", "VisDialog")
         End Try
-        ' cups-pdf writes the PDF into the PDF folder of the user printing (other printouts may land there too).
-        Dim Funnet As Boolean
-        For I As Integer = 1 To 60
-            Threading.Thread.Sleep(500)
-            For Each Pdf In If(IO.Directory.Exists(Mappe), IO.Directory.GetFiles(Mappe, "*.pdf"), {}).Where(Function(F) IO.File.GetLastWriteTime(F) >= Før)
-                Threading.Thread.Sleep(500)
-                Dim P As Process = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -dSAFER -sDEVICE=txtwrite -sOutputFile=- """ & Pdf & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Funnet = Funnet OrElse P.StandardOutput.ReadToEnd().Contains(Navn)
-                P.WaitForExit()
-            Next
-            If Funnet Then Exit For
-        Next
-        Assert.True(Funnet)
+        Assert.NotEqual("", Utskrift(Før, Navn))
     End Sub
 
     ''' <summary>The engine reads the first record before it lays out page 1, so the invoice's page

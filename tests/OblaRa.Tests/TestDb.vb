@@ -42,6 +42,10 @@ Module TestDb
             If Not F.IsDisposed Then F.Dispose()
         Next
         Hovedvinduer.Clear()
+        ' A new start leaves the program's refresh flags down; one an earlier test raised would make
+        ' a form that was never loaded (an MDI child of a hidden main window) refresh.
+        bUpdateNotaoversikt = False : bUpdateTannlegeGridMain = False : bUpdateTannlegeGridTann = False : bUpdateTimebok = False
+        bUpdateInnbetaling = False : bUpdateKontoutskrift = False : bUpdateSaldo = False
         StartVakt()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("nb-NO")
         Dim Mappe As String = IO.Path.Combine(IO.Path.GetTempPath(), "oblara-" & Guid.NewGuid().ToString("N"))
@@ -73,6 +77,27 @@ Module TestDb
         Jr.rs.Open("Select * From Journal", LabCon, 1, 3)
         Sjekk_OrdreStatus()
         Wkr.SettBruker(111111)
+    End Function
+
+    ''' <summary>
+    ''' The text of the first PDF that the default printer, the cups-pdf queue, writes after Fra and that
+    ''' holds all Tekster; "" if none comes within 30 seconds. cups-pdf writes into the PDF folder of the
+    ''' printing user's home as /etc/passwd gives it; ghostscript, which cups-pdf brings, reads the text.
+    ''' </summary>
+    Function Utskrift(ByVal Fra As Date, ByVal ParamArray Tekster() As String) As String
+        Dim Hjem As String = IO.File.ReadAllLines("/etc/passwd").Select(Function(L) L.Split(":"c)).First(Function(L) L(0) = Environment.UserName)(5)
+        Dim Mappe As String = IO.Path.Combine(Hjem, "PDF")
+        For i As Integer = 1 To 60
+            Threading.Thread.Sleep(500)
+            If Not IO.Directory.Exists(Mappe) Then Continue For
+            For Each Fil In IO.Directory.GetFiles(Mappe, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) >= Fra.AddSeconds(-1))
+                Dim P As Process = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -dSAFER -sDEVICE=txtwrite -sOutputFile=- """ & Fil & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim Tekst As String = P.StandardOutput.ReadToEnd()
+                P.WaitForExit()
+                If Tekst <> "" AndAlso Tekster.All(Function(t) Tekst.Contains(t)) Then Return Tekst
+            Next
+        Next
+        Return ""
     End Function
 
     Function Verdi(ByVal SQL As String) As Object
