@@ -64,6 +64,7 @@ Partial Public Class frm_Nota
                         cmdMDelete.Enabled = False
                         cmdMEdit.Enabled = False
                         cmdMNew.Enabled = False
+                        UiButton3.Enabled = False
                         GroupBox1.Enabled = False
                         txtNotaTekst.ReadOnly = True
                         txtRef.ReadOnly = True
@@ -108,6 +109,7 @@ Partial Public Class frm_Nota
                     cmdMDelete.Enabled = False
                     cmdMEdit.Enabled = False
                     cmdMNew.Enabled = False
+                    UiButton3.Enabled = False
                     GroupBox1.Enabled = False
                     txtNotaTekst.ReadOnly = True
                     txtNotater.ReadOnly = True

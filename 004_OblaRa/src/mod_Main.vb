@@ -583,11 +583,11 @@ L0:
 
     ''' <summary>
     ''' A colour from the text "A,R,G,B" that frm_Bruker stores in Worker.TimebokFarge; black when the
-    ''' text holds none.
+    ''' text holds none (frm_Bruker stores "0,0,0,0", alpha 0, for a worker saved without one).
     ''' </summary>
     Function ARGBFromText(ByVal Tekst As String) As Color
         Dim V() As String = Split(Tekst, ",")
-        If UBound(V) <> 3 Then Return Color.FromArgb(255, 0, 0, 0)
+        If UBound(V) <> 3 OrElse Val(V(0)) = 0 Then Return Color.FromArgb(255, 0, 0, 0)
         Return Color.FromArgb(Val(V(0)), Val(V(1)), Val(V(2)), Val(V(3)))
     End Function
 

@@ -46,6 +46,7 @@ Namespace Janus.Windows.GridEX
             End Get
             Set(value As Object)
                 mStyles.Clear()
+                ClearSelection() ' while the selected rows still stand in mView: SelectionChanged reads them
                 If TypeOf value Is DataTable Then
                     mView = New DataView(DirectCast(value, DataTable))
                 ElseIf TypeOf value Is DataView Then

@@ -127,6 +127,30 @@ Public Class FakturaTests
         Assert.Equal(0, Sum Mod 10)
     End Sub
 
+    ''' <summary>Orders get their FaktKlarDato as they become ready; Hent utvalg lists the ready
+    ''' orders of the chosen period and customers, and Faktura bills those alone.</summary>
+    <Fact>
+    Sub HentUtvalgViserKlareOrdreIPeriodenForKundene()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim A As Integer = NyKunde(1000), B As Integer = NyKunde(1001)
+        Dim A1 As Integer = NyOrdre(A, 1000, Status:=1), A2 As Integer = NyOrdre(A, 2000, Status:=1), B1 As Integer = NyOrdre(B, 500, Status:=1)
+        For Each O As Integer In {A1, A2, B1}
+            SettNotaStatus(O, Ordrestatus.nKlarTilFakturering)
+        Next
+        LabCon.Execute("Update TSkjema Set FaktKlarDato=" & sqlDato(Today.AddDays(-10)) & " Where ID=" & A2)
+        Dim f As New frm_NyFakturaT
+        f.Show()
+        Assert.Equal(Today.AddDays(-10), CDate(f.cboFra.Value))
+        Assert.Equal(Today, CDate(f.cboTil.Value))
+        f.cboFra.Value = Today
+        f.cboTilKunde.SelectedIndex = 0
+        Kall(f, "cboHentUtvalg_Click", f.cboHentUtvalg, EventArgs.Empty)
+        f.chkForfall.Checked = False
+        Kall(f, "cmdOK_Click", f, EventArgs.Empty)
+        Assert.Equal({6, 3, 3}, {GetNotaStatus(A1), GetNotaStatus(A2), GetNotaStatus(B1)})
+    End Sub
+
     <Fact>
     Sub FaktureringNektesMensEnOrdreErÅpen()
         StartetDatabase()
@@ -191,6 +215,9 @@ Public Class FakturaTests
         Assert.Equal(-1250.0, Tall("Select Hon From Journal Where Kode=3120"))
         Assert.Equal(8, GetNotaStatus(KN))
         Assert.Contains("Kreditnota", Vist("Fakturakopi: 1"))
+        ' New orders and credit notes draw their job numbers from one counter.
+        NyOrdre(K, 100)
+        Assert.Equal(3.0, Tall("Select Count(Distinct JobbNr) From TSkjema"))
     End Sub
 
     ''' <summary>Delbetaling lowers the remaining amount; more than that, or nothing, is refused;

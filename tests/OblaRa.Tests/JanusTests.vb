@@ -126,6 +126,7 @@ Public Class JanusTests
         Dim Ordre As Integer = Ny("TSkjema", "KID", Hansen, "WID", 111111, "JobbNr", 1, "StatusID", 1, "Ferdig", Today.AddDays(2).AddHours(10), "Bok", 1)
         Ny("Timebok", "KID", Hansen, "WID", 111111, "Dato", Today.AddDays(2).AddHours(10), "Lengde", 60, "Tekst", "Krone", "TSkjemaID", Ordre, "Bok", 1)
         Ny("Timebok", "KID", Hansen, "WID", 111111, "Dato", Today.AddDays(9).AddHours(10), "Lengde", 60, "Tekst", "Neste uke", "TSkjemaID", Ordre, "Bok", 1)
+        Dim Per As Integer = Ny("Worker", "ID", 222222, "Navn", "Per", "Aktiv", True, "TimebokFarge", "0,0,0,0")
         Dim Hoved As New Form With {.IsMdiContainer = True}
         Hoved.Show()
         Dim f As New frm_Timebok With {.MdiParent = Hoved}
@@ -138,6 +139,9 @@ Public Class JanusTests
             Kall(f, "Kal_AppointmentDoubleClick", f.Kal, New Janus.Windows.Schedule.AppointmentEventArgs(Avtale))
             Dim Nota As frm_Nota = Assert.Single(Hoved.MdiChildren.OfType(Of frm_Nota))
             Assert.Equal("Ordre" & Ordre, Nota.Tag)
+            ' A worker saved without a timebok colour (frm_Bruker stores "0,0,0,0") gets the list's white.
+            f.cboBeh.SelectedIndex = Enumerable.Range(0, f.cboBeh.Items.Count).First(Function(i) Microsoft.VisualBasic.Compatibility.VB6.GetItemData(f.cboBeh, i) = Per)
+            Assert.Equal(Color.White, f.cboBeh.BackColor)
         Finally
             Hoved.Close()
         End Try

@@ -325,6 +325,7 @@ Public Class NotaTests
         Dim f As frm_Nota = Åpne(O)
         Assert.False(f.cmdPNew.Enabled)
         Assert.False(f.cmdANew.Enabled)
+        Assert.False(f.UiButton3.Enabled)
         Assert.True(f.txtNotater.ReadOnly)
         f.txtKommentar.Text = "Endret"
         Verktøy(f, "Lukk")
@@ -333,6 +334,7 @@ Public Class NotaTests
         f = Åpne(Fakturert)
         Assert.Equal("Lukk", f.TBar.Tools("Lukk").SharedProps.Caption)
         Assert.False(f.cmdPNew.Enabled)
+        Assert.False(f.UiButton3.Enabled)
         f.txtKommentar.Text = "Endret"
         Verktøy(f, "Lukk")
         Assert.True(IsDBNull(Verdi("Select Kommentar From TSkjema Where ID=" & Fakturert)))

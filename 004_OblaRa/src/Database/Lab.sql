@@ -159,9 +159,16 @@ CREATE TABLE Worker (
   Passord nvarchar(50) COLLATE NOCASE, Stilling nvarchar(50) COLLATE NOCASE, Aktiv bit DEFAULT 0,
   FNavn nvarchar(50) COLLATE NOCASE, ENavn nvarchar(50) COLLATE NOCASE, GmlENavn nvarchar(50) COLLATE NOCASE,
   TimebokFarge nvarchar(20) COLLATE NOCASE);
--- A new order written without a job number (frm_NyNota reads it back after the insert) takes the next one.
+-- A new order written without a job number (frm_NyNota reads it back after the insert) takes the next one from
+-- Company.NJobb, the counter mod_Counter.NesteJobb gives credit notes and imports from (0 counts as 1).
 CREATE TRIGGER TSkjema_JobbNr AFTER INSERT ON TSkjema WHEN IFNULL(NEW.JobbNr, 0) = 0
-BEGIN UPDATE TSkjema SET JobbNr = (SELECT IFNULL(MAX(JobbNr), 0) + 1 FROM TSkjema) WHERE ID = NEW.ID; END;
+BEGIN UPDATE Company SET NJobb = MAX(IFNULL(NJobb, 0), 1) + 1;
+UPDATE TSkjema SET JobbNr = (SELECT NJobb - 1 FROM Company) WHERE ID = NEW.ID; END;
+-- An order that becomes ready for invoicing (StatusID 3) gets that day as FaktKlarDato, which Faktura selects by.
+CREATE TRIGGER TSkjema_FaktKlarNy AFTER INSERT ON TSkjema WHEN NEW.StatusID = 3
+BEGIN UPDATE TSkjema SET FaktKlarDato = date('now', 'localtime') || ' 00:00:00' WHERE ID = NEW.ID; END;
+CREATE TRIGGER TSkjema_FaktKlar AFTER UPDATE OF StatusID ON TSkjema WHEN NEW.StatusID = 3 AND OLD.StatusID IS NOT 3
+BEGIN UPDATE TSkjema SET FaktKlarDato = date('now', 'localtime') || ' 00:00:00' WHERE ID = NEW.ID; END;
 -- Seed rows the start needs. Ini: the version row, no licence (Bin and YrCode stay NULL). Company: the one company
 -- row (counters start at 0). Worker: one active administrator (Access 1) with a blank password.
 INSERT INTO Ini (dbVer) VALUES (1);
