@@ -281,19 +281,6 @@ namespace GridEX20
 	}
 
 #pragma warning disable 465 // Dispose calls Finalize: it unadvises every sink still attached and releases the connection point.
-	internal sealed partial class __GridEX_EventProvider
-	{
-		void Finalize()
-		{
-			lock (this)
-			{
-				if (m_ConnectionPoint == null) return;
-				foreach (__GridEX_SinkHelper h in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(h.m_dwCookie);
-				Marshal.ReleaseComObject(m_ConnectionPoint);
-				m_ConnectionPoint = null; m_aEventSinkHelpers = null;
-			}
-		}
-	}
 	internal sealed partial class __GEXPreview_EventProvider
 	{
 		void Finalize()

@@ -3331,14 +3331,27 @@ namespace GridEX20
         }
 
         /// <summary>
-        /// Disposal runs the same code as finalization, then stops the garbage collector from
-        /// running it again.
+        /// Disposal unadvises every sink and releases the connection point, then stops the garbage
+        /// collector from running the finalizer.
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
-            // Follows the explicit Finalize call so the finalizer does not run a second time for
-            // this instance.
+            lock(this)
+            {
+                if (null != m_ConnectionPoint)
+                {
+                    int count = m_aEventSinkHelpers.Count;
+                    for (int index = 0; index < count; index++)
+                    {
+                        __GridEX_SinkHelper helper = (__GridEX_SinkHelper) m_aEventSinkHelpers[index];
+                        m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(m_ConnectionPoint);
+                    m_ConnectionPoint = null;
+                    m_aEventSinkHelpers = null;
+                }
+            }
+            // Follows the release so the finalizer does not run for this instance.
             GC.SuppressFinalize(this);
         }
     }
