@@ -1,6 +1,6 @@
 // Stand-in declarations for the COM interop of the GridEX 2000 type library (not to be had here): the grid's and
-// the preview's event (sink) interfaces, their event delegates, the grid's sink helper that its event provider
-// advises, and the providers' Finalize. Signatures follow the sinks in 001_AxGridEX20 and the providers here.
+// the preview's event (sink) interfaces, their event delegates, and the grid's sink helper that its event provider
+// advises. Signatures follow the sinks in 001_AxGridEX20 and the providers here.
 using System;
 using System.Runtime.InteropServices;
 
@@ -279,20 +279,4 @@ namespace GridEX20
 		public void FirstItemChange() { m_FirstItemChangeDelegate?.Invoke(); }
 		internal __GridEX_SinkHelper() { }
 	}
-
-#pragma warning disable 465 // Dispose calls Finalize: it unadvises every sink still attached and releases the connection point.
-	internal sealed partial class __GEXPreview_EventProvider
-	{
-		void Finalize()
-		{
-			lock (this)
-			{
-				if (m_ConnectionPoint == null) return;
-				foreach (__GEXPreview_SinkHelper h in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(h.m_dwCookie);
-				Marshal.ReleaseComObject(m_ConnectionPoint);
-				m_ConnectionPoint = null; m_aEventSinkHelpers = null;
-			}
-		}
-	}
-#pragma warning restore 465
 }
