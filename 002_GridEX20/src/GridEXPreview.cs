@@ -101,7 +101,6 @@ namespace GridEX20
 		/// </summary>
 		private void Init()
 		{
-			IConnectionPoint connectionPoint = null;
 			Guid iid = new Guid(new byte[]
 			{
 				155,
@@ -121,8 +120,7 @@ namespace GridEX20
 				109,
 				56
 			});
-			this.m_ConnectionPointContainer.FindConnectionPoint(ref iid, out connectionPoint);
-			this.m_ConnectionPoint = (IConnectionPoint)connectionPoint;
+			this.m_ConnectionPointContainer.FindConnectionPoint(ref iid, out this.m_ConnectionPoint);
 			this.m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		public void add_OnCloseClick(__GEXPreview_OnCloseClickEventHandler value)

@@ -33,16 +33,14 @@ namespace GridEX20
         /// </summary>
         private void Init()
         {
-            IConnectionPoint tmp;
             // Interface ID of the event interface; the container is asked for the connection point
             // that fires it.
-            Guid iid_ICMSGridEX_Event = new Guid(0xDCEC976F, 0x7CE9, 0x437D, 
+            Guid iid = new Guid(0xDCEC976F, 0x7CE9, 0x437D, 
                 0xB3, 0x8B, 0x35, 0xD5, 0xFD, 0x05, 0x2B, 0x7A);
             // The ComTypes declaration returns void, so a container without this connection point
             // raises a COMException here. Both fields then stay null, and the next add tries
             // again.
-            m_ConnectionPointContainer.FindConnectionPoint(ref iid_ICMSGridEX_Event, out tmp);
-            m_ConnectionPoint = (IConnectionPoint) tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             // A fresh list each time the connection is set up again after being fully released.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
