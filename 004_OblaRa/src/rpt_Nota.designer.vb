@@ -17,7 +17,7 @@ Partial Public Class rpt_Nota
     Private WithEvents Detail As DataDynamics.ActiveReports.Detail = Nothing
     Private WithEvents GroupFooter1 As DataDynamics.ActiveReports.GroupFooter = Nothing
     Private WithEvents PageFooter As DataDynamics.ActiveReports.PageFooter = Nothing
-    Private WithEvents ds As DataDynamics.ActiveReports.DataMembers.DataDynamic = Nothing
+    Private WithEvents ds As DataDynamics.ActiveReports.DataSources.OleDBDataSource = Nothing
     Private WithEvents Label1 As DataDynamics.ActiveReports.Label = Nothing
     Private WithEvents Label41 As DataDynamics.ActiveReports.Label = Nothing
     Private WithEvents Label42 As DataDynamics.ActiveReports.Label = Nothing

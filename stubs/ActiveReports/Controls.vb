@@ -250,12 +250,6 @@ Namespace DataDynamics.ActiveReports
     End Class
 End Namespace
 
-Namespace DataDynamics.ActiveReports.DataMembers
-    ''' <summary>Only declared by the program (an unused field of rpt_Nota).</summary>
-    Public Class DataDynamic
-    End Class
-End Namespace
-
 Namespace DataDynamics.ActiveReports.DataSources
     ''' <summary>ConnectionString + SQL, read through the ADODB stand-in when the report runs.</summary>
     Public MustInherit Class DataSourceBase
