@@ -261,7 +261,7 @@ Namespace DataDynamics.ActiveReports.DataSources
             Dim cn As New ADODB.Connection, rs As New ADODB.Recordset
             cn.ConnectionString = ConnectionString : cn.Open()
             Try
-                rs.Open(SQL, cn, 1, 3)
+                rs.Open(SQL, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 For i = 0 To rs.Fields.Count - 1 : cols.Add(rs.Fields(i).Name) : Next
                 Do While Not rs.EOF
                     Dim row(cols.Count - 1) As Object

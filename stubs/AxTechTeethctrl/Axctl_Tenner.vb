@@ -142,14 +142,17 @@ Namespace AxTechTeethctrl
             End Try
         End Sub
 
+        ''' <summary>Height of the strip that holds the tooth numbers.</summary>
+        Private Const NumberHeight As Integer = 14
+
         ''' <summary>The box of the tooth at position i of Teeth.</summary>
         Private Function ToothRect(ByVal i As Integer) As Rectangle
-            Const num As Integer = 14, gap As Integer = 8
+            Const gap As Integer = 8
             Dim w = Math.Max(4, (ClientSize.Width - 8 - gap) \ 16)
-            Dim h = Math.Max(4, (ClientSize.Height - 2 * num - gap - 8) \ 2)
+            Dim h = Math.Max(4, (ClientSize.Height - 2 * NumberHeight - gap - 8) \ 2)
             Dim col = i Mod 16, row = i \ 16
             Dim x = 4 + col * w + If(col >= 8, gap, 0)
-            Dim y = 4 + num + row * (h + gap)
+            Dim y = 4 + NumberHeight + row * (h + gap)
             Return New Rectangle(x + 1, y, w - 2, h)
         End Function
 
@@ -196,7 +199,7 @@ Namespace AxTechTeethctrl
                     End Using
                     g.DrawRectangle(Pens.Gray, r)
                     ' the tooth number above the upper row and below the lower one
-                    Dim nr = If(i < 16, New Rectangle(r.X, r.Y - 14, r.Width, 14), New Rectangle(r.X, r.Bottom, r.Width, 14))
+                    Dim nr = If(i < 16, New Rectangle(r.X, r.Y - NumberHeight, r.Width, NumberHeight), New Rectangle(r.X, r.Bottom, r.Width, NumberHeight))
                     g.DrawString(Teeth(i).ToString(), bold, Brushes.Black, nr, center)
                     If m.Kode <> 0 Then g.DrawString(m.Kode.ToString(), Font, Brushes.Black, New Rectangle(r.X, r.Y, r.Width, r.Height \ 2), center)
                     Dim flags = If(m.Imp, "I", "") & If(m.Klamme, "K", "") & If(m.Feste, "F", "")

@@ -64,7 +64,7 @@ Namespace GridEX20Control
                 rs = New ADODB.Recordset
                 cn.Open()
                 Try
-                    rs.Open(RecordSource, cn, 1, 3)
+                    rs.Open(RecordSource, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     For i = 0 To rs.Fields.Count - 1 : n.Add(rs.Fields(i).Name) : Next
                     Do Until rs.EOF
                         r.Add(Values())

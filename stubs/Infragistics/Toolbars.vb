@@ -319,7 +319,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             If mBuilt OrElse mInit OrElse mContainer Is Nothing OrElse Toolbars.Count = 0 Then Return
             mBuilt = True
             Dim area = DockAreas.Find(Function(a) a.DockedPosition = DockedPosition.Top)
-            Dim host As Control = If(CType(area, Control), mContainer)
+            Dim host As Control = If(area, mContainer)
             Dim strips As New List(Of ToolStrip)
             For Each tb In Toolbars.OrderBy(Function(t) t.DockedRow).ThenBy(Function(t) t.DockedColumn)
                 Dim ts As ToolStrip = If(tb.IsMainMenuBar, New MenuStrip(), New ToolStrip())
