@@ -73,7 +73,7 @@ Friend Class frm_BetalingGiro
 				JourOv.Open("Select * From Journal Where FaktID=" & FaktRS.Fields("ID").Value & " And Kode=" & 4000, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
 				If JourOv.EOF = False Then
 					Do Until JourOv.EOF
-						LabCon.Execute("Update TSkjema Set StatusID=" & 10 & " Where ID=" & JourOv.Fields("TSkjemaID").Value)
+						LabCon.Execute("Update TSkjema Set StatusID=" & Ordrestatus.nFaktBetalt & " Where ID=" & JourOv.Fields("TSkjemaID").Value)
 						JourOv.MoveNext()
 					Loop
 				End If

@@ -921,7 +921,7 @@ err:
                         ' Every Kode 4000 journal row for the invoice has its linked TSkjema set
                         ' to StatusID 12.
                         Do Until RS2.EOF
-                            LabCon.Execute("Update TSkjema Set StatusID=" & 12 & " Where ID=" & RS2.Fields("TSkjemaID").Value)
+                            LabCon.Execute("Update TSkjema Set StatusID=" & Ordrestatus.nFaktTap & " Where ID=" & RS2.Fields("TSkjemaID").Value)
                             RS2.MoveNext()
                         Loop
                     End If

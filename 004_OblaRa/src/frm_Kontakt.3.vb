@@ -262,23 +262,23 @@ Feil:
 
         ' Each pair below sums TSkjema.Sum for one StatusID over orders with Innmeldt in that
         ' year.
-        txtKlar_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & 3 & "))")
-        txtKlar_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & 3 & "))")
+        txtKlar_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nKlarTilFakturering & "))")
+        txtKlar_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nKlarTilFakturering & "))")
 
-        txtInnmeldt_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & 1 & "))")
-        txtInnmeldt_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & 1 & "))")
+        txtInnmeldt_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nInnmeldt & "))")
+        txtInnmeldt_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nInnmeldt & "))")
 
         ' The registered total is status 1 plus status 2. The status 1 sum is read back from the
         ' text box, so the two lines above must run first.
-        txtInnmeldt_1.Text = Format(BNum(txtInnmeldt_1.Text) + Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & 2 & "))"), "Standard")
-        txtInnmeldt_2.Text = Format(BNum(txtInnmeldt_2.Text) + Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & 2 & "))"), "Standard")
+        txtInnmeldt_1.Text = Format(BNum(txtInnmeldt_1.Text) + Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nPaabegynt & "))"), "Standard")
+        txtInnmeldt_2.Text = Format(BNum(txtInnmeldt_2.Text) + Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nPaabegynt & "))"), "Standard")
 
         '        Omgjøring
-        txtOmgjoring_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & 5 & "))")
-        txtOmgjoring_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & 5 & "))")
+        txtOmgjoring_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nOmgjoring & "))")
+        txtOmgjoring_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nOmgjoring & "))")
 
-        txtPristilbud_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & 4 & "))")
-        txtPristilbud_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & 4 & "))")
+        txtPristilbud_1.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & iYear) & " And " & sqlDato("31.12." & iYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nPrisTilbud & "))")
+        txtPristilbud_2.Text = Return_Number("SELECT Sum(TSkjema.Sum) AS SumOfField FROM TSkjema WHERE (((TSkjema.KID)=" & LngID & ") AND ((TSkjema.Innmeldt) Between " & sqlDato("01.01." & lYear) & " And " & sqlDato("31.12." & lYear) & ") AND ((TSkjema.StatusID)=" & Ordrestatus.nPrisTilbud & "))")
 
     End Sub
 
