@@ -158,7 +158,7 @@ Public Class frm_Bruker
 
 
         rs.Fields("Aktiv").Value = chkAktiv.Checked
-        rs.Fields("Access").Value = 1
+        rs.Fields("Access").Value = Access.Administrator
         rs.Fields("Grafikk").Value = chkGrafikk.Checked
         rs.Update()
 

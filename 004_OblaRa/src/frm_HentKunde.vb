@@ -25,13 +25,13 @@ Public Class frm_HentKunde
         Me.cboKundeGruppe.Items.Clear()
 
 
-        Me.cboKundeGruppe.Items.Add(New ListBoxItem("<Alle Grupper>", -1))
+        Me.cboKundeGruppe.Items.Add(New ListBoxItem("<Alle Grupper>", KundeGruppe.GruppeAlle))
 
-        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 0", 0))
-        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 1", 1))
-        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 2", 2))
-        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 3", 3))
-        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 4", 4))
+        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 0", KundeGruppe.Gruppe0))
+        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 1", KundeGruppe.Gruppe1))
+        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 2", KundeGruppe.Gruppe2))
+        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 3", KundeGruppe.Gruppe3))
+        Me.cboKundeGruppe.Items.Add(New ListBoxItem("Gruppe 4", KundeGruppe.Gruppe4))
         ' IsLoaded is set before SelectedIndex so that selecting the first item raises
         ' SelectedIndexChanged and fills the grid once the groups are in the list.
         Me.IsLoaded = True
@@ -65,7 +65,7 @@ Public Class frm_HentKunde
         ' -1 is "<Alle Grupper>". It still filters on KundeGruppe >= 0, so customers with a
         ' negative group never appear.
         Dim KundeGruppe As Short = CShort(VB6.GetItemData(Me.cboKundeGruppe, Me.cboKundeGruppe.SelectedIndex))
-        If KundeGruppe = -1 Then
+        If KundeGruppe = mod_Main.KundeGruppe.GruppeAlle Then
             If Len(txtSok.Text) = 0 Then
 
                 Me.Grid.RecordSource = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Post, PostNr.Poststedsnavn, Kontakt.KundeGruppe " & _

@@ -131,11 +131,11 @@ Feil:
         cboPrisGruppe.SelectedIndex = 0
 
         cboKundeGruppe.Items.Clear()
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 0", 0))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 1", 1))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 2", 2))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 3", 3))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 4", 4))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 0", KundeGruppe.Gruppe0))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 1", KundeGruppe.Gruppe1))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 2", KundeGruppe.Gruppe2))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 3", KundeGruppe.Gruppe3))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 4", KundeGruppe.Gruppe4))
         cboKundeGruppe.SelectedIndex = 0
     End Sub
 

@@ -20,12 +20,12 @@ Public Class frm_Kunder
         On Error GoTo ErrorHandler
         kGrid.Dock = DockStyle.Fill
         cboKundeGruppe.Items.Clear()
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("<Alle Grupper>", -1))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 0", 0))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 1", 1))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 2", 2))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 3", 3))
-        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 4", 4))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("<Alle Grupper>", KundeGruppe.GruppeAlle))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 0", KundeGruppe.Gruppe0))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 1", KundeGruppe.Gruppe1))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 2", KundeGruppe.Gruppe2))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 3", KundeGruppe.Gruppe3))
+        cboKundeGruppe.Items.Add(New VB6.ListBoxItem("Gruppe 4", KundeGruppe.Gruppe4))
         ' IsLoaded must be set before SelectedIndex = 0. That selection change then fires HentData
         ' for the first fill; in the other order the grid would stay empty.
         IsLoaded = True
@@ -211,7 +211,7 @@ ErrorHandler:
         ' Each combo item carries its group number as item data, and -1 stands for "<Alle
         ' Grupper>".
         KGr = VB6.GetItemData(cboKundeGruppe, cboKundeGruppe.SelectedIndex)
-        If KGr = -1 Then
+        If KGr = KundeGruppe.GruppeAlle Then
             ' The all-groups query still requires KundeGruppe >= 0, so customers with a negative
             ' or null group never appear in any view.
             sQ = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma, Kontakt.Kontakt, " & _

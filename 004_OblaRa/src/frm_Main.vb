@@ -617,7 +617,7 @@ Public Class frm_Main
         ' means all groups, which returns only rows with KundeGruppe >= 0. Any other value is
         ' concatenated into the WHERE clause as a number, e.g. 2 gives "KundeGruppe = 2".
         Dim iGrp As Long = cboKundeGrp.Items.Item(cboKundeGrp.SelectedIndex).Value()
-        If iGrp = -1 Then
+        If iGrp = KundeGruppe.GruppeAlle Then
             ' Kontakt.ID must stay the first column. kGrid_Click and kGrid_DoubleClick read the
             ' customer ID from Cells(0).
             tbx = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma FROM Kontakt WHERE (((Kontakt.KundeGruppe) >= 0)) ORDER BY Kontakt.Firma"
