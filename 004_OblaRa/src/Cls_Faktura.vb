@@ -68,7 +68,7 @@ Whoops:
             If Fakt.Fields("Hon").Value = Fakt.Fields("RestBel").Value Then
                 Dim Jr As New ADODB.Recordset
                 'Oppdaterer Journalen
-                Jr.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode<>" & 3100, LabCon, 1, 3)
+                Jr.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode<>" & oKodeFaktura, LabCon, 1, 3)
                 Do While Not Jr.EOF
                     Jr.Fields("FaktID").Value = 0
                     Jr.Fields("Fakturert").Value = 0
@@ -106,7 +106,7 @@ Whoops:
     Public Function RevKreditnota(ByRef FaktID As Integer) As Long
         Dim Fakt As ADODB.Recordset
         Fakt = New ADODB.Recordset
-        Fakt.Open("Select * From Journal Where Kode=" & 4000 & " And FaktID=" & FaktID, LabCon, 1, 3)
+        Fakt.Open("Select * From Journal Where Kode=" & oKodeTSkjema & " And FaktID=" & FaktID, LabCon, 1, 3)
         If Not Fakt.EOF Then
             Dim TSkjemaID As Long
             TSkjemaID = Fakt.Fields("TSkjemaID").Value
@@ -180,9 +180,9 @@ Whoops:
         If Kvitt.State Then Kvitt.Close()
         ' Kode 1010 and 1015 lines are the receipt itself. They must exist before the other lines
         ' are released, and they are left unchanged.
-        Kvitt.Open("Select * From Journal Where (Kode=" & 1010 & " Or Kode=" & 1015 & ") And KvittID=" & KvittID, LabCon, 1, 3)
+        Kvitt.Open("Select * From Journal Where (Kode=" & oKodeKontant & " Or Kode=" & oKodeKort & ") And KvittID=" & KvittID, LabCon, 1, 3)
         If Not Kvitt.EOF Then
-            Jr.Open("Select * From Journal Where KvittID=" & KvittID & " And Kode<>" & 1010 & " And Kode<>" & 1015, LabCon, 1, 3)
+            Jr.Open("Select * From Journal Where KvittID=" & KvittID & " And Kode<>" & oKodeKontant & " And Kode<>" & oKodeKort, LabCon, 1, 3)
             Do While Not Jr.EOF
                 Jr.Fields("KvittID").Value = 0
                 Jr.Fields("Fakturert").Value = 0
@@ -238,7 +238,7 @@ Whoops:
             Fakt = New ADODB.Recordset
             ' The Kode 110000 total is only the basis for the discount lookup. It is not added to
             ' the document amount.
-            Fakt.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & _OrdreID & ") AND ((Journal.Kode)=" & 110000 & "))", LabCon, 1, 3)
+            Fakt.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & _OrdreID & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, 1, 3)
             If Not Fakt.EOF Then
                 OrdreJournalHon = IIf(IsDBNull(Fakt.Fields("SumOfHon").Value), 0, Fakt.Fields("SumOfHon").Value)
             Else
@@ -314,7 +314,7 @@ Whoops:
                     Jr.Fields("TSkjemaID").Value = _OrdreID
                     Jr.Fields("Hon").Value = SumRabatt * -1
                     Jr.Fields("KID").Value = KID
-                    Jr.Fields("Kode").Value = 1050
+                    Jr.Fields("Kode").Value = oKodeRab
                     Jr.Fields("JobbNr").Value = Skjema.NoAvID(_OrdreID)
                     Jr.Fields("Tekst").Value = "Rabatt Kr " & VB6.Format(SumRabatt * -1, "Fixed")
                     Jr.Update()
@@ -339,7 +339,7 @@ Whoops:
                 ' Only an invoice gets a due date, a remaining amount and OCR. A credit note is
                 ' just flagged with Kredit.
                 If AktuellStatus = Ordrestatus.nKlarTilFakturering Then
-                    Jr.Fields("Kode").Value = 3100
+                    Jr.Fields("Kode").Value = oKodeFaktura
                     Jr.Fields("Tekst").Value = "Spesifisert Faktura nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(SumKreditnota, "Fixed")
                     ' The due date is now plus the customer's credit days, e.g. 30 days.
                     Fakt.Fields("Forfall").Value = dFormat(DateAdd(DateInterval.Day, KredittDager, Now))
@@ -348,7 +348,7 @@ Whoops:
                         Fakt.Fields("Ocr").Value = MakeNCheckOCR(SumKreditnota)
                     End If
                 Else
-                    Jr.Fields("Kode").Value = 3120
+                    Jr.Fields("Kode").Value = oKodeKreditnota
                     Jr.Fields("Tekst").Value = "Spesifisert Kreditnota nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(SumKreditnota, "Fixed")
                     Fakt.Fields("Hon").Value = SumKreditnota
                     Fakt.Fields("Kredit").Value = True
@@ -469,7 +469,7 @@ Whoops:
         TapIsFakt = False
 
         Dim RS As New ADODB.Recordset
-        RS.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & 1040, LabCon, 1, 3)
+        RS.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeTap, LabCon, 1, 3)
         If Not RS.EOF Then
             FaktIsTap = True
         Else

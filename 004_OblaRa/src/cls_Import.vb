@@ -151,7 +151,7 @@ Friend Class cls_Import
                        ' entry is written when the file has no jobs.
                        Jr.rs.AddNew()
                        Jr.rs.Fields("Dato").Value = dFormat(DateAndTime.Now)
-                       Jr.rs.Fields("Kode").Value = 4000
+                       Jr.rs.Fields("Kode").Value = oKodeTSkjema
                        Jr.rs.Fields("Status").Value = "T"
                        Jr.rs.Fields("WID").Value = Wkr.ID
                        Jr.rs.Fields("Fakturert").Value = True

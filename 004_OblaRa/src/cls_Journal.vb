@@ -39,7 +39,7 @@ foundError:
 	Public Function IOrdre(ByRef KID As Long, ByRef Fra As Date, ByRef Til As Date) As Double
 		Dim R As New ADODB.Recordset
         With R
-            .Open("SELECT Sum(Journal.Hon) AS SumOfHon From Journal WHERE (((Journal.FaktID)=0) AND ((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & 110000 & "));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            .Open("SELECT Sum(Journal.Hon) AS SumOfHon From Journal WHERE (((Journal.FaktID)=0) AND ((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & oKodeVare & "));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 			If Not .EOF Then
 				' SUM over no matching rows returns one row with NULL, so an empty period ends
 				' here as 0.
@@ -59,7 +59,7 @@ foundError:
 	Public Function Fakturert(ByRef KID As Long, ByRef Fra As Date, ByRef Til As Date) As Double
 		Dim R As New ADODB.Recordset
         With R
-            .Open("SELECT Sum(Journal.Pris) AS SumOfPris From Journal WHERE (((Journal.Slettet)=0) AND ((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & 3100 & " Or (Journal.Kode)=" & 3110 & ") AND ((Journal.Slettet)=0));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            .Open("SELECT Sum(Journal.Pris) AS SumOfPris From Journal WHERE (((Journal.Slettet)=0) AND ((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & oKodeFaktura & " Or (Journal.Kode)=" & oKodeDelFaktura & ") AND ((Journal.Slettet)=0));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 			If Not .EOF Then
 				If Not IsDBNull(.Fields("SumOfPris").Value) Then
 					Fakturert = BNum(.Fields("SumOfPris").Value)
@@ -77,7 +77,7 @@ foundError:
 	Public Function Innbet(ByRef KID As Long, ByRef Fra As Date, ByRef Til As Date) As Double
 		Dim R As New ADODB.Recordset
         With R
-            .Open("SELECT Sum(Journal.Hon) AS SumOfHon From Journal WHERE (((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & 1030 & " Or (Journal.Kode)=" & 1020 & ") AND ((Journal.Slettet)=0));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            .Open("SELECT Sum(Journal.Hon) AS SumOfHon From Journal WHERE (((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & oKodeBank & " Or (Journal.Kode)=" & oKodePost & ") AND ((Journal.Slettet)=0));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not .EOF Then
                 If Not IsDBNull(.Fields("SumOfHon").Value) Then
                     Innbet = BNum(.Fields("SumOfHon").Value)
@@ -92,7 +92,7 @@ foundError:
 	Public Function Kontant(ByRef KID As Long, ByRef Fra As Date, ByRef Til As Date) As Double
 		Dim R As New ADODB.Recordset
         With R
-            .Open("SELECT Sum(Journal.Hon) AS SumOfHon From Journal WHERE (((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & 1010 & ") AND ((Journal.Slettet)=0));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            .Open("SELECT Sum(Journal.Hon) AS SumOfHon From Journal WHERE (((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.Kode)=" & oKodeKontant & ") AND ((Journal.Slettet)=0));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not .EOF Then
                 If Not IsDBNull(.Fields("SumOfHon").Value) Then
                     Kontant = BNum(.Fields("SumOfHon").Value)

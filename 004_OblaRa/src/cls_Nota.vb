@@ -66,7 +66,7 @@ Public Class cls_Nota
         Dim rs As ADODB.Recordset
         rs = New ADODB.Recordset
 
-        rs.Open("Select * From Journal Where Kode=" & 110000L & " And TSkjemaID=" & Id, mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        rs.Open("Select * From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & Id, mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rs.EOF Then
 
             Do While Not rs.EOF

@@ -70,7 +70,7 @@ Friend Class frm_BetalingGiro
 				Dim JourOv As New Recordset
 				' Every work order journalled with Kode 4000 on this invoice is set to StatusID 10
 				' once the invoice is paid.
-				JourOv.Open("Select * From Journal Where FaktID=" & FaktRS.Fields("ID").Value & " And Kode=" & 4000, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+				JourOv.Open("Select * From Journal Where FaktID=" & FaktRS.Fields("ID").Value & " And Kode=" & oKodeTSkjema, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
 				If JourOv.EOF = False Then
 					Do Until JourOv.EOF
 						LabCon.Execute("Update TSkjema Set StatusID=" & Ordrestatus.nFaktBetalt & " Where ID=" & JourOv.Fields("TSkjemaID").Value)
@@ -89,18 +89,18 @@ Friend Class frm_BetalingGiro
 		Jr.rs.Fields("KID").Value = FaktRS.Fields("KID").Value
 		If bFull = True Then
 			If optBankgiro.Checked = True Then
-				Jr.rs.Fields("Kode").Value = 1030
+				Jr.rs.Fields("Kode").Value = oKodeBank
 				Jr.rs.Fields("Tekst").Value = "Bankgiro innbetaling for faktura nr. " & FaktRS.Fields("Nr").Value & " Kr " & VB6.Format(CDbl(txtHon.Text), "Fixed") & " " & dFormat(cboDato.Value)
 			ElseIf optPostgiro.Checked = True Then 
-				Jr.rs.Fields("Kode").Value = 1020
+				Jr.rs.Fields("Kode").Value = oKodePost
 				Jr.rs.Fields("Tekst").Value = "Postgiro innbetaling for faktura nr. " & FaktRS.Fields("Nr").Value & " Kr " & VB6.Format(CDbl(txtHon.Text), "Fixed") & " " & dFormat(cboDato.Value)
 			End If
 		Else
 			If optBankgiro.Checked = True Then
-				Jr.rs.Fields("Kode").Value = 1030
+				Jr.rs.Fields("Kode").Value = oKodeBank
 				Jr.rs.Fields("Tekst").Value = "Bankgiro delinnbetaling for faktura nr. " & FaktRS.Fields("Nr").Value & " Kr " & VB6.Format(CDbl(txtHon.Text), "Fixed") & " " & dFormat(cboDato.Value)
 			ElseIf optPostgiro.Checked = True Then 
-				Jr.rs.Fields("Kode").Value = 1020
+				Jr.rs.Fields("Kode").Value = oKodePost
 				Jr.rs.Fields("Tekst").Value = "Postgiro delinnbetaling for faktura nr. " & FaktRS.Fields("Nr").Value & " Kr " & VB6.Format(CDbl(txtHon.Text), "Fixed") & " " & dFormat(cboDato.Value)
 			End If
 		End If
@@ -178,10 +178,10 @@ EventExitSub:
 				Select Case True
 					Case optBankgiro.Checked
 						Jr.rs.Fields("Tekst").Value = "Bankgiro á konto innbetaling,  " & cboDato.Value
-						Jr.rs.Fields("Kode").Value = 1030
+						Jr.rs.Fields("Kode").Value = oKodeBank
 					Case optPostgiro.Checked
 						Jr.rs.Fields("Tekst").Value = "Postgiro á konto innbetaling,  " & cboDato.Value
-						Jr.rs.Fields("Kode").Value = 1020
+						Jr.rs.Fields("Kode").Value = oKodePost
 				End Select
 				Jr.rs.Update()
 		End Select

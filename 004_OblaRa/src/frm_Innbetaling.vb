@@ -197,14 +197,14 @@ err:
                     RS.Update()
 
                     If RS.State <> 0 Then RS.Close()
-                    RS.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
+                    RS.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                     If Not RS.EOF Then
                         Jr.rs.AddNew()
                         Jr.rs.Fields("WID").Value = Wkr.ID
                         Jr.rs.Fields("KID").Value = RS.Fields("KID").Value
                         Jr.rs.Fields("Tekst").Value = "Inkassovarsel: " & RS.Fields("Tekst").Value
                         Jr.rs.Fields("Dato").Value = dFormat(Now)
-                        Jr.rs.Fields("Kode").Value = 3300L
+                        Jr.rs.Fields("Kode").Value = oKodeInkasso
                         Jr.rs.Fields("FaktID").Value = RS.Fields("FaktID").Value
                         Jr.rs.Fields("Status").Value = "U"
                         Jr.rs.Fields("Fakturert").Value = -1
@@ -243,7 +243,7 @@ err:
                     RS.Update()
 
                     RS2 = New ADODB.Recordset
-                    RS2.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                    RS2.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS2.EOF Then
                         Dim RS3 As New ADODB.Recordset
 
@@ -253,7 +253,7 @@ err:
                         RS3.Fields("KID").Value = RS2.Fields("KID").Value
                         RS3.Fields("Tekst").Value = "Purret: " & RS2.Fields("Tekst").Value
                         RS3.Fields("Dato").Value = dFormat(Now)
-                        RS3.Fields("Kode").Value = 3200L
+                        RS3.Fields("Kode").Value = oKodePurring
                         RS3.Fields("FaktID").Value = RS2.Fields("FaktID").Value
                         RS3.Fields("Status").Value = "U"
                         RS3.Fields("Fakturert").Value = -1
@@ -531,7 +531,7 @@ err:
                     RS.Update()
 
                     RS2 = New ADODB.Recordset
-                    RS2.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                    RS2.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS2.EOF Then
                         Dim RS3 As New ADODB.Recordset
 
@@ -541,7 +541,7 @@ err:
                         RS3.Fields("KID").Value = RS2.Fields("KID").Value
                         RS3.Fields("Tekst").Value = "Purret: " & RS2.Fields("Tekst").Value
                         RS3.Fields("Dato").Value = dFormat(Now)
-                        RS3.Fields("Kode").Value = 3200L
+                        RS3.Fields("Kode").Value = oKodePurring
                         RS3.Fields("FaktID").Value = RS2.Fields("FaktID").Value
                         RS3.Fields("Status").Value = "U"
                         RS3.Fields("Fakturert").Value = -1
@@ -574,14 +574,14 @@ err:
                     RS.Update()
 
                     RS = New ADODB.Recordset
-                    RS.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                    RS.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS.EOF Then
                         Jr.rs.AddNew()
                         Jr.rs.Fields("WID").Value = Wkr.ID
                         Jr.rs.Fields("KID").Value = RS.Fields("KID").Value
                         Jr.rs.Fields("Tekst").Value = "Inkasso: " & RS.Fields("Tekst").Value
                         Jr.rs.Fields("Dato").Value = dFormat(Now)
-                        Jr.rs.Fields("Kode").Value = 3300L
+                        Jr.rs.Fields("Kode").Value = oKodeInkasso
                         Jr.rs.Fields("FaktID").Value = RS.Fields("FaktID").Value
                         Jr.rs.Fields("Status").Value = "U"
                         Jr.rs.Fields("Fakturert").Value = -1
@@ -618,7 +618,7 @@ err:
                     RS.Update()
 
                     RS2 = New ADODB.Recordset
-                    RS2.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                    RS2.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS2.EOF Then
                         Dim RS3 As New ADODB.Recordset
 
@@ -628,7 +628,7 @@ err:
                         RS3.Fields("KID").Value = RS2.Fields("KID").Value
                         RS3.Fields("Tekst").Value = "Inkassovarsel: " & RS2.Fields("Tekst").Value
                         RS3.Fields("Dato").Value = dFormat(Now)
-                        RS3.Fields("Kode").Value = 3300L
+                        RS3.Fields("Kode").Value = oKodeInkasso
                         RS3.Fields("FaktID").Value = RS2.Fields("FaktID").Value
                         RS3.Fields("Status").Value = "U"
                         RS3.Fields("Fakturert").Value = -1
@@ -730,7 +730,7 @@ err:
                         ' The invoice's Kode 3100 journal row supplies KID, Tekst and FaktID for
                         ' the new entry. If no such row exists, no journal entry is written for
                         ' this step.
-                        RS2.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                        RS2.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not RS2.EOF Then
                             Dim RS3 As New ADODB.Recordset
 
@@ -742,7 +742,7 @@ err:
                             RS3.Fields("KID").Value = RS2.Fields("KID").Value
                             RS3.Fields("Tekst").Value = "Purring: " & RS2.Fields("Tekst").Value
                             RS3.Fields("Dato").Value = dFormat(Now)
-                            RS3.Fields("Kode").Value = 3200L
+                            RS3.Fields("Kode").Value = oKodePurring
                             RS3.Fields("FaktID").Value = RS2.Fields("FaktID").Value
                             RS3.Fields("Status").Value = "U"
                             RS3.Fields("Fakturert").Value = -1
@@ -768,7 +768,7 @@ err:
                         RS.Fields("Status").Value = 2
                         RS.Update()
                         RS2 = New ADODB.Recordset
-                        RS2.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                        RS2.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not RS2.EOF Then
                             Dim RS3 As New ADODB.Recordset
 
@@ -778,7 +778,7 @@ err:
                             RS3.Fields("KID").Value = RS2.Fields("KID").Value
                             RS3.Fields("Tekst").Value = "Inkassovarsel: " & RS2.Fields("Tekst").Value
                             RS3.Fields("Dato").Value = dFormat(Now)
-                            RS3.Fields("Kode").Value = 3300L
+                            RS3.Fields("Kode").Value = oKodeInkasso
                             RS3.Fields("FaktID").Value = RS2.Fields("FaktID").Value
                             RS3.Fields("Status").Value = "U"
                             RS3.Fields("Fakturert").Value = -1
@@ -800,7 +800,7 @@ err:
                         RS.Fields("Status").Value = 3
                         RS.Update()
                         RS2 = New ADODB.Recordset
-                        RS2.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & 3100L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                        RS2.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                         If Not RS2.EOF Then
                             Dim RS3 As New ADODB.Recordset
 
@@ -812,7 +812,7 @@ err:
                             RS3.Fields("Dato").Value = dFormat(Now)
                             ' Kode 3400 marks the hand-over. 3200 and 3300 are used for the
                             ' reminder and notice steps above.
-                            RS3.Fields("Kode").Value = 3400L
+                            RS3.Fields("Kode").Value = oKodeSendtInkasso
                             RS3.Fields("FaktID").Value = RS2.Fields("FaktID").Value
                             RS3.Fields("Status").Value = "U"
                             RS3.Fields("Fakturert").Value = -1
@@ -916,7 +916,7 @@ err:
                     RS.Fields("BetDato").Value = dFormat(Now)
                     RS.Update()
                     RS2 = New ADODB.Recordset
-                    RS2.Open("Select * From Journal Where FaktID=" & RS.Fields("ID").Value & " And Kode=" & 4000L, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                    RS2.Open("Select * From Journal Where FaktID=" & RS.Fields("ID").Value & " And Kode=" & oKodeTSkjema, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not RS2.EOF Then
                         ' Every Kode 4000 journal row for the invoice has its linked TSkjema set
                         ' to StatusID 12.
@@ -928,7 +928,7 @@ err:
                     Jr.rs.AddNew()
                     Jr.rs.Fields("WID").Value = Wkr.ID
                     Jr.rs.Fields("KID").Value = RS.Fields("KID").Value
-                    Jr.rs.Fields("Kode").Value = 1040L
+                    Jr.rs.Fields("Kode").Value = oKodeTap
                     Jr.rs.Fields("Tekst").Value = "Tapsføring for faktura nr. " & RS.Fields("Nr").Value & " Kr " & VB6.Format(RV, "Fixed") & " " & BStr(dFormat(Now))
                     Jr.rs.Fields("FaktID").Value = FaktID
                     Jr.rs.Fields("Status").Value = "B"

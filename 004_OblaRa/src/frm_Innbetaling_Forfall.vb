@@ -46,7 +46,7 @@ Public Class frm_Innbetaling_Forfall
             ' Built before the field assignments below, so the journal text still holds the stored
             ' Forfall date as the old value.
             rs2.Fields("Tekst").Value = "Endret forfall faktura " & BStr(rs.Fields("Nr").Value) & ": " & dFormat(rs.Fields("Forfall").Value) & " til " & dFormat(cboDato.Value)
-            rs2.Fields("Kode").Value = 100000L
+            rs2.Fields("Kode").Value = oKodeTekst
             rs2.Fields("FaktID").Value = rs.Fields("ID").Value
             rs2.Fields("Dato").Value = dFormat(Now())
             rs2.Fields("Status").Value = "U"

@@ -155,7 +155,7 @@ Public Class frm_KontoUtskrift
             sRow("Kode") = IIf(IsNumeric(Rs1.Fields("Kode").Value), Rs1.Fields("Kode").Value, 0)
             ' A 1030 line with CodeX = 1 and Fakturert = 0 shows its whole Hon as remaining
             ' amount.
-            If BNum(Rs1.Fields("Kode").Value) = 1030 Then
+            If BNum(Rs1.Fields("Kode").Value) = oKodeBank Then
                 Rs2 = New Recordset
                 Rs2.Open("Select * From Journal Where ID=" & Rs1.Fields("ID").Value, LabCon, 1, 3)
                 If Not Rs2.EOF Then
@@ -164,9 +164,9 @@ Public Class frm_KontoUtskrift
                     End If
                 End If
             End If
-            If BNum(Rs1.Fields("Kode").Value) = 3120 Then
+            If BNum(Rs1.Fields("Kode").Value) = oKodeKreditnota Then
                 Rs2 = New Recordset
-                Rs2.Open("Select ID, LinkID From Journal Where Kode=" & 4000 & " AND LinkID >0", LabCon, 1, 3)
+                Rs2.Open("Select ID, LinkID From Journal Where Kode=" & oKodeTSkjema & " AND LinkID >0", LabCon, 1, 3)
                 If Not Rs2.EOF Then
                     If BNum(Rs2.Fields("LinkID").Value) > 0 Then
                         sRow("MotRef") = Fakt.NrAvID(CLng(Rs2.Fields("LinkID").Value))
@@ -285,20 +285,20 @@ Public Class frm_KontoUtskrift
                 Case 1
 
                     '== Test for Slettbar i spesilatilfeller
-                    If Rs1.Fields("Kode").Value = 100000 Then Kan100000 = True
+                    If Rs1.Fields("Kode").Value = oKodeTekst Then Kan100000 = True
                     ' UtenKontrollFakt is set for invoiced lines (Fakturert nonzero) whose Kode is
                     ' not 3120, 3100, 1030, 1020, 1010 or 100000. These lines only get the refusal
                     ' message at the end.
-                    If Rs1.Fields("Kode").Value <> 3120 And _
-                    Rs1.Fields("Kode").Value <> 3100 And _
+                    If Rs1.Fields("Kode").Value <> oKodeKreditnota And _
+                    Rs1.Fields("Kode").Value <> oKodeFaktura And _
                         Rs1.Fields("Fakturert").Value And _
-                        Rs1.Fields("Kode").Value <> 1030 And _
-                        Rs1.Fields("Kode").Value <> 1020 And _
-                        Rs1.Fields("Kode").Value <> 1010 And _
+                        Rs1.Fields("Kode").Value <> oKodeBank And _
+                        Rs1.Fields("Kode").Value <> oKodePost And _
+                        Rs1.Fields("Kode").Value <> oKodeKontant And _
                         Rs1.Fields("Fakturert").Value <> 0 Then
-                        If Not Rs1.Fields("Kode").Value = 100000 Then UtenKontrollFakt = True
+                        If Not Rs1.Fields("Kode").Value = oKodeTekst Then UtenKontrollFakt = True
                     End If
-                    If Rs1.Fields("Kode").Value = 1020 Or Rs1.Fields("Kode").Value = 1030 Then
+                    If Rs1.Fields("Kode").Value = oKodePost Or Rs1.Fields("Kode").Value = oKodeBank Then
                         ' A payment dated before today affects accounting reports that may already
                         ' have been run, so two confirmations are required. A payment dated today
                         ' needs only one.
@@ -334,7 +334,7 @@ Public Class frm_KontoUtskrift
                             End If
                         End If
                     End If
-                    If Rs1.Fields("Kode").Value = 3120 Then
+                    If Rs1.Fields("Kode").Value = oKodeKreditnota Then
                         ' A RestBel below Pris means something is already settled against the
                         ' credit note, so deletion is refused. For example, with Pris 1000,
                         ' RestBel 400 is refused and RestBel 1000 is allowed. When RestBel is
@@ -354,7 +354,7 @@ Public Class frm_KontoUtskrift
                             End If
                         End If
                     End If
-                    If Rs1.Fields("Kode").Value = 3100 Then
+                    If Rs1.Fields("Kode").Value = oKodeFaktura Then
                         ' The same settlement rule applies to invoices: partly or fully paid
                         ' invoices are refused until the payment is deleted.
                         If Fakt.RestBel(Rs1.Fields("FaktID").Value) < Rs1.Fields("Pris").Value Then
@@ -381,14 +381,14 @@ Public Class frm_KontoUtskrift
                         If MsgBox("Skal linjen slettes?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
                             LabCon.BeginTrans()
 
-                            If Rs1.Fields("Kode").Value = 120000 Then
+                            If Rs1.Fields("Kode").Value = oKodeArbeid Then
                                 If MsgBox("Er du helt sikker på at dette kombinasjonsarbeid samt alle tilhørende linjer skal slettes?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
-                                    LabCon.Execute("Delete * From Journal Where LinkID=" & Rs1.Fields("ID").Value & " And Kode<>" & 120000)
+                                    LabCon.Execute("Delete * From Journal Where LinkID=" & Rs1.Fields("ID").Value & " And Kode<>" & oKodeArbeid)
                                     LabCon.Execute("Delete * From Journal Where ID=" & Rs1.Fields("ID").Value)
                                 End If
-                            ElseIf Rs1.Fields("Kode").Value = 110000 Then
+                            ElseIf Rs1.Fields("Kode").Value = oKodeVare Then
                                 LabCon.Execute("Delete * From Journal Where ID=" & Rs1.Fields("ID").Value)
-                            ElseIf Rs1.Fields("Kode").Value = 4000 Then
+                            ElseIf Rs1.Fields("Kode").Value = oKodeTSkjema Then
                                 LabCon.Execute("Delete * From TJournal Where SkjemaID=" & Rs1.Fields("TSkjemaID").Value)
                                 LabCon.Execute("Delete * From TSkjema Where ID=" & Rs1.Fields("TSkjemaID").Value)
                                 LabCon.Execute("Delete * From Journal Where ID=" & Rs1.Fields("ID").Value)
@@ -449,7 +449,7 @@ ErrFinn:
         If e.Row.RowType = RowType.Record Then
             Dim FS As New GridEXFormatStyle
             Select Case e.Row.Cells("Kode").Value
-                Case 3120
+                Case oKodeKreditnota
                     FS.ForeColor = Color.Red
                     e.Row.RowStyle = FS
             End Select
