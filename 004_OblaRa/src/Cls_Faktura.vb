@@ -26,7 +26,7 @@ Whoops:
 
         ' The company's own reminder heading is used when set. "Purring" is the fallback for a
         ' missing row or a null value.
-        rs.Open("Select ID, PurreOverskrift From Company Where ID=" & ID, LabCon, 0, 1)
+        rs.Open("Select ID, PurreOverskrift From Company Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
         If Not rs.EOF Then
             If Not IsDBNull(rs.Fields("PurreOverskrift").Value) Then
                 PurreOverskrift = BStr(rs.Fields("PurreOverskrift").Value)
@@ -46,7 +46,7 @@ Whoops:
         Dim Fakt As ADODB.Recordset
         Fakt = New ADODB.Recordset
         RestBel = 0
-        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Fakt.EOF Then
             RestBel = Fakt.Fields("RestBel").Value
         Else
@@ -63,12 +63,12 @@ Whoops:
         RevFaktura = False
         Dim Fakt As ADODB.Recordset
         Fakt = New ADODB.Recordset
-        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Fakt.EOF Then
             If Fakt.Fields("Hon").Value = Fakt.Fields("RestBel").Value Then
                 Dim Jr As New ADODB.Recordset
                 'Oppdaterer Journalen
-                Jr.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode<>" & oKodeFaktura, LabCon, 1, 3)
+                Jr.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode<>" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 Do While Not Jr.EOF
                     Jr.Fields("FaktID").Value = 0
                     Jr.Fields("Fakturert").Value = 0
@@ -80,7 +80,7 @@ Whoops:
                 Jr = New ADODB.Recordset
                 ' Samlefaktura is read here before its rows are deleted further down, so this loop
                 ' must run first.
-                Jr.Open("Select * From Samlefaktura Where FaktID=" & FaktID, LabCon, 1, 3)
+                Jr.Open("Select * From Samlefaktura Where FaktID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 Do While Not Jr.EOF
                     Call SettNotaStatus(Jr.Fields("OrdreID").Value, Ordrestatus.nKlarTilFakturering)
                     Jr.MoveNext()
@@ -106,18 +106,18 @@ Whoops:
     Public Function RevKreditnota(ByRef FaktID As Integer) As Long
         Dim Fakt As ADODB.Recordset
         Fakt = New ADODB.Recordset
-        Fakt.Open("Select * From Journal Where Kode=" & oKodeTSkjema & " And FaktID=" & FaktID, LabCon, 1, 3)
+        Fakt.Open("Select * From Journal Where Kode=" & oKodeTSkjema & " And FaktID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Fakt.EOF Then
             Dim TSkjemaID As Long
             TSkjemaID = Fakt.Fields("TSkjemaID").Value
             Dim TSkjema As ADODB.Recordset
             TSkjema = New ADODB.Recordset
-            TSkjema.Open("Select * From TSkjema Where ID=" & TSkjemaID, LabCon, 1, 3)
+            TSkjema.Open("Select * From TSkjema Where ID=" & TSkjemaID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not TSkjema.EOF Then
                 ' The return value doubles as the ID of the credited order for the next lookup.
                 RevKreditnota = TSkjema.Fields("KreditertOrdreID").Value
                 TSkjema = New ADODB.Recordset
-                TSkjema.Open("Select * From TSkjema Where ID=" & RevKreditnota, LabCon, 1, 3)
+                TSkjema.Open("Select * From TSkjema Where ID=" & RevKreditnota, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not TSkjema.EOF Then
                     ' A remaining amount of 0 marks the credited order as paid. RestBel also
                     ' returns 0 for a missing invoice, so that case counts as paid too.
@@ -146,9 +146,9 @@ Whoops:
         Dim Fakt As New ADODB.Recordset
         Dim Jr As New ADODB.Recordset
         RevInnbet = False
-        Jr.Open("Select * From Journal Where ID=" & JrID, LabCon, 1, 3)
+        Jr.Open("Select * From Journal Where ID=" & JrID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Jr.EOF Then
-            Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+            Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Fakt.EOF Then
                 ' The payment amount is added back with its sign flipped. For example, RestBel 200
                 ' and a journal Hon of -300 give 500.
@@ -180,9 +180,9 @@ Whoops:
         If Kvitt.State Then Kvitt.Close()
         ' Kode 1010 and 1015 lines are the receipt itself. They must exist before the other lines
         ' are released, and they are left unchanged.
-        Kvitt.Open("Select * From Journal Where (Kode=" & oKodeKontant & " Or Kode=" & oKodeKort & ") And KvittID=" & KvittID, LabCon, 1, 3)
+        Kvitt.Open("Select * From Journal Where (Kode=" & oKodeKontant & " Or Kode=" & oKodeKort & ") And KvittID=" & KvittID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Kvitt.EOF Then
-            Jr.Open("Select * From Journal Where KvittID=" & KvittID & " And Kode<>" & oKodeKontant & " And Kode<>" & oKodeKort, LabCon, 1, 3)
+            Jr.Open("Select * From Journal Where KvittID=" & KvittID & " And Kode<>" & oKodeKontant & " And Kode<>" & oKodeKort, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not Jr.EOF
                 Jr.Fields("KvittID").Value = 0
                 Jr.Fields("Fakturert").Value = 0
@@ -238,7 +238,7 @@ Whoops:
             Fakt = New ADODB.Recordset
             ' The Kode 110000 total is only the basis for the discount lookup. It is not added to
             ' the document amount.
-            Fakt.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & _OrdreID & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, 1, 3)
+            Fakt.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & _OrdreID & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Fakt.EOF Then
                 OrdreJournalHon = IIf(IsDBNull(Fakt.Fields("SumOfHon").Value), 0, Fakt.Fields("SumOfHon").Value)
             Else
@@ -247,15 +247,15 @@ Whoops:
             Fakt = New ADODB.Recordset
             ' New invoice rows go through the client-cursor connection. The new ID is read from
             ' this recordset only after Update.
-            Fakt.Open("Select * From Faktura Where Slettet=0", cnLocal, 1, 3)
+            Fakt.Open("Select * From Faktura Where Slettet=0", cnLocal, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             Ordre = New ADODB.Recordset
-            Ordre.Open("Select ID,StatusID From TSkjema Where ID=" & _OrdreID, LabCon, 1, 3)
+            Ordre.Open("Select ID,StatusID From TSkjema Where ID=" & _OrdreID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Ordre.EOF Then AktuellStatus = Ordre.Fields("StatusID").Value
             KredittDager = Kunde.KredittDager(KID)
             RabattProsent = FinnKundeRabatt(KID, OrdreJournalHon)
             Ordre = New ADODB.Recordset
             ' Only lines not yet billed, not deleted and without status 'O' are counted.
-            Ordre.Open("Select * From Journal Where TSkjemaID=" & _OrdreID & " And Fakturert=0 And Slettet=0 And Status<>'O' Order By Dato", LabCon, 1, 3)
+            Ordre.Open("Select * From Journal Where TSkjemaID=" & _OrdreID & " And Fakturert=0 And Slettet=0 And Status<>'O' Order By Dato", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not Ordre.EOF Then
                 Do While Not Ordre.EOF
@@ -292,7 +292,7 @@ Whoops:
             ' below.
             If SumKreditnota <> 0 Then
                 Jr = New ADODB.Recordset
-                Jr.Open("Select * From Journal Where ID=0", LabCon, 1, 3)
+                Jr.Open("Select * From Journal Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 Fakt.AddNew()
                 ' Statuses other than these two leave nFakID at 0.
                 If AktuellStatus = Ordrestatus.nKlarTilFakturering Then
@@ -363,7 +363,7 @@ Whoops:
                 Ordre = New ADODB.Recordset
                 ' Every journal line of the order is marked billed against this document,
                 ' including the Kode 1050 discount line.
-                Ordre.Open("Select * From Journal Where TSkjemaID=" & _OrdreID, LabCon, 1, 3)
+                Ordre.Open("Select * From Journal Where TSkjemaID=" & _OrdreID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 Do While Not Ordre.EOF
                     Ordre.Fields("Fakturert").Value = True
                     Ordre.Fields("FaktID").Value = Fakt.Fields("ID").Value
@@ -398,10 +398,10 @@ Whoops:
         Dim RsFakt, RsJr As ADODB.Recordset
         RsFakt = New ADODB.Recordset
         RsJr = New ADODB.Recordset
-        RsJr.Open("Select * From Journal Where ID=" & JrID, LabCon, 1, 3)
+        RsJr.Open("Select * From Journal Where ID=" & JrID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not RsJr.EOF Then
-            RsFakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+            RsFakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not RsFakt.EOF Then
                 RsFakt.Fields("RestBel").Value = RsFakt.Fields("RestBel").Value + (RsJr.Fields("Hon").Value * -1)
                 If RsFakt.Fields("RestBel").Value > 0 Then
@@ -432,7 +432,7 @@ Whoops:
         Dim Fakt As ADODB.Recordset
         Fakt = New ADODB.Recordset
         RestBel = 0
-        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Fakt.EOF Then
             RestBel = Fakt.Fields("RestBel").Value
         Else
@@ -450,7 +450,7 @@ Whoops:
         Dim Fakt As ADODB.Recordset
         NrAvID = 0
         Fakt = New ADODB.Recordset
-        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+        Fakt.Open("Select * From Faktura Where ID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Fakt.EOF Then
             NrAvID = Fakt.Fields("Nr").Value
         Else
@@ -469,7 +469,7 @@ Whoops:
         TapIsFakt = False
 
         Dim RS As New ADODB.Recordset
-        RS.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeTap, LabCon, 1, 3)
+        RS.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeTap, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not RS.EOF Then
             FaktIsTap = True
         Else

@@ -28,9 +28,9 @@ Public Class frm_AvvikReg
             ' An ID of 0 opens an empty recordset with the Avvik columns (keyset cursor,
             ' optimistic locking), so cmdOK_Click can AddNew on it. This relies on no stored row
             ' having ID 0.
-            rs.Open("Select * From Avvik Where ID=0", LabCon, 1, 3)
+            rs.Open("Select * From Avvik Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Else
-            rs.Open("Select * From Avvik Where ID=" & ID, LabCon, 1, 3)
+            rs.Open("Select * From Avvik Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rs.EOF Then
                 ' FeilType 1, 2 and 3 map to Internfeil, Eksternfeil and Kundeklage. Any other
                 ' value leaves no choice checked, and cmdOK_Click then stores 0.
@@ -164,7 +164,7 @@ Public Class frm_AvvikReg
         Dim rsTmp As New ADODB.Recordset
 
         rsTmp = New ADODB.Recordset
-        rsTmp.Open("Select ID, Navn From Worker Order By Navn", LabCon, 1, 3)
+        rsTmp.Open("Select ID, Navn From Worker Order By Navn", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         cboBeh.Items.Clear()
         cboBesluttet.Items.Clear()
         cboGodkjent.Items.Clear()
@@ -206,7 +206,7 @@ Public Class frm_AvvikReg
         Next
 
         rsTmp = New ADODB.Recordset
-        rsTmp.Open("Select ID, Navn From Avdeling Order By Navn", LabCon, 1, 3)
+        rsTmp.Open("Select ID, Navn From Avdeling Order By Navn", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         cboAvd.Items.Clear()
         cboAvd.Items.Add(New ListBoxItem("<Ingen valgt>", 0))
         If Not rsTmp.EOF Then
@@ -218,7 +218,7 @@ Public Class frm_AvvikReg
         cboAvd.SelectedIndex = 0
 
         rsTmp = New ADODB.Recordset
-        rsTmp.Open("Select ID, Tekst From AvvikType Order By Tekst", LabCon, 1, 3)
+        rsTmp.Open("Select ID, Tekst From AvvikType Order By Tekst", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         cboAvvik.Items.Clear()
         cboAvvik.Items.Add(New ListBoxItem("<Ingen valgt>", 0))
         If Not rsTmp.EOF Then

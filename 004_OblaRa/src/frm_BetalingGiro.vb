@@ -131,7 +131,7 @@ EventExitSub:
 		If FaktID > 0 Then
 			If FaktRS.State <> ADODB.ObjectStateEnum.adStateClosed Then FaktRS.Close()
 			' The recordset is opened for editing so cmdOK can update RestBel and Betalt.
-			FaktRS.Open("Select * From Faktura Where ID=" & FaktID, LabCon, 1, 3)
+			FaktRS.Open("Select * From Faktura Where ID=" & FaktID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
 		End If
 		
 		If bFull = True Then

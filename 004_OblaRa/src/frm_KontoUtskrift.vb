@@ -81,7 +81,7 @@ Public Class frm_KontoUtskrift
                   "WHERE (Journal.Slettet = 0) AND (Journal.KID = " & ID & ") AND (Journal.Kode IN (3100, 3110, 3120)) " & _
                   "AND (Journal.Dato < " & sqlDato(cboFra.Value) & ")"
         Rs1 = New Recordset
-        Rs1.Open(Qh, LabCon, 1, 3)
+        Rs1.Open(Qh, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If Not Rs1.EOF Then
             Do Until Rs1.EOF
                 SaldoHon += IIf(IsDBNull(Rs1.Fields("Hon").Value), 0, Rs1.Fields("Hon").Value)
@@ -139,7 +139,7 @@ Public Class frm_KontoUtskrift
         ' order.
         Qh += " ORDER BY Journal.ID, Journal.Dato"
         Rs1 = New Recordset
-        Rs1.Open(Qh, LabCon, 1, 3)
+        Rs1.Open(Qh, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         Do Until Rs1.EOF
             sRow = sTable.NewRow
             ' Non-numeric or null values become 0, so the period sums never meet DBNull. Dato and
@@ -157,7 +157,7 @@ Public Class frm_KontoUtskrift
             ' amount.
             If BNum(Rs1.Fields("Kode").Value) = oKodeBank Then
                 Rs2 = New Recordset
-                Rs2.Open("Select * From Journal Where ID=" & Rs1.Fields("ID").Value, LabCon, 1, 3)
+                Rs2.Open("Select * From Journal Where ID=" & Rs1.Fields("ID").Value, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
                 If Not Rs2.EOF Then
                     If Rs2.Fields("CodeX").Value = 1 And Rs2.Fields("Fakturert").Value = 0 Then
                         sRow("RestBel") = sRow("Hon")
@@ -166,7 +166,7 @@ Public Class frm_KontoUtskrift
             End If
             If BNum(Rs1.Fields("Kode").Value) = oKodeKreditnota Then
                 Rs2 = New Recordset
-                Rs2.Open("Select ID, LinkID From Journal Where Kode=" & oKodeTSkjema & " AND LinkID >0", LabCon, 1, 3)
+                Rs2.Open("Select ID, LinkID From Journal Where Kode=" & oKodeTSkjema & " AND LinkID >0", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
                 If Not Rs2.EOF Then
                     If BNum(Rs2.Fields("LinkID").Value) > 0 Then
                         sRow("MotRef") = Fakt.NrAvID(CLng(Rs2.Fields("LinkID").Value))
@@ -275,7 +275,7 @@ Public Class frm_KontoUtskrift
         MLong = 1
         Dim Rs1 As New Recordset
 
-        Rs1.Open("Select * From Journal Where ID=" & JID, LabCon, 1, 3)
+        Rs1.Open("Select * From Journal Where ID=" & JID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If Not Rs1.EOF Then
 
             Dim Slettbar As Boolean = False

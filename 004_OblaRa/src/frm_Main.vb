@@ -549,9 +549,8 @@ Public Class frm_Main
     Private Sub Set_Users()
         cboBrukere.Items.Clear()
         Dim iRs As New ADODB.Recordset
-        ' 1 and 3 are adOpenKeyset and adLockOptimistic. Only active workers are listed, ordered
-        ' by Nr, and each item's value is the worker ID.
-        iRs.Open("Select * From Worker Where Aktiv <> 0 Order By Nr", LabCon, 1, 3)
+        ' Only active workers are listed, ordered by Nr, and each item's value is the worker ID.
+        iRs.Open("Select * From Worker Where Aktiv <> 0 Order By Nr", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until iRs.EOF
             cboBrukere.Items.Add(iRs.Fields("Nr").Value & " " & iRs.Fields("Navn").Value, iRs.Fields("ID").Value)
             iRs.MoveNext()

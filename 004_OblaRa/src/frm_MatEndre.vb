@@ -8,7 +8,7 @@ Public Class frm_MatEndre
             rs = New ADODB.Recordset
             ' Opened keyset with optimistic locking so cmdOK can write this row in place; OK and
             ' Avbryt close it.
-            rs.Open("select * From JournalMatr Where ID=" & ID, LabCon, 1, 3)
+            rs.Open("select * From JournalMatr Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rs.EOF Then
                 MatrID = rs.Fields("MatrID").Value
                 txtTekst.Text = BStr(rs.Fields("Tekst").Value)
@@ -37,7 +37,7 @@ Public Class frm_MatEndre
     End Sub
     Private Function EgenPris(ByVal ID As Long) As Boolean
         Dim rs As New ADODB.Recordset
-        rs.Open("Select ID, ProduktPris From Journal Where ID=" & ID, LabCon, 1, 3)
+        rs.Open("Select ID, ProduktPris From Journal Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' No Journal row counts as not own price.
         If Not rs.EOF Then EgenPris = rs.Fields("ProduktPris").Value Else EgenPris = False
     End Function

@@ -13,13 +13,13 @@ Public Class frm_MatGrupperEndre
         rs = New ADODB.Recordset
         If ID = 0 Then
             Me.Text = "Ny materialgruppe"
-            ' Opened with keyset cursor (1) and optimistic locking (3) so the recordset is
-            ' updatable and AddNew in cmdOK has a target.
-            rs.Open("Select * From MatrGruppe Where ID=0", LabCon, 1, 3)
+            ' Opened with keyset cursor and optimistic locking so the recordset is updatable and
+            ' AddNew in cmdOK has a target.
+            rs.Open("Select * From MatrGruppe Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             Me.txtGruppenavn.Focus()
         Else
             Me.Text = "Endre materialgruppe"
-            rs.Open("Select * From MatrGruppe Where ID=" & ID, LabCon, 1, 3)
+            rs.Open("Select * From MatrGruppe Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF = False Then
                 Me.txtGruppenavn.Text = BStr(rs.Fields("Tekst").Value)
             Else
