@@ -116,8 +116,8 @@ ErrorHandler:
     End Sub
 
     Private Sub txtPWD_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPWD.KeyDown
-        ' KeyCode 13 is Enter, which connects straight from the password box.
-        If e.KeyCode = 13 Then
+        ' Enter connects straight from the password box.
+        If e.KeyCode = Keys.Enter Then
             cmdConnect_Click(Me.cmdConnect, New System.EventArgs())
         End If
     End Sub
@@ -128,8 +128,8 @@ ErrorHandler:
         End If
     End Sub
     Private Sub cmdOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOptions.Click
-        ' The toggle is keyed on the caption text, so the caption here and at 407 must match
-        ' exactly.
+        ' The toggle is keyed on the caption text, so the caption here and in the designer must
+        ' match exactly.
         If cmdOptions.Text = "&Vis opsjoner" Then
             Me.Height = 295
             cmdOptions.Text = "&Skjul opsjoner"
