@@ -53,7 +53,6 @@ Whoops:
             RestBel = 0
         End If
         Fakt.Close()
-        RestBel = RestBel
     End Function
     ''' <summary>
     ''' Only an invoice with no payment registered (Hon equal to RestBel) is reversed; otherwise
@@ -98,7 +97,6 @@ Whoops:
             RevFaktura = False
         End If
         Fakt.Close()
-        RevFaktura = RevFaktura
     End Function
     ''' <summary>
     ''' Returns the ID of the credited order, or 0 when the credit note has no Kode 4000 line.
@@ -140,7 +138,6 @@ Whoops:
             RevKreditnota = 0
         End If
         Fakt.Close()
-        RevKreditnota = RevKreditnota
     End Function
     Public Function RevInnbet(ByVal JrID As Integer, ByVal FaktID As Integer) As Boolean
         Dim Fakt As New ADODB.Recordset
@@ -440,8 +437,6 @@ Whoops:
         End If
         Fakt.Close()
         Fakt = Nothing
-
-        RestBel = RestBel
     End Function
     ''' <summary>
     ''' Returns 0 when no invoice has this ID.
@@ -458,24 +453,18 @@ Whoops:
         End If
         Fakt.Close()
         Fakt = Nothing
-
-        NrAvID = NrAvID
     End Function
     ''' <summary>
     ''' An invoice counts as a loss when any Kode 1040 line points to it.
     ''' </summary>
     Public Function FaktIsTap(ByVal FaktID As Long) As Boolean
-        Dim TapIsFakt As Boolean
-        TapIsFakt = False
-
         Dim RS As New ADODB.Recordset
         RS.Open("Select * From Journal Where FaktID=" & FaktID & " And Kode=" & oKodeTap, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not RS.EOF Then
             FaktIsTap = True
         Else
-            TapIsFakt = False
             RS.Close()
-            FaktIsTap = TapIsFakt
+            FaktIsTap = False
             Exit Function
         End If
     End Function

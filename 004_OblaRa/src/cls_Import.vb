@@ -159,7 +159,7 @@ Friend Class cls_Import
                        Jr.rs.Fields("Pris").Value = 0
 
                        If Len(Temp) > 0 Then
-                           Jr.rs.Fields("Tekst").Value = "Teknikerskjema nr. " & JobbNr & " - " & BStr(Temp)
+                           Jr.rs.Fields("Tekst").Value = "Teknikerskjema nr. " & JobbNr & " - " & Temp
                        Else
                            Jr.rs.Fields("Tekst").Value = "Teknikerskjema nr. " & JobbNr
                        End If

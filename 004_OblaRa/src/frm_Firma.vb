@@ -188,16 +188,10 @@ Friend Class frm_Firma
 	End Sub
 
 	Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-		Dim msg As String
-		Dim result As DialogResult
-
 		On Error GoTo err_
 
-		msg = "Skal logo slettes?"
 		' No is the default button, so Enter does not delete.
-		result = MessageBox.Show(msg, "Slett logo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
-
-		If result = DialogResult.Yes Then DeletePicture()
+		If MessageBox.Show("Skal logo slettes?", "Slett logo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then DeletePicture()
 		Exit Sub
 
 err_:

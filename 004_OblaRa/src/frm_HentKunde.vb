@@ -39,14 +39,14 @@ Public Class frm_HentKunde
     End Sub
 
     Private Sub Grid_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.ClickEvent
-        Dim rowdata As GridEX20.JSRowData = CType(Me.Grid.GetRowData(Me.Grid.Row), GridEX20.JSRowData)
+        Dim rowdata As GridEX20.JSRowData = Me.Grid.GetRowData(Me.Grid.Row)
         ' Value(1) is read as the customer ID, so it must stay in step with the column order of
         ' the queries in HentData.
         Me.txtID.Text = CStr(rowdata.Value(1))
     End Sub
 
     Private Sub Grid_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.DblClick
-        Dim rowdata As GridEX20.JSRowData = CType(Me.Grid.GetRowData(Me.Grid.Row), GridEX20.JSRowData)
+        Dim rowdata As GridEX20.JSRowData = Me.Grid.GetRowData(Me.Grid.Row)
         Kunde.ID = CInt(rowdata.Value(1))
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()

@@ -929,7 +929,7 @@ err:
                     Jr.rs.Fields("WID").Value = Wkr.ID
                     Jr.rs.Fields("KID").Value = RS.Fields("KID").Value
                     Jr.rs.Fields("Kode").Value = oKodeTap
-                    Jr.rs.Fields("Tekst").Value = "Tapsføring for faktura nr. " & RS.Fields("Nr").Value & " Kr " & VB6.Format(RV, "Fixed") & " " & BStr(dFormat(Now))
+                    Jr.rs.Fields("Tekst").Value = "Tapsføring for faktura nr. " & RS.Fields("Nr").Value & " Kr " & VB6.Format(RV, "Fixed") & " " & dFormat(Now)
                     Jr.rs.Fields("FaktID").Value = FaktID
                     Jr.rs.Fields("Status").Value = "B"
                     Jr.rs.Fields("Fakturert").Value = -1

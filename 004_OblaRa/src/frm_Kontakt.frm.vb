@@ -100,7 +100,7 @@ ErrorHandler:
 			sTemp = sTemp & " " & txtFNavn.Text
 		End If
 		sTemp = Trim(sTemp)
-		kRS.Fields("Firma").Value = BStr(sTemp)
+		kRS.Fields("Firma").Value = sTemp
         kRS.Fields("Kontakt").Value = StrConv(BStr(txtKontakt.Text), VbStrConv.ProperCase)
         kRS.Fields("TlfPriv").Value = BStr(txtTlfPriv.Text)
 		kRS.Fields("Mobil").Value = BStr(txtMobil.Text)
