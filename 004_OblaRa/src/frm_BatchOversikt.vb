@@ -118,12 +118,12 @@ Public Class frm_BatchOversikt
     End Sub
 
     Private Sub AapenGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AapenGrid.DoubleClick
-        Dim StudieForm As New frm_MatTann4
+        Dim BatchForm As New frm_MatTann4
 
         ' The same dialog instance is shown once for each selected row, one after another.
         For Each row As GridEXSelectedItem In AapenGrid.SelectedItems
-            StudieForm.ID = row.GetRow.Cells("BatchID").Value
-            StudieForm.ShowDialog()
+            BatchForm.ID = row.GetRow.Cells("BatchID").Value
+            BatchForm.ShowDialog()
         Next
 
         ' Reloads the lists after editing so that status or date changes move a batch to its new
@@ -159,11 +159,11 @@ Public Class frm_BatchOversikt
     End Sub
 
     Private Sub LagerGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LagerGrid.DoubleClick
-        Dim StudieForm As New frm_MatTann4
+        Dim BatchForm As New frm_MatTann4
 
         For Each row As GridEXSelectedItem In LagerGrid.SelectedItems
-            StudieForm.ID = row.GetRow.Cells("BatchID").Value
-            StudieForm.ShowDialog()
+            BatchForm.ID = row.GetRow.Cells("BatchID").Value
+            BatchForm.ShowDialog()
         Next
 
         Call HentData()
@@ -191,11 +191,11 @@ Public Class frm_BatchOversikt
     End Sub
 
     Private Sub LukketGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LukketGrid.DoubleClick
-        Dim StudieForm As New frm_MatTann4
+        Dim BatchForm As New frm_MatTann4
 
         For Each row As GridEXSelectedItem In LukketGrid.SelectedItems
-            StudieForm.ID = row.GetRow.Cells("BatchID").Value
-            StudieForm.ShowDialog()
+            BatchForm.ID = row.GetRow.Cells("BatchID").Value
+            BatchForm.ShowDialog()
         Next
 
         Call HentData()

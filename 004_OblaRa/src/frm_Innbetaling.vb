@@ -652,11 +652,11 @@ err:
     ''' </summary>
     Private Sub Read_OCR()
         On Error GoTo err
-        Dim frm As New cls_LabAutoReader
+        Dim LabReader As New cls_LabAutoReader
 
 
-        frm.ReadFile()
-        frm = Nothing
+        LabReader.ReadFile()
+        LabReader = Nothing
         HentData()
         Exit Sub
 err:

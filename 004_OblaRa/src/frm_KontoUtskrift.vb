@@ -71,7 +71,7 @@ Public Class frm_KontoUtskrift
         ' The opening balance sums Hon for all kept lines dated before cboFra, and Faktura.RestBel
         ' for codes 3100, 3110 and 3120. Each UNION branch returns one row with the other column
         ' NULL, and the loop adds both rows, treating NULL as 0.
-        Dim Qh = "SELECT SUM(Journal.Hon) AS Hon, NULL AS Restbel " & _
+        Dim sSQL = "SELECT SUM(Journal.Hon) AS Hon, NULL AS Restbel " & _
                   "FROM Journal LEFT OUTER JOIN Faktura ON Journal.FaktID = Faktura.ID " & _
                   "WHERE (Journal.Slettet = 0) AND (Journal.KID = " & ID & ") AND (Journal.Kode IN (1010, 1015, 1020, 1030, 1040, 3100, 3110, 3120)) " & _
                   "AND (Journal.Dato < " & sqlDato(cboFra.Value) & ")" & _
@@ -81,7 +81,7 @@ Public Class frm_KontoUtskrift
                   "WHERE (Journal.Slettet = 0) AND (Journal.KID = " & ID & ") AND (Journal.Kode IN (3100, 3110, 3120)) " & _
                   "AND (Journal.Dato < " & sqlDato(cboFra.Value) & ")"
         Rs1 = New Recordset
-        Rs1.Open(Qh, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+        Rs1.Open(sSQL, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If Not Rs1.EOF Then
             Do Until Rs1.EOF
                 SaldoHon += IIf(IsDBNull(Rs1.Fields("Hon").Value), 0, Rs1.Fields("Hon").Value)
@@ -116,7 +116,7 @@ Public Class frm_KontoUtskrift
         ' with their RestBel. The second holds kept 1010 to 1040 lines without RestBel. The third
         ' holds deleted 1030 or 100000 lines, and the fourth kept 100000 lines, both without
         ' amounts, so they add 0 to the totals. BETWEEN includes both end dates.
-        Qh = "SELECT Journal.ID, Journal.LinkID, Faktura.Nr, Journal.Kode, Journal.Dato, Journal.Tekst, Journal.Hon, Faktura.RestBel, " & _
+        sSQL = "SELECT Journal.ID, Journal.LinkID, Faktura.Nr, Journal.Kode, Journal.Dato, Journal.Tekst, Journal.Hon, Faktura.RestBel, " & _
                 "Faktura.BetDato, Faktura.BankDato " & _
                 "FROM Journal LEFT OUTER JOIN Faktura ON Journal.FaktID = Faktura.ID " & _
                 "WHERE (Journal.Slettet = 0) AND (Journal.KID = " & ID & ") AND (Journal.Kode IN (3100, 3110, 3120)) AND (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " And " & sqlDato(cboTil.Value) & ")" & _
@@ -137,9 +137,9 @@ Public Class frm_KontoUtskrift
                 "WHERE (Journal.Slettet = 0) AND (Journal.KID = " & ID & ") AND (Journal.Kode IN (100000)) AND (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " And " & sqlDato(cboTil.Value) & ")"
         ' Rows are ordered by journal ID first, so they follow entry order rather than strict date
         ' order.
-        Qh += " ORDER BY Journal.ID, Journal.Dato"
+        sSQL += " ORDER BY Journal.ID, Journal.Dato"
         Rs1 = New Recordset
-        Rs1.Open(Qh, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+        Rs1.Open(sSQL, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         Do Until Rs1.EOF
             sRow = sTable.NewRow
             ' Non-numeric or null values become 0, so the period sums never meet DBNull. Dato and
@@ -185,7 +185,7 @@ Public Class frm_KontoUtskrift
         SaldoHon = 0
         SaldoRest = 0
 
-        Qh = "SELECT SUM(Journal.Hon) AS Hon, NULL AS Restbel " & _
+        sSQL = "SELECT SUM(Journal.Hon) AS Hon, NULL AS Restbel " & _
                   "FROM Journal LEFT OUTER JOIN Faktura ON Journal.FaktID = Faktura.ID " & _
                   "WHERE (Journal.Slettet = 0) AND (Journal.KID = " & ID & ") AND (Journal.Kode IN (1010, 1015, 1020, 1030, 1040, 3100, 3110, 3120)) " & _
                   "AND (Journal.Dato > " & sqlDato(cboTil.Value) & ")" & _

@@ -318,11 +318,11 @@ Public Class frm_Main
             ' Not an MDI child: it is owned by the main form and opened maximized.
             Case "Omsetningsskjema"
                 If CheckIfIsLoaded("Oms", True) = False Then
-                    Dim frm_Tot4 As New frm_Oms
-                    frm_Tot4.WindowState = FormWindowState.Maximized
-                    frm_Tot4.Tag = "Oms"
-                    frm_Tot4.Show(Me)
-                    frm_Tot4.Focus()
+                    Dim frmOms As New frm_Oms
+                    frmOms.WindowState = FormWindowState.Maximized
+                    frmOms.Tag = "Oms"
+                    frmOms.Show(Me)
+                    frmOms.Focus()
                 End If
             Case "VisOcrinnlesninger"
 
@@ -569,11 +569,11 @@ Public Class frm_Main
     End Sub
 
     Private Sub kGrid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kGrid.Click
-        Dim lngItem As Janus.Windows.GridEX.GridEXSelectedItem
-        For Each lngItem In kGrid.SelectedItems
+        Dim selItem As Janus.Windows.GridEX.GridEXSelectedItem
+        For Each selItem In kGrid.SelectedItems
             ' With several rows selected, the last one wins for txtID and Kunde.ID.
-            txtID.Text = lngItem.GetRow.Cells(0).Value
-            Kunde.ID = lngItem.GetRow.Cells(0).Value
+            txtID.Text = selItem.GetRow.Cells(0).Value
+            Kunde.ID = selItem.GetRow.Cells(0).Value
             Wkr.SettBruker(Wkr.ID)
 
             ' The refresh flags are raised only for forms that are open at this moment.
@@ -599,9 +599,9 @@ Public Class frm_Main
         ' reused for each selected row.
         On Error Resume Next
         Dim f As New frm_Kontakt
-        Dim lngItem As Janus.Windows.GridEX.GridEXSelectedItem
-        For Each lngItem In kGrid.SelectedItems
-            f.ID = lngItem.GetRow.Cells(0).Value
+        Dim selItem As Janus.Windows.GridEX.GridEXSelectedItem
+        For Each selItem In kGrid.SelectedItems
+            f.ID = selItem.GetRow.Cells(0).Value
             f.ShowDialog()
             FillGrid()
         Next
@@ -609,7 +609,7 @@ Public Class frm_Main
     End Sub
 
     Private Sub FillGrid()
-        Dim tbx As String = ""
+        Dim sSQL As String = ""
         Dim rst As New ADODB.Recordset
 
         ' Needs a selected item, because a SelectedIndex of -1 fails on Items.Item. A value of -1
@@ -619,12 +619,12 @@ Public Class frm_Main
         If iGrp = KundeGruppe.GruppeAlle Then
             ' Kontakt.ID must stay the first column. kGrid_Click and kGrid_DoubleClick read the
             ' customer ID from Cells(0).
-            tbx = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma FROM Kontakt WHERE (((Kontakt.KundeGruppe) >= 0)) ORDER BY Kontakt.Firma"
+            sSQL = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma FROM Kontakt WHERE (((Kontakt.KundeGruppe) >= 0)) ORDER BY Kontakt.Firma"
         Else
-            tbx = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma FROM Kontakt WHERE (((Kontakt.KundeGruppe) = " & iGrp & ")) ORDER BY Kontakt.Firma"
+            sSQL = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma FROM Kontakt WHERE (((Kontakt.KundeGruppe) = " & iGrp & ")) ORDER BY Kontakt.Firma"
         End If
 
-        rst.Open(tbx, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        rst.Open(sSQL, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Dim da As System.Data.OleDb.OleDbDataAdapter = New System.Data.OleDb.OleDbDataAdapter()
         Dim ds As New DataSet()
         ' Copies the ADODB recordset rows into a DataTable named "result", and the grid binds to

@@ -61,9 +61,9 @@ Public Class frm_MatGrupper
     End Sub
 
     Private Sub Grid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.Click
-        For Each Ivar As Janus.Windows.GridEX.GridEXSelectedItem In Grid.SelectedItems
+        For Each selItem As Janus.Windows.GridEX.GridEXSelectedItem In Grid.SelectedItems
             ' Cells(0) is read as the group ID, so the grid layout must keep the ID column first.
-            txtID.Text = Ivar.GetRow().Cells(0).Value
+            txtID.Text = selItem.GetRow().Cells(0).Value
         Next
     End Sub
 End Class
