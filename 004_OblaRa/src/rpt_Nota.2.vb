@@ -128,23 +128,23 @@ Partial Public Class rpt_Nota
     Private Sub SettGrafikk(ByVal oTann As DataDynamics.ActiveReports.Picture, ByVal Kode As Long)
 
         Select Case Kode
-            Case 26500
+            Case oKodeBroledd
                 oTann.Image = My.Resources.ico111.ToBitmap
-            Case 26400
+            Case oKodeBropillar
                 oTann.Image = My.Resources.ico102.ToBitmap
-            Case 28200
+            Case oKodeImplantat
                 oTann.Image = My.Resources.ico105.ToBitmap
-            Case 26300
+            Case oKodeKrone
                 oTann.Image = My.Resources.ico106.ToBitmap
-            Case 26100
+            Case oKodePorselen
                 oTann.Image = My.Resources.ico108.ToBitmap
-            Case 26000
+            Case oKodeGull
                 oTann.Image = My.Resources.ico104.ToBitmap
-            Case 26200
+            Case oKodeProtese
                 oTann.Image = My.Resources.ico109.ToBitmap
-            Case 28000
+            Case oKodeEx
                 oTann.Image = My.Resources.ico103.ToBitmap
-            Case 10300
+            Case oKodeManglende
                 oTann.Image = My.Resources.ico107.ToBitmap
             Case Else
                 ' Any code not listed falls back to the default icon.

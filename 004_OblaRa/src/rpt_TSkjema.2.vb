@@ -32,23 +32,23 @@ Partial Public Class rpt_TSkjema
         ' Each case picks an icon resource by number. The resource numbers are not in code order,
         ' so check the pairing when adding or moving a case.
         Select Case Kode
-            Case 26500
+            Case oKodeBroledd
                 oTann.Picture = Support.LoadResPicture(111, LoadResConstants.ResIcon)
-            Case 26400
+            Case oKodeBropillar
                 oTann.Picture = Support.LoadResPicture(102, LoadResConstants.ResIcon)
-            Case 28200
+            Case oKodeImplantat
                 oTann.Picture = Support.LoadResPicture(105, LoadResConstants.ResIcon)
-            Case 26300
+            Case oKodeKrone
                 oTann.Picture = Support.LoadResPicture(106, LoadResConstants.ResIcon)
-            Case 26100
+            Case oKodePorselen
                 oTann.Picture = Support.LoadResPicture(108, LoadResConstants.ResIcon)
-            Case 26000
+            Case oKodeGull
                 oTann.Picture = Support.LoadResPicture(104, LoadResConstants.ResIcon)
-            Case 26200
+            Case oKodeProtese
                 oTann.Picture = Support.LoadResPicture(109, LoadResConstants.ResIcon)
-            Case 28000
+            Case oKodeEx
                 oTann.Picture = Support.LoadResPicture(103, LoadResConstants.ResIcon)
-            Case 10300  'Hudfarge
+            Case oKodeManglende  'Hudfarge
                 oTann.Picture = Support.LoadResPicture(107, LoadResConstants.ResIcon)
             ' Any code not listed above, including 0 and negative values, falls through to picture
             ' 110. A new treatment code shows that picture until it gets its own case.
