@@ -46,7 +46,7 @@ Partial Public Class frm_Nota
                 ' Statuses 6, 8, 9, 10 and 12 lock the whole order and turn "Lagre/Lukk" into
                 ' "Lukk". Status 7 only disables GroupBox1. Every other status stays editable.
                 Select Case lStatusID
-                    Case 6, 8, 9, 10, 12
+                    Case Ordrestatus.nFakturert, Ordrestatus.nKreditert, Ordrestatus.nSlettet, Ordrestatus.nFaktBetalt, Ordrestatus.nFaktTap
                         IsReadOnly = True
                         TBar.Tools.Item("Lukk").SharedProps.Caption = "Lukk"
                         RsStatus = New ADODB.Recordset
@@ -68,16 +68,16 @@ Partial Public Class frm_Nota
                         GroupBox1.Enabled = False
                         txtNotaTekst.ReadOnly = True
                         txtRef.ReadOnly = True
-                        If lStatusID = 7 Then
+                        If lStatusID = Ordrestatus.nKreditNota Then
                             Me.Text = "Kreditnota - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
-                        ElseIf lStatusID = 8 Then
+                        ElseIf lStatusID = Ordrestatus.nKreditert Then
                             Me.Text = "Kreditert ordre - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
                         ElseIf BNum(rsNota.Fields("Jobbnr").Value) > 0 Then
                             Me.Text = "Ordre - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
                         Else
                             Me.Text = "Ny Ordre - [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
                         End If
-                    Case 7
+                    Case Ordrestatus.nKreditNota
                         RsStatus = New ADODB.Recordset
                         RsStatus.Open("Select * From OrdreStatus Where StatusID =" & rsNota.Fields("StatusID").Value & " Order By StatusID", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                         If RsStatus.EOF = False Then
@@ -113,9 +113,9 @@ Partial Public Class frm_Nota
                     GroupBox1.Enabled = False
                     txtNotaTekst.ReadOnly = True
                     txtNotater.ReadOnly = True
-                    If lStatusID = 7 Then
+                    If lStatusID = Ordrestatus.nKreditNota Then
                         Me.Text = "Kreditnota - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
-                    ElseIf lStatusID = 8 Then
+                    ElseIf lStatusID = Ordrestatus.nKreditert Then
                         Me.Text = "Kreditert ordre - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
                     Else
                         Me.Text = "Ordre - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"

@@ -72,11 +72,11 @@ Public Class frm_NotaOversikt
             Case "Slett Nota"
                 ' Deleting only sets StatusID 9, which the "<Vis alle>" query hides. The order's
                 ' Timebok rows are removed in the same transaction.
-                If BNum(Me.txtID.Text) > 0 And BNum(Me.txtStatusID.Text) < 6 Then
+                If BNum(Me.txtID.Text) > 0 And BNum(Me.txtStatusID.Text) < Ordrestatus.nFakturert Then
 
                     If MessageBox.Show("Ønsker du å slette denne ordre?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                         LabCon.BeginTrans()
-                        LabCon.Execute("Update TSkjema set StatusID=" & 9 & " Where ID=" & Me.txtID.Text)
+                        LabCon.Execute("Update TSkjema set StatusID=" & Ordrestatus.nSlettet & " Where ID=" & Me.txtID.Text)
                         LabCon.Execute("Delete From Timebok Where TSkjemaID=" & BNum(Me.txtID.Text))
 
                         LabCon.CommitTrans()
@@ -91,7 +91,7 @@ Public Class frm_NotaOversikt
                 End If
             Case "Krediter Nota"
                 ' Only orders in status 6 or 10 can be credited.
-                If BNum(Me.txtID.Text) > 0 And (BNum(Me.txtStatusID.Text) = 6 Or BNum(Me.txtStatusID.Text) = 10) Then
+                If BNum(Me.txtID.Text) > 0 And (BNum(Me.txtStatusID.Text) = Ordrestatus.nFakturert Or BNum(Me.txtStatusID.Text) = Ordrestatus.nFaktBetalt) Then
                     If MessageBox.Show("Ønsker du å kreditere denne ordre?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                         ' A result of 0 means the order was not found, and then nothing opens.
                         Ordre.ID = LagKreditnota(CLng(Me.txtID.Text))
@@ -144,7 +144,7 @@ Public Class frm_NotaOversikt
                 Dim faktid As Long = Skjema.FaktIDAvSkjemaID(CLng(Me.txtID.Text))
                 If faktid > 0 Then
                     Cursor.Current = Cursors.WaitCursor
-                    If GetNotaStatus(CLng(Me.txtID.Text)) = 8 Then
+                    If GetNotaStatus(CLng(Me.txtID.Text)) = Ordrestatus.nKreditert Then
                         PrintFaktura(faktid, True, False, True, False)
                     Else
                         PrintFaktura(faktid, True, True, True, False)
@@ -201,7 +201,7 @@ Public Class frm_NotaOversikt
                         "Worker ON TSkjema.WID = Worker.ID LEFT OUTER JOIN " & _
                         "Kontakt ON TSkjema.KID = Kontakt.ID LEFT OUTER JOIN " & _
                         "OrdreStatus ON TSkjema.StatusID = OrdreStatus.StatusID " & _
-                        "WHERE (TSkjema.StatusID > 0) AND TSkjema.StatusID <> " & 9 & _
+                        "WHERE (TSkjema.StatusID > 0) AND TSkjema.StatusID <> " & Ordrestatus.nSlettet & _
                         " AND TSkjema.KID " & sKunde & " ORDER BY TSkjema.JobbNr DESC"
             Else
                 sql = "SELECT TSkjema.ID, TSkjema.KID, TSkjema.JobbNr, TSkjema.Arbeid, TSkjema.PasNavn, Kontakt.Firma, TSkjema.[Sum], " & _
@@ -224,7 +224,7 @@ Public Class frm_NotaOversikt
                            "Worker ON TSkjema.WID = Worker.ID LEFT OUTER JOIN " & _
                            "Kontakt ON TSkjema.KID = Kontakt.ID LEFT OUTER JOIN " & _
                            "OrdreStatus ON TSkjema.StatusID = OrdreStatus.StatusID " & _
-                           "WHERE (TSkjema.StatusID > 0) AND TSkjema.StatusID <> " & 9 & _
+                           "WHERE (TSkjema.StatusID > 0) AND TSkjema.StatusID <> " & Ordrestatus.nSlettet & _
                            " AND TSkjema.KID " & sKunde & " ORDER BY TSkjema.JobbNr DESC"
             MessageBox.Show("En feil oppsto. Ordreoversikt kjører uten statusfiltrering", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -262,18 +262,18 @@ Public Class frm_NotaOversikt
         ' "Slett Nota" and "Krediter Nota". Reordering that AddRange changes which buttons this
         ' toggles. Keep these cases in step with the status checks in Tbar_ToolClick.
         Select Case BNum(Me.txtStatusID.Text)
-            Case 6
+            Case Ordrestatus.nFakturert
                 Me.Tbar.Tools(0).SharedProps.Enabled = False
                 Me.Tbar.Tools(1).SharedProps.Enabled = True
-            Case 8
+            Case Ordrestatus.nKreditert
                 Me.Tbar.Tools(0).SharedProps.Enabled = False
                 Me.Tbar.Tools(1).SharedProps.Enabled = False
-            Case 1, 2, 3, 4, 5
+            Case Ordrestatus.nInnmeldt, Ordrestatus.nPaabegynt, Ordrestatus.nKlarTilFakturering, Ordrestatus.nPrisTilbud, Ordrestatus.nOmgjoring
                 Me.Tbar.Tools(0).SharedProps.Enabled = True
                 Me.Tbar.Tools(1).SharedProps.Enabled = False
             ' Only crediting is enabled here, and the delete button stays as the previous status
             ' left it.
-            Case 10 '? Ikke helt sikker her....
+            Case Ordrestatus.nFaktBetalt '? Ikke helt sikker her....
                 Me.Tbar.Tools(1).SharedProps.Enabled = True
             Case Else
                 Me.Tbar.Tools(0).SharedProps.Enabled = False

@@ -775,7 +775,7 @@ feil:
                     ' Status 3 orders are only staged in SamleFaktura and collected into one
                     ' invoice per customer later. Status 7 orders get their own invoice or credit
                     ' note at once through LagFaktura2.
-                    If BNum(Fakt.Fields("StatusID").Value) = 3 Then '03.03
+                    If BNum(Fakt.Fields("StatusID").Value) = mod_Main.Ordrestatus.nKlarTilFakturering Then '03.03
                         ' The loop position i is passed, not the order ID. LagSamleFaktura2 and
                         ' LagFaktura2 both read jID at that position themselves.
                         LagSamleFaktura2(i) 'Sjekker først rabatt
@@ -786,7 +786,7 @@ feil:
                         k = k + 1
                         ReDim Preserve OrdreFakt(k)
                         OrdreFakt(k).OrdreID = CInt(FaktSum)
-                    ElseIf BNum(Fakt.Fields("StatusID").Value) = 7 Then
+                    ElseIf BNum(Fakt.Fields("StatusID").Value) = mod_Main.Ordrestatus.nKreditNota Then
 
                         LagFaktura2(i)
                     End If

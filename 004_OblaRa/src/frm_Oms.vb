@@ -235,9 +235,9 @@ Friend Class frm_Oms
                 lStatus = IIf(IsDBNull(oRs.Fields("StatusID").Value), 0, oRs.Fields("StatusID").Value)
                 If oRs.Fields("Kode").Value = 4000 Then
                     Select Case lStatus
-                        Case 1, 2, 3
-                        Case 6
-                        Case 10
+                        Case Ordrestatus.nInnmeldt, Ordrestatus.nPaabegynt, Ordrestatus.nKlarTilFakturering
+                        Case Ordrestatus.nFakturert
+                        Case Ordrestatus.nFaktBetalt
                     End Select
 
                 ElseIf oRs.Fields("Kode").Value = 110000 Then

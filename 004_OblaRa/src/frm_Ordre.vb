@@ -52,7 +52,7 @@ Public Class frm_Ordre
                 PasientID = rsNota.Fields("PasientID").Value
                 Status = rsNota.Fields("StatusID").Value
                 Select Case Status
-                    Case 6, 7, 9, 10   'Fakturert og kreditert, Bestilt varer er bestilt og ordre er fakturert/kreditert
+                    Case Ordrestatus.nFakturert, Ordrestatus.nKreditNota, Ordrestatus.nSlettet, Ordrestatus.nFaktBetalt   'Fakturert og kreditert, Bestilt varer er bestilt og ordre er fakturert/kreditert
                         'Endre Status label
                         rs1 = New Recordset
                         rs1.Open("Select * From OrdreStatus Where StatusID =" & rsNota.Fields("StatusID").Value & " Order By StatusID", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
@@ -72,13 +72,13 @@ Public Class frm_Ordre
                         ' description together.
                         GroupBox1.Enabled = False
                         txtNotaTekst.ReadOnly = True
-                        If Status = 7 Then
+                        If Status = Ordrestatus.nKreditNota Then
                             Me.Text = "Kreditnota - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
                         Else
                             Me.Text = "Ordre - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
                         End If
                     ' A credited nota gets its status item but keeps the edit buttons enabled.
-                    Case 8  'Kreditert nota
+                    Case Ordrestatus.nKreditert  'Kreditert nota
                         rs1 = New Recordset
                         rs1.Open("Select * From OrdreStatus Where StatusID =" & rsNota.Fields("StatusID").Value & " Order By StatusID", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
                         If Not rs1.EOF Then

@@ -20,7 +20,7 @@ Partial Public Class rpt_Nota
 
         ' Status 4 marks a price request, so the heading also names a price quote.
         Select Case OrdreStatus
-            Case 4 ' Prisanmodning
+            Case mod_Main.Ordrestatus.nPrisTilbud ' Prisanmodning
                 Label1.Text = "Ordre/Pristilbud"
             Case Else
                 Label1.Text = "Ordre"
