@@ -165,7 +165,7 @@ Partial Public Class frm_Nota
 
         If ID > 0 Then
             rs1 = New Recordset
-            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & 110000L & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             If Not rs1.EOF Then
                 Do While Not rs1.EOF
                     Pris = IIf(IsDBNull(rs1.Fields("Pris").Value), 0, rs1.Fields("Pris").Value)
@@ -227,7 +227,7 @@ Partial Public Class frm_Nota
         ' Sum is rebuilt from the stored Hon of the product lines, not from the totals boxes, and
         ' excludes VAT. For example, lines with Hon 900 and 300 give Sum 1200. No lines gives a
         ' Null sum, which is stored as 0.
-        rs1.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & 110000L & "))", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+        rs1.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If Not rs1.EOF Then
             If IsDBNull(rs1.Fields("SumOfHon").Value) Then
                 rsNota.Fields("Sum").Value = 0
@@ -288,7 +288,7 @@ Partial Public Class frm_Nota
             TotalHon = Skjema.Regn_TotalHon(ID)
             Rabatt = FinnKundeRabatt(rsNota.Fields("KID").Value, TotalHon)
             rs1 = New Recordset
-            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & 110000L & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             If Not rs1.EOF Then
                 LabCon.BeginTrans()
                 Do While Not rs1.EOF

@@ -201,7 +201,7 @@ Partial Public Class frm_Nota
             GridP.DatabaseName = ConStr
             ' GridP shows only Journal rows with Kode 110000. GridM below lists the materials of
             ' every Journal row of this order through LinkID, whatever its Kode.
-            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & 110000 & "))"
+            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & oKodeVare & "))"
             ' HoldFields is called before each Rebind so the columns defined for the grid are kept
             ' when the new source is bound.
             GridP.HoldFields()
@@ -228,7 +228,7 @@ Partial Public Class frm_Nota
             Summer()
             GridP.DatabaseName = ConStr
             ' A new form binds to TSkjemaID 0, so the grid lists whatever rows carry that ID.
-            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=0) AND ((Journal.Kode)=" & 110000 & "))"
+            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=0) AND ((Journal.Kode)=" & oKodeVare & "))"
             GridP.HoldFields()
             GridP.Rebind()
 

@@ -413,7 +413,7 @@ Public Class frm_NotaOversikt
             Dim jourDs As New ADODB.Recordset
             ' Only the first Kode 4000 line is copied, and its amounts are not negated. Its Tekst
             ' is replaced and refers to the credit note's own job number.
-            jourDs.Open("Select * From Journal Where Kode=" & 4000L & " And TSkjemaID=" & tskjemaDs.Fields("ID").Value, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            jourDs.Open("Select * From Journal Where Kode=" & oKodeTSkjema & " And TSkjemaID=" & tskjemaDs.Fields("ID").Value, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not jourDs.EOF Then
                 JournalDs.AddNew()
                 For i As Int16 = 0 To (jourDs.Fields.Count - 1)
@@ -454,7 +454,7 @@ Public Class frm_NotaOversikt
             jourDs = New ADODB.Recordset
             ' Each Kode 110000 line is copied with Ant, Hon and MvaBel negated, while Pris keeps
             ' its sign.
-            jourDs.Open("Select * From Journal Where Kode=" & 110000L & " And TSkjemaID=" & tskjemaDs.Fields("ID").Value, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            jourDs.Open("Select * From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & tskjemaDs.Fields("ID").Value, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not jourDs.EOF Then
                 Do While Not jourDs.EOF
                     JournalDs.AddNew()

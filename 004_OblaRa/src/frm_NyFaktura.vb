@@ -54,7 +54,7 @@ Friend Class frm_NyFaktura
         rs.Open("Select * From Journal Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs.Fields("WID").Value = Wkr.ID
-        rs.Fields("Kode").Value = 3100L
+        rs.Fields("Kode").Value = oKodeFaktura
         ' Stored as already invoiced, so the summary line never shows up in the open list, which
         ' requires Fakturert=0.
         rs.Fields("Fakturert").Value = -1
@@ -139,9 +139,9 @@ Friend Class frm_NyFaktura
         ' Kontant gives code 1010 and Bank/Kort gives 1015. optBet0 starts checked, so 1010 is the
         ' default.
         If optBet0.Checked Then
-            Rs.Fields("Kode").Value = 1010L
+            Rs.Fields("Kode").Value = oKodeKontant
         ElseIf optBet1.Checked Then
-            Rs.Fields("Kode").Value = 1015L
+            Rs.Fields("Kode").Value = oKodeKort
         End If
         ' A payment line is never stored as positive. A total of 500 is written as -500, and a
         ' total of -200 stays -200.

@@ -177,7 +177,7 @@ feil:
 
                 KID = mod_Main.Kunde.KundeIDAvTSkjemaID(jID(i))
                 Ordre = New ADODB.Recordset
-                Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(i) & ") AND ((Journal.Kode)=" & 110000L & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(i) & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not Ordre.EOF Then
                     Beløp = IIf(IsDBNull(Ordre.Fields("SumOfHon").Value) = True, 0, Ordre.Fields("SumOfHon").Value)
                 Else
@@ -276,7 +276,7 @@ feil:
                         Jrn.Fields("TSkjemaID").Value = jID(i)
                         Jrn.Fields("Hon").Value = RabHon * -1
                         Jrn.Fields("KID").Value = KID
-                        Jrn.Fields("Kode").Value = 1050L
+                        Jrn.Fields("Kode").Value = oKodeRab
                         Jrn.Fields("JobbNr").Value = mod_Main.Skjema.NoAvID(jID(i))
                         Jrn.Fields("Tekst").Value = "Rabatt Kr " & VB6.Format(RabHon * -1, "Fixed")
                         Jrn.Update()
@@ -300,12 +300,12 @@ feil:
                     ' Only an invoice gets a due date and RestBel. A credit note is flagged with
                     ' Kredit -1 instead.
                     If Ordrestatus = Ordrestatus.nKlarTilFakturering Then
-                        Jrn.Fields("Kode").Value = 3100L
+                        Jrn.Fields("Kode").Value = oKodeFaktura
                         Jrn.Fields("Tekst").Value = "Spesifisert Faktura nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(FaktTot, "Fixed")
                         Fakt.Fields("Forfall").Value = dFormat(DateAdd(DateInterval.Day, FaktForfall, Now))
                         Fakt.Fields("RestBel").Value = FaktTot
                     Else
-                        Jrn.Fields("Kode").Value = 3120L
+                        Jrn.Fields("Kode").Value = oKodeKreditnota
                         Jrn.Fields("Tekst").Value = "Spesifisert Kreditnota nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(FaktTot, "Fixed")
                         Fakt.Fields("Hon").Value = FaktTot
                         Fakt.Fields("Kredit").Value = -1
@@ -558,7 +558,7 @@ feil:
 
             KID = mod_Main.Kunde.KundeIDAvTSkjemaID(jID(i))
             Ordre = New ADODB.Recordset
-            Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(i) & ") AND ((Journal.Kode)=" & 110000L & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(i) & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Ordre.EOF Then
                 Beløp = IIf(IsDBNull(Ordre.Fields("SumOfHon").Value) = True, 0, Ordre.Fields("SumOfHon").Value)
             Else
@@ -621,7 +621,7 @@ feil:
                     Jrn.Fields("TSkjemaID").Value = jID(i)
                     Jrn.Fields("Hon").Value = RabHon * -1
                     Jrn.Fields("KID").Value = KID
-                    Jrn.Fields("Kode").Value = 1050L
+                    Jrn.Fields("Kode").Value = oKodeRab
                     Jrn.Fields("JobbNr").Value = mod_Main.Skjema.NoAvID(jID(i))
                     Jrn.Fields("Tekst").Value = "Rabatt Kr " & VB6.Format(RabHon * -1, "Fixed")
                     Jrn.Update()
@@ -643,12 +643,12 @@ feil:
                 Fakt.Fields("Dato").Value = dFormat(Now)
                 Fakt.Fields("Hon").Value = FaktTot
                 If Ordrestatus = Ordrestatus.nKlarTilFakturering Then
-                    Jrn.Fields("Kode").Value = 3100L
+                    Jrn.Fields("Kode").Value = oKodeFaktura
                     Jrn.Fields("Tekst").Value = "Spesifisert Faktura nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(FaktTot, "Fixed")
                     Fakt.Fields("Forfall").Value = dFormat(DateAdd(DateInterval.Day, FaktForfall, Now))
                     Fakt.Fields("RestBel").Value = FaktTot
                 Else
-                    Jrn.Fields("Kode").Value = 3120L
+                    Jrn.Fields("Kode").Value = oKodeKreditnota
                     Jrn.Fields("Tekst").Value = "Spesifisert Kreditnota nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(FaktTot, "Fixed")
                     Fakt.Fields("Hon").Value = FaktTot
                     Fakt.Fields("Kredit").Value = -1
@@ -934,7 +934,7 @@ feil:
                         ' Prepayments are code 1030 journal lines with CodeX 1 that are not yet
                         ' invoiced for this customer. The user is only asked when their sum is
                         ' below zero.
-                        SamleRec4.Open("Select * From Journal Where Kode=" & 1030L & " AND CodeX=1 AND KID=" & SamleRec2.Fields("KID").Value & " AND Fakturert=0", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                        SamleRec4.Open("Select * From Journal Where Kode=" & oKodeBank & " AND CodeX=1 AND KID=" & SamleRec2.Fields("KID").Value & " AND Fakturert=0", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                         Do While Not SamleRec4.EOF
                             AkontoHon = AkontoHon + BNum(SamleRec4.Fields("Hon").Value)
                             SamleRec4.MoveNext()
@@ -952,7 +952,7 @@ feil:
                                         ' RestBel is 805.
                                         FaktIDHon(j).AkontoHon = AkontoHon
                                         '6.04.02 Akonto sett inn i journal altså 1030 linje med komp kode
-                                        mod_Main.LabCon.Execute("Update Journal Set Fakturert=-1, FaktID=" & FaktID & " Where KID=" & SamleRec2.Fields("KID").Value & " AND Kode=" & 1030L & " And Codex=1")
+                                        mod_Main.LabCon.Execute("Update Journal Set Fakturert=-1, FaktID=" & FaktID & " Where KID=" & SamleRec2.Fields("KID").Value & " AND Kode=" & oKodeBank & " And Codex=1")
                                     End If
                                 Next
 
@@ -1004,7 +1004,7 @@ feil:
                                     SamleRec.Fields("MvaSats").Value = 0
                                 End If
                                 SamleRec.Fields("KID").Value = WFakt.Fields("KID").Value
-                                SamleRec.Fields("Kode").Value = 2500
+                                SamleRec.Fields("Kode").Value = oKodeGebyr
                                 SamleRec.Fields("Tekst").Value = "Gebyr på Faktura nr. " & WFakt.Fields("Nr").Value & " " & Format(mod_Main.Firm.FaktGebyr, "Currency")
                                 SamleRec.Update()
 
@@ -1039,7 +1039,7 @@ feil:
                             SamleRec.Fields("Pris").Value = BNum(WFakt.Fields("Hon").Value)
                             SamleRec.Fields("Hon").Value = BNum(WFakt.Fields("Hon").Value)
                             SamleRec.Fields("KID").Value = WFakt.Fields("KID").Value
-                            SamleRec.Fields("Kode").Value = 3100L
+                            SamleRec.Fields("Kode").Value = oKodeFaktura
                             SamleRec.Fields("Tekst").Value = "Spesifisert Faktura nr. " & WFakt.Fields("Nr").Value & " " & Format(WFakt.Fields("Hon").Value, "Currency")
                             SamleRec.Update()
                         End If
@@ -1058,7 +1058,7 @@ feil:
                             SamleRec.Fields("Hon").Value = FaktIDHon(j).MvaRabHon * -1
                             SamleRec.Fields("MvaBel").Value = FaktIDHon(j).MvaRabHon / 100 * mod_Main.Firm.MvaSats * -1
                             SamleRec.Fields("KID").Value = WFakt.Fields("KID").Value
-                            SamleRec.Fields("Kode").Value = 1060L
+                            SamleRec.Fields("Kode").Value = oKodeMvaRab
                             SamleRec.Fields("Tekst").Value = "Avgiftspliktig rabatt på Samlefaktura nr. " & WFakt.Fields("Nr").Value
                             SamleRec.Update()
                         End If
@@ -1076,7 +1076,7 @@ feil:
                             SamleRec.Fields("Hon").Value = FaktIDHon(j).NonMvaRabHon * -1
                             SamleRec.Fields("MvaBel").Value = 0
                             SamleRec.Fields("KID").Value = WFakt.Fields("KID").Value
-                            SamleRec.Fields("Kode").Value = 1070L
+                            SamleRec.Fields("Kode").Value = oKodeNonMvaRab
                             SamleRec.Fields("Tekst").Value = "Avgiftsfri rabatt på Samlefaktura nr. " & WFakt.Fields("Nr").Value
                             SamleRec.Update()
                         End If
@@ -1166,7 +1166,7 @@ feil:
 
             KID = mod_Main.Kunde.KundeIDAvTSkjemaID(jID(OrdreID))
             Ordre = New ADODB.Recordset
-            Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(OrdreID) & ") AND ((Journal.Kode)=" & 110000L & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(OrdreID) & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Ordre.EOF Then
                 Beløp = IIf(IsDBNull(Ordre.Fields("SumOfHon").Value) = True, 0, Ordre.Fields("SumOfHon").Value)
             Else
@@ -1187,7 +1187,7 @@ feil:
             Jrn2 = New ADODB.Recordset
             ' This query covers every code 110000 line of the order, whatever its Fakturert or
             ' Slettet value. It gathers line discounts where the Rabatt field is above 0.
-            Jrn2.Open("Select * From Journal Where Kode=" & 110000L & " AND TSkjemaID=" & jID(OrdreID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Jrn2.Open("Select * From Journal Where Kode=" & oKodeVare & " AND TSkjemaID=" & jID(OrdreID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Jrn2.EOF Then
                 SamleRabatt = 0
                 NonMvaRabHon = 0
@@ -1288,7 +1288,7 @@ feil:
                 Fakt.Fields("Dato").Value = dFormat(Now)
                 Fakt.Fields("Hon").Value = FaktTot
                 If Ordrestatus = Ordrestatus.nKlarTilFakturering Then
-                    Jrn.Fields("Kode").Value = 3100L
+                    Jrn.Fields("Kode").Value = oKodeFaktura
                     Jrn.Fields("Tekst").Value = "Spesifisert Faktura nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(FaktTot, "Fixed")
                     Fakt.Fields("Forfall").Value = dFormat(DateAdd(DateInterval.Day, FaktForfall, Now))
                     Fakt.Fields("RestBel").Value = FaktTot
@@ -1299,7 +1299,7 @@ feil:
                     End If
 
                 Else
-                    Jrn.Fields("Kode").Value = 3120L
+                    Jrn.Fields("Kode").Value = oKodeKreditnota
                     Jrn.Fields("Tekst").Value = "Spesifisert Kreditnota nr. " & Fakt.Fields("Nr").Value & " Kr " & VB6.Format(FaktTot, "Fixed")
                     Fakt.Fields("Hon").Value = FaktTot
                     ' Here a credit note also gets RestBel set, unlike in _LagFaktura.
@@ -1328,7 +1328,7 @@ feil:
                     ' Example with SamleRabatt -20 and MvaSats 25: Hon is 20 and MvaBel is 5.
                     Jrn.Fields("MvaBel").Value = (SamleRabatt / 100 * Firm.MvaSats) * -1
                     Jrn.Fields("KID").Value = KID
-                    Jrn.Fields("Kode").Value = 1060L
+                    Jrn.Fields("Kode").Value = oKodeMvaRab
                     Jrn.Fields("Tekst").Value = "Avgiftspliktig rabatt på Samlefaktura nr. " & FaktNr
                     Jrn.Update()
                 End If
@@ -1343,7 +1343,7 @@ feil:
                     Jrn.Fields("Hon").Value = NonMvaRabHon * -1
                     Jrn.Fields("MvaBel").Value = 0
                     Jrn.Fields("KID").Value = KID
-                    Jrn.Fields("Kode").Value = 1070L
+                    Jrn.Fields("Kode").Value = oKodeNonMvaRab
                     Jrn.Fields("Tekst").Value = "Avgiftsfri rabatt på Samlefaktura nr. " & FaktNr
                     Jrn.Update()
                 End If

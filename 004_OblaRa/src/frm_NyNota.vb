@@ -85,7 +85,7 @@ Public Class frm_NyNota
             rs.Open("Select * From Journal Where ID=0", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic)
             rs.AddNew()
             rs.Fields("Dato").Value = dFormat(Now)
-            rs.Fields("Kode").Value = 4000L
+            rs.Fields("Kode").Value = oKodeTSkjema
             rs.Fields("Status").Value = "T"
             rs.Fields("WID").Value = Wkr.ID
             ' -1 is the VB True value; all amounts on this line are zero.
@@ -111,7 +111,7 @@ Public Class frm_NyNota
             '--- ny kode 06.08.2006
             'Legger opp ny timebok for nye ordre med kode 1100-10
             rs0 = New Recordset
-            rs0.Open("Select * From Journal Where Kode=" & 110000 & " And TSkjemaID=" & txtID.Text, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+            rs0.Open("Select * From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & txtID.Text, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             If rs0.EOF = False Then 'Dvs. om den skulle vært non-stand ordre
                 Do While rs0.EOF = False
                     'Legger opp ny timebok hver gang en ny ordre legges inn.

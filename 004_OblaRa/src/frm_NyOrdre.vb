@@ -73,7 +73,7 @@ Public Class frm_NyOrdre
             objJournal.Open("Select * From Journal Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
             objJournal.AddNew()
             objJournal.Fields("Dato").Value = dFormat(Now())
-            objJournal.Fields("Kode").Value = 4000L '*** Kode for testarbeid ***
+            objJournal.Fields("Kode").Value = oKodeTSkjema '*** Kode for testarbeid ***
             objJournal.Fields("Status").Value = "T"
             objJournal.Fields("WID").Value = Wkr.ID
             objJournal.Fields("Fakturert").Value = -1
@@ -99,7 +99,7 @@ Public Class frm_NyOrdre
         If BNum(txtID.Text) > 0 Then
             Dim objRsStd As New ADODB.Recordset
             ' Only template journal lines with this Kode are copied.
-            objRsStd.Open("Select * From Journal Where Kode=" & 110000L & " And TSkjemaID=" & CLng(BNum(txtID.Text)), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            objRsStd.Open("Select * From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & CLng(BNum(txtID.Text)), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             If objRsStd.EOF = False Then
                 While objRsStd.EOF = False

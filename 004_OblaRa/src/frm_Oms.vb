@@ -233,14 +233,14 @@ Friend Class frm_Oms
                 ' A line without a form, where StatusID is NULL from the left join, is treated as
                 ' status 0.
                 lStatus = IIf(IsDBNull(oRs.Fields("StatusID").Value), 0, oRs.Fields("StatusID").Value)
-                If oRs.Fields("Kode").Value = 4000 Then
+                If oRs.Fields("Kode").Value = oKodeTSkjema Then
                     Select Case lStatus
                         Case Ordrestatus.nInnmeldt, Ordrestatus.nPaabegynt, Ordrestatus.nKlarTilFakturering
                         Case Ordrestatus.nFakturert
                         Case Ordrestatus.nFaktBetalt
                     End Select
 
-                ElseIf oRs.Fields("Kode").Value = 110000 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeVare Then
 
 
                     ' Only lines on an invoice that is not a credit note count as invoiced. With
@@ -272,7 +272,7 @@ Friend Class frm_Oms
 
                     End If
 
-                ElseIf oRs.Fields("Kode").Value = 3100 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeFaktura Then
 
                     ' Only a positive remaining balance counts as outstanding. Zero or negative
                     ' balances are skipped.
@@ -280,26 +280,26 @@ Friend Class frm_Oms
                         dTot_Ute += BNum(oRs.Fields("RestBel").Value)
                     End If
 
-                ElseIf oRs.Fields("Kode").Value = 3120 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeKreditnota Then
 
                     dTot_Kreditert += BNum(oRs.Fields("Pris").Value)
 
-                ElseIf oRs.Fields("Kode").Value = 1030 And oRs.Fields("CodeX").Value = 0 Then ' ta med kode 1030 for å få med avdragsbeløp
+                ElseIf oRs.Fields("Kode").Value = oKodeBank And oRs.Fields("CodeX").Value = 0 Then ' ta med kode 1030 for å få med avdragsbeløp
 
                     dTot_Bank += BNum(oRs.Fields("LinjeSum").Value)
 
-                ElseIf oRs.Fields("Kode").Value = 1030 And oRs.Fields("CodeX").Value = 1 Then ' ta med kode 1030 for å få med restbeløp
+                ElseIf oRs.Fields("Kode").Value = oKodeBank And oRs.Fields("CodeX").Value = 1 Then ' ta med kode 1030 for å få med restbeløp
 
                     dTot_Ute += BNum(oRs.Fields("LinjeSum").Value)
 
                     dTot_Bank += BNum(oRs.Fields("LinjeSum").Value)
 
-                ElseIf oRs.Fields("Kode").Value = 1020 Then
+                ElseIf oRs.Fields("Kode").Value = oKodePost Then
                     dTot_Post += BNum(oRs.Fields("LinjeSum").Value)
-                ElseIf oRs.Fields("Kode").Value = 1041 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeTap2 Then
                     ' Code 1041 lines count into the VAT loss total with the opposite sign.
                     dTot_TapMva += -1 * BNum(oRs.Fields("LinjeSum").Value)
-                ElseIf oRs.Fields("Kode").Value = 1060 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeMvaRab Then
                     dTot_RabMva += BNum(oRs.Fields("LinjeSum").Value)
                     ' A discount linked to another line also reduces the invoiced total by the
                     ' same amount. Example: a linked 1060 line of 200 adds 200 to RabMva and
@@ -308,14 +308,14 @@ Friend Class frm_Oms
                         dTot_FaktMva += -1 * BNum(oRs.Fields("LinjeSum").Value)
                     End If
 
-                ElseIf oRs.Fields("Kode").Value = 1070 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeNonMvaRab Then
                     dTot_RabFri += BNum(oRs.Fields("LinjeSum").Value)
                     ' Same rule for discounts without VAT, which work on FaktFri.
                     If BNum(oRs.Fields("LinkID").Value) > 0 Then
                         dTot_FaktFri += -1 * BNum(oRs.Fields("LinjeSum").Value)
                     End If
 
-                ElseIf oRs.Fields("Kode").Value = 2500 Then
+                ElseIf oRs.Fields("Kode").Value = oKodeGebyr Then
                     dTot_Finans += BNum(oRs.Fields("LinjeSum").Value)
                 End If
 

@@ -170,7 +170,7 @@ Public Class frm_Ordre
             Summer()
 
             GridP.DatabaseName = ConStr
-            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & 110000L & "))"
+            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & oKodeVare & "))"
             GridP.HoldFields()
             GridP.Rebind()
 
@@ -192,7 +192,7 @@ Public Class frm_Ordre
             Summer()
             GridP.DatabaseName = ConStr
             ' A new order has no ID yet, so the grid lists only lines with TSkjemaID 0.
-            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=0) AND ((Journal.Kode)=" & 110000L & "))"
+            GridP.RecordSource = "SELECT Journal.ID, Journal.VareNr, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Rabatt, Journal.Hon, Journal.Mva FROM Journal WHERE (((Journal.TSkjemaID)=0) AND ((Journal.Kode)=" & oKodeVare & "))"
             GridP.HoldFields()
             GridP.Rebind()
 
@@ -609,7 +609,7 @@ Public Class frm_Ordre
         ' Sum is rebuilt from the stored Hon of the product lines, not from the totals boxes, and
         ' excludes VAT. For example, lines with Hon 900 and 300 give Sum 1200. No lines gives a
         ' Null sum, which is stored as 0.
-        rs1.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & 110000L & "))", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+        rs1.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & ID & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If Not rs1.EOF Then
             If IsDBNull(rs1.Fields("SumOfHon").Value) Then
                 rsNota.Fields("Sum").Value = 0
@@ -733,7 +733,7 @@ Public Class frm_Ordre
             TotalHon = Skjema.Regn_TotalHon(ID)
             Rabatt = FinnKundeRabatt(rsNota.Fields("KID").Value, TotalHon)
             rs1 = New Recordset
-            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & 110000L & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             If Not rs1.EOF Then
                 LabCon.BeginTrans()
                 Do While Not rs1.EOF
@@ -810,7 +810,7 @@ Public Class frm_Ordre
 
         If ID > 0 Then
             rs1 = New Recordset
-            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & 110000L & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+            rs1.Open("Select ID, Ant, Hon, Pris, Rabatt, Mva, FaktID From Journal Where Kode=" & oKodeVare & " And TSkjemaID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             If Not rs1.EOF Then
                 Do While Not rs1.EOF
                     Pris = IIf(IsDBNull(rs1.Fields("Pris").Value), 0, rs1.Fields("Pris").Value)

@@ -237,8 +237,8 @@ Public Class frm_ProduktNotaEndre
             ' The discount is taken from quantity times price before discount, e.g. 2 * 500 = 1000
             ' at 10% gives Rab 100, booked as Hon -100.
             Dim sum As Double = BNum(txtAntall.Text) * BNum(txtPris.Text)
-            LabCon.Execute("Delete From Journal Where Kode=" & 1060L & " And LinkID=" & ID)
-            LabCon.Execute("Delete From Journal Where Kode=" & 1070L & " And LinkID=" & ID)
+            LabCon.Execute("Delete From Journal Where Kode=" & oKodeMvaRab & " And LinkID=" & ID)
+            LabCon.Execute("Delete From Journal Where Kode=" & oKodeNonMvaRab & " And LinkID=" & ID)
             Dim Rab As Double
             If BNum(txtRabatt.Text) > 0 Then
                 Rab = (sum / 100) * BNum(txtRabatt.Text)
@@ -250,7 +250,7 @@ Public Class frm_ProduktNotaEndre
                 ' percent.
                 rs.Fields("MvaBel").Value = ((rs.Fields("Hon").Value / 100) * Firm.MvaSats)
 
-                xLinje = 1060
+                xLinje = oKodeMvaRab
                 If Rab <> 0 Then
                     Rs1 = New ADODB.Recordset
                     Rs1.Open("Select * From journal Where ID=0", LabCon, 1, 3)
@@ -266,7 +266,7 @@ Public Class frm_ProduktNotaEndre
                     ' rate 25 gives MvaBel -25.
                     Rs1.Fields("MvaBel").Value = (Rab / 100 * Firm.MvaSats) * -1
                     Rs1.Fields("KID").Value = rs.Fields("KID").Value
-                    Rs1.Fields("Kode").Value = 1060L
+                    Rs1.Fields("Kode").Value = oKodeMvaRab
                     Rs1.Fields("Tekst").Value = "Avgiftspliktig rabatt på produkt"
                     Rs1.Update()
                 End If
@@ -276,7 +276,7 @@ Public Class frm_ProduktNotaEndre
                 ' uses Kode 1070.
                 rs.Fields("MvaBel").Value = 0
 
-                xLinje = 1070
+                xLinje = oKodeNonMvaRab
 
                 If Rab <> 0 Then
                     Rs1 = New ADODB.Recordset
@@ -291,7 +291,7 @@ Public Class frm_ProduktNotaEndre
                     Rs1.Fields("Hon").Value = Rab * -1
                     Rs1.Fields("MvaBel").Value = 0
                     Rs1.Fields("KID").Value = rs.Fields("KID").Value
-                    Rs1.Fields("Kode").Value = 1070L
+                    Rs1.Fields("Kode").Value = oKodeNonMvaRab
                     Rs1.Fields("Tekst").Value = "Avgiftsfri rabatt på produkt"
                     Rs1.Update()
                 End If

@@ -159,7 +159,7 @@ Public Class frm_ProduktVelg
                         From_rs.Fields("WID").Value = Wkr.ID
                         From_rs.Fields("TSkjemaID").Value = TSkjemaID
                         From_rs.Fields("Jobbnr").Value = Skjema.NoAvID(TSkjemaID)
-                        From_rs.Fields("Kode").Value = 110000L
+                        From_rs.Fields("Kode").Value = oKodeVare
                         From_rs.Fields("Dato").Value = dFormat(Now)
                         From_rs.Fields("Status").Value = "U"
                         From_rs.Fields("VareNr").Value = BStr(txtVareNr.Text)
@@ -198,7 +198,7 @@ Public Class frm_ProduktVelg
                         ' MvaBel −7.5. Without VAT it gets Kode 1070 with MvaBel 0. No discount
                         ' line is written when Rabattert is 0.
                         If chkMva.Checked Then          'Salgsrabatt
-                            Kode = 1060
+                            Kode = oKodeMvaRab
                             If Not Rabattert = 0 Then
                                 To_rs = New Recordset
                                 To_rs.Open("Select * From journal Where ID=0", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
@@ -215,13 +215,13 @@ Public Class frm_ProduktVelg
                                 To_rs.Fields("Hon").Value = Rabattert * (-1)
                                 To_rs.Fields("MvaBel").Value = ((Rabattert / 100) * Firm.MvaSats) * (-1)
                                 To_rs.Fields("KID").Value = KundeID
-                                To_rs.Fields("Kode").Value = 1060L
+                                To_rs.Fields("Kode").Value = oKodeMvaRab
                                 To_rs.Fields("Tekst").Value = "Avgiftspliktig rabatt på produkt"
 
                                 To_rs.Update()
                             End If
                         Else                                'Materialrabatt
-                            Kode = 1070
+                            Kode = oKodeNonMvaRab
                             To_rs = New Recordset
                             If Not Rabattert = 0 Then
                                 To_rs.Open("Select * From journal Where ID=0", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
@@ -236,7 +236,7 @@ Public Class frm_ProduktVelg
                                 To_rs.Fields("Hon").Value = Rabattert * (-1)
                                 To_rs.Fields("MvaBel").Value = 0
                                 To_rs.Fields("KID").Value = KundeID
-                                To_rs.Fields("Kode").Value = 1070L
+                                To_rs.Fields("Kode").Value = oKodeNonMvaRab
                                 To_rs.Fields("Tekst").Value = "Avgiftsfri rabatt på produkt"
 
                                 To_rs.Update()
@@ -307,7 +307,7 @@ Public Class frm_ProduktVelg
                     From_rs.Fields("WID").Value = Wkr.ID
                     From_rs.Fields("TSkjemaID").Value = TSkjemaID
                     From_rs.Fields("Jobbnr").Value = Skjema.NoAvID(TSkjemaID)
-                    From_rs.Fields("Kode").Value = 110000L
+                    From_rs.Fields("Kode").Value = oKodeVare
                     From_rs.Fields("Dato").Value = dFormat(Now)
                     From_rs.Fields("Status").Value = "U"
                     From_rs.Fields("VareNr").Value = BStr(txtVareNr.Text)
@@ -335,7 +335,7 @@ Public Class frm_ProduktVelg
                     JId = From_rs.Fields("ID").Value    'Linker ID for Journal inn på UtlegTekst
 
                     If chkMva.Checked Then          'Salgsrabatt
-                        Kode = 1060
+                        Kode = oKodeMvaRab
                         If Not Rabattert = 0 Then
                             To_rs = New Recordset
                             To_rs.Open("Select * From journal Where ID=0", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
@@ -350,13 +350,13 @@ Public Class frm_ProduktVelg
                             To_rs.Fields("Hon").Value = Rabattert * (-1)
                             To_rs.Fields("MvaBel").Value = ((Rabattert / 100) * Firm.MvaSats) * (-1)
                             To_rs.Fields("KID").Value = KundeID
-                            To_rs.Fields("Kode").Value = 1060L
+                            To_rs.Fields("Kode").Value = oKodeMvaRab
                             To_rs.Fields("Tekst").Value = "Avgiftspliktig rabatt på produkt"
 
                             To_rs.Update()
                         End If
                     Else                                'Materialrabatt
-                        Kode = 1070
+                        Kode = oKodeNonMvaRab
                         To_rs = New Recordset
                         If Not Rabattert = 0 Then
                             To_rs.Open("Select * From journal Where ID=0", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
@@ -371,7 +371,7 @@ Public Class frm_ProduktVelg
                             To_rs.Fields("Hon").Value = Rabattert * (-1)
                             To_rs.Fields("MvaBel").Value = 0
                             To_rs.Fields("KID").Value = KundeID
-                            To_rs.Fields("Kode").Value = 1070L
+                            To_rs.Fields("Kode").Value = oKodeNonMvaRab
                             To_rs.Fields("Tekst").Value = "Avgiftsfri rabatt på produkt"
 
                             To_rs.Update()

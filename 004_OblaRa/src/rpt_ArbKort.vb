@@ -38,9 +38,9 @@ Public Class rpt_ArbKort
 		iDataSource.SQL = "SELECT Journal.VareNr, Journal.Tekst, Journal_1.VareNr AS [Journal_1.VareNr], Journal_1.Tekst AS [Journal_1.Tekst] " & _
 						"FROM Journal LEFT JOIN Journal AS Journal_1 ON Journal.ID = Journal_1.LinkID " & _
 						"WHERE (((Journal.TSkjemaID)=" & TSkjemaID & ") " & _
-						"AND ((Journal.Kode)=" & 120000 & ")) " & _
+						"AND ((Journal.Kode)=" & oKodeArbeid & ")) " & _
 						"OR (((Journal.TSkjemaID)=" & TSkjemaID & ") " & _
-						"AND ((Journal.Kode)=" & 110000 & " Or (Journal.Kode)=" & 112000 & ") " & _
+						"AND ((Journal.Kode)=" & oKodeVare & " Or (Journal.Kode)=" & oKodeTillegg & ") " & _
 						"AND ((Journal.LinkID)=0));"
 		Me.DataSource = iDataSource
 	End Sub

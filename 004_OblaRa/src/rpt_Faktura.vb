@@ -1129,7 +1129,7 @@ Public Class rpt_Faktura
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' Only Kode 110000 lines count toward the sums. Kode 1050 lines are printed but add
         ' nothing. CDbl throws if Kode is empty or not numeric.
-        If CDbl(txtKode.Text) = 110000 Then
+        If CDbl(txtKode.Text) = oKodeVare Then
             If RabPro > 0 Then
                 If chkMva.Checked Then
                     ' The percentage discount comes off the line amount. For example, Hon 200 with
@@ -1209,7 +1209,7 @@ Feil:
 
         Dim rs As New ADODB.Recordset
         rs.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal " & _
-                "WHERE (((Journal.FaktID)=" & FaktID & ") AND ((Journal.Kode)=" & 110000 & "))", _
+                "WHERE (((Journal.FaktID)=" & FaktID & ") AND ((Journal.Kode)=" & oKodeVare & "))", _
                 LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
             ' Sum() returns NULL when no Kode 110000 lines exist, so that case is stored as 0.
@@ -1239,7 +1239,7 @@ Feil:
         ' prints as several groups.
         ds.SQL = "SELECT Journal.ID AS JournalID, Kontakt.KundeNr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, PostNr.Poststedsnavn, TSkjema.PasNavn, Journal.VareNr, Journal.Batch, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Journal.Rabatt, Journal.Mva, Faktura.ID, Faktura.Nr, Faktura.Dato, Faktura.Forfall, Faktura.Ocr, Journal.Kode, Journal.FaktID, TSkjema.JobbNr" & _
         " FROM PostNr INNER JOIN Kontakt INNER JOIN Faktura INNER JOIN Journal ON Faktura.ID = Journal.FaktID ON Kontakt.ID = Faktura.KID ON PostNr.Postnr = Kontakt.Post INNER JOIN TSkjema ON Journal.TSkjemaID = TSkjema.ID" & _
-        " WHERE (Journal.Kode = " & 110000 & " OR Journal.Kode = " & 1050 & ") AND (Journal.FaktID = " & FaktID & ")" & _
+        " WHERE (Journal.Kode = " & oKodeVare & " OR Journal.Kode = " & oKodeRab & ") AND (Journal.FaktID = " & FaktID & ")" & _
         " ORDER BY Journal.ID, TSkjema.JobbNr"
 
         DataSource = ds

@@ -44,7 +44,7 @@ Public Class rpt_Inkasso
             rptDs.SQL = "SELECT Kontakt.KundeNr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, PostNr.Poststedsnavn, " & _
                      "Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Faktura.ID, Faktura.InkassoDato, Faktura.InkassoForfall, Journal.Kode " & _
                      "FROM (Faktura LEFT JOIN Journal ON Faktura.ID = Journal.FaktID) LEFT JOIN (Kontakt LEFT JOIN PostNr ON Kontakt.Post = PostNr.Postnr) ON Faktura.KID = Kontakt.ID " & _
-                     "WHERE (((Faktura.ID)=" & FaktID & ") AND ((Journal.Kode)=" & 3400L & ")) "
+                     "WHERE (((Faktura.ID)=" & FaktID & ") AND ((Journal.Kode)=" & oKodeSendtInkasso & ")) "
 
             Me.DataSource = rptDs
 

@@ -26,7 +26,7 @@ Public Class rpt_Journal
             ' Ordering by Dato and then ID fixes the order in which the balance builds up.
             sql = "SELECT Journal.*, Hon + MvaBel AS LinjeSum" & _
                 " FROM Journal" & _
-                " WHERE ((((Journal.Kode) IN(1010,1015,1020,1030,1040,3100,3110,3120)) OR ((Journal.Kode)=" & 100000L & "))" & _
+                " WHERE ((((Journal.Kode) IN(1010,1015,1020,1030,1040,3100,3110,3120)) OR ((Journal.Kode)=" & oKodeTekst & "))" & _
                 " AND ((Journal.Slettet)=0) AND ((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & "))" & _
                 " ORDER BY Journal.Dato, Journal.ID"
 

@@ -51,7 +51,7 @@ Partial Public Class rpt_Nota
         VisGrafikk(Wkr.UseGrafikk)
         ' Only lines with Kode 110000, 112000 or 120000 for this form are included, listed in
         ' entry order by ID.
-        DataSource.SQL = "SELECT Journal.ID, Journal.VareNr, Journal.Batch, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Journal.Mva, Journal.MvaSats, Journal.Rabatt, Journal.Kode FROM Journal WHERE (((Journal.Kode) = " & 110000L & " Or (Journal.Kode) = " & 112000L & " Or (Journal.Kode) = " & 120000L & ") And ((Journal.TSkjemaID) = " & TSkjemaID & ")) ORDER BY Journal.ID, Journal.TSkjemaID"
+        DataSource.SQL = "SELECT Journal.ID, Journal.VareNr, Journal.Batch, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Journal.Mva, Journal.MvaSats, Journal.Rabatt, Journal.Kode FROM Journal WHERE (((Journal.Kode) = " & oKodeVare & " Or (Journal.Kode) = " & oKodeTillegg & " Or (Journal.Kode) = " & oKodeArbeid & ") And ((Journal.TSkjemaID) = " & TSkjemaID & ")) ORDER BY Journal.ID, Journal.TSkjemaID"
         Me.DataSource = DataSource
 
         Rs = New ADODB.Recordset

@@ -70,13 +70,13 @@ Public Class rpt_Purring
                 ds.SQL = "SELECT Kontakt.KundeNr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, PostNr.Poststedsnavn, " & _
             "Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Faktura.ID, Faktura.InkassoDato, Faktura.InkassoForfall, Journal.Kode " & _
             "FROM (Faktura LEFT JOIN Journal ON Faktura.ID = Journal.FaktID) LEFT JOIN (Kontakt LEFT JOIN PostNr ON Kontakt.Post = PostNr.Postnr) ON Faktura.KID = Kontakt.ID " & _
-            "WHERE (((Faktura.ID)=" & FaktID & ") AND ((Journal.Kode)=" & 3300L & "))"
+            "WHERE (((Faktura.ID)=" & FaktID & ") AND ((Journal.Kode)=" & oKodeInkasso & "))"
             Else
                 lblOverskrift.Text = Fakt.PurreOverskrift(Firm.ID)
                 ds.SQL = "SELECT Kontakt.KundeNr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, PostNr.Poststedsnavn, " & _
                 "Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Faktura.ID, Faktura.PurreDato, Faktura.PurreForfall, Journal.Kode " & _
                 "FROM (Faktura LEFT JOIN Journal ON Faktura.ID = Journal.FaktID) LEFT JOIN (Kontakt LEFT JOIN PostNr ON Kontakt.Post = PostNr.Postnr) ON Faktura.KID = Kontakt.ID " & _
-                "WHERE (((Faktura.ID)=" & FaktID & ") AND ((Journal.Kode)=" & 3200L & "))"
+                "WHERE (((Faktura.ID)=" & FaktID & ") AND ((Journal.Kode)=" & oKodePurring & "))"
             End If
             Me.DataSource = ds
         Catch e2 As Exception

@@ -60,7 +60,7 @@ Public Class rpt_SamleFaktura
         rs = New ADODB.Recordset
         ' Prepayments are the Journal rows with Kode 1030 and CodeX 1 for this invoice. A zero sum
         ' hides the line.
-        rs.Open("Select * From Journal Where Kode=" & 1030 & " AND CodeX=1 AND FaktID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        rs.Open("Select * From Journal Where Kode=" & oKodeBank & " AND CodeX=1 AND FaktID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         While rs.EOF = False
             Akonto = Akonto + BNum(rs.Fields("Hon").Value)
             rs.MoveNext()
@@ -125,7 +125,7 @@ Public Class rpt_SamleFaktura
         End If
         rs = New ADODB.Recordset
         ' Only the first fee row is used. There is no MoveNext.
-        rs.Open("Select * From Journal Where FaktID=" & FaktID & " AND Kode=" & 2500, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        rs.Open("Select * From Journal Where FaktID=" & FaktID & " AND Kode=" & oKodeGebyr, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
             lblFaktGebyr.Visible = True
             txtGebyrBel.Visible = True

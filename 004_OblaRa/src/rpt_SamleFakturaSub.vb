@@ -10,7 +10,7 @@ Public Class rpt_SamleFakturaSub
     Dim DS As New OleDBDataSource
     DS.ConnectionString = ConStr
     ' Both values are Long, so they concatenate as plain digits.
-    DS.SQL = "SELECT ID, Dato, Tekst From Journal Where Kode=" & 100000L & " AND FaktID=" & FaktID
+    DS.SQL = "SELECT ID, Dato, Tekst From Journal Where Kode=" & oKodeTekst & " AND FaktID=" & FaktID
     Me.DataSource = DS
   End Sub
 

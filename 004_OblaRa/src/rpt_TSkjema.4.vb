@@ -243,7 +243,7 @@ feil:
             DS.SQL = SQL
             .DataSource = DS
             '------------------------------------------------ Set access tid
-            SQL = "SELECT BID, RID FROM Journal WHERE Kode = " & CStr(4000L) & " AND PID = " & _
+            SQL = "SELECT BID, RID FROM Journal WHERE Kode = " & oKodeTSkjema & " AND PID = " & _
                 .DataSource.Recordset("PID") & " AND RefTBID = " & TSkjemaID
             Rs = New Recordset
             Rs.Open(SQL, LabCon, 1, 3)
