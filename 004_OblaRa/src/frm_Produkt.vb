@@ -20,9 +20,8 @@ Public Class frm_Produkt
         ' ID 0 means a new product. The row is inserted right away so that it has an ID before any
         ' material or procedure is linked to it. Avantt (Cancel) deletes that row again.
         If ID = 0 Then ' Nytt produkt
-            ' The filter serves only to get an updatable recordset on Vare. The 1, 3 arguments are
-            ' adOpenKeyset and adLockOptimistic.
-            rs.Open("Select * From Vare Where ID=0", LabCon, 1, 3)
+            ' The filter serves only to get an updatable recordset on Vare.
+            rs.Open("Select * From Vare Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             IsNew = True
             rs.AddNew()
             rs.Fields("VareNr").Value = ""
@@ -38,7 +37,7 @@ Public Class frm_Produkt
             ID = rs.Fields("ID").Value
             rs = New ADODB.Recordset
             ' Reopening by ID makes rs point at the stored row, so later saves update it in place.
-            rs.Open("Select * From Vare Where ID=" & ID, LabCon, 1, 3)
+            rs.Open("Select * From Vare Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' Standardsett
             txtPris1.Text = VB6.Format(0, "Standard")
@@ -50,7 +49,7 @@ Public Class frm_Produkt
 
             txtVareNr.Focus()
         Else ' Eksisterende produkt
-            rs.Open("Select * From Vare Where ID=" & ID, LabCon, 1, 3)
+            rs.Open("Select * From Vare Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not rs.EOF Then
                 txtVareNr.Text = BStr(rs.Fields("VareNr").Value)
@@ -165,7 +164,7 @@ Public Class frm_Produkt
             "MatrGruppe.Tekst AS Gruppe, VareMatr.Tekst, VareMatr.Pris1, VareMatr.Pris2, VareMatr.Pris3 " & _
             "FROM (VareMatr INNER JOIN lnkVareMatr ON VareMatr.ID = lnkVareMatr.MatrID) " & _
             "INNER JOIN MatrGruppe ON VareMatr.GruppeID = MatrGruppe.ID " & _
-            "WHERE (((lnkVareMatr.VareID)=" & ID & "));", LabCon, 1, 3)
+            "WHERE (((lnkVareMatr.VareID)=" & ID & "));", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
             While Not trs.EOF
                 tots1 = tots1 + IIf(IsDBNull(trs.Fields("Pris1").Value), 0, trs.Fields("Pris1").Value)
@@ -269,10 +268,10 @@ Public Class frm_Produkt
             ' Quotes are doubled so the typed number stays one SQL string literal. A new product's
             ' own row still holds an empty VareNr, so an empty number is always reported as in
             ' use.
-            trs.Open("Select ID,VareNr From Vare Where VareNr='" & Replace(txtVareNr.Text, "'", "''") & "'", LabCon, 1, 3)
+            trs.Open("Select ID,VareNr From Vare Where VareNr='" & Replace(txtVareNr.Text, "'", "''") & "'", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Else
             ' The product's own row is excluded so that keeping its current number is allowed.
-            trs.Open("Select ID,VareNr From Vare Where ID <> " & ID & " AND VareNr='" & Replace(txtVareNr.Text, "'", "''") & "'", LabCon, 1, 3)
+            trs.Open("Select ID,VareNr From Vare Where ID <> " & ID & " AND VareNr='" & Replace(txtVareNr.Text, "'", "''") & "'", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         End If
         If Not trs.EOF Then
             MessageBox.Show("Produktnr. er allerde i bruk!", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -351,7 +350,7 @@ Public Class frm_Produkt
             ' deleting 2 of 1, 2, 3 turns 3 into 2. The up and down buttons rely on this unbroken
             ' numbering.
             trs = New ADODB.Recordset
-            trs.Open("SELECT ID,Prioritet FROM lnkVarePros WHERE VareID= " & ID & " Order By Prioritet", LabCon, 1, 3)
+            trs.Open("SELECT ID,Prioritet FROM lnkVarePros WHERE VareID= " & ID & " Order By Prioritet", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             While Not trs.EOF
                 trs.Fields("Prioritet").Value = I
                 trs.Update()
@@ -435,7 +434,7 @@ Public Class frm_Produkt
         "WHERE (((lnkVareMatr.VareID)=" & ID & "))"
 
         trs = New ADODB.Recordset
-        trs.Open(mSqlStr, LabCon, 1, 3)
+        trs.Open(mSqlStr, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         prt = New System.Data.OleDb.OleDbDataAdapter
         ds = New DataSet
@@ -455,7 +454,7 @@ Public Class frm_Produkt
         "WHERE VareID = " & ID & " ORDER BY Prioritet"
 
         trs = New ADODB.Recordset
-        trs.Open(mSqlStr, LabCon, 1, 3)
+        trs.Open(mSqlStr, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         prt = New System.Data.OleDb.OleDbDataAdapter
         ds = New DataSet

@@ -23,7 +23,7 @@ Public Class frm_ProduktMaterial
         ' Item data 0 means all groups and is listed first, so index 0 selects it.
         cboGruppe.Items.Add(New VB6.ListBoxItem("<Alle grupper>", 0))
 
-        rs.Open("Select * From MatrGruppe Order by Tekst;", LabCon, 0, 1)
+        rs.Open("Select * From MatrGruppe Order by Tekst;", LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 
         If Not rs.EOF Then
             Do While Not rs.EOF
@@ -73,9 +73,8 @@ Public Class frm_ProduktMaterial
 
         Dim rs As New Recordset
 
-        ' This recordset serves only as a base for AddNew; cursor type 1 and lock type 3 (keyset,
-        ' optimistic) make it updatable.
-        rs.Open("Select * From lnkVareMatr Where ID=0", ConStr, 1, 3)
+        ' This recordset serves only as a base for AddNew.
+        rs.Open("Select * From lnkVareMatr Where ID=0", ConStr, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
 
         rs("VareID").Value = VareID

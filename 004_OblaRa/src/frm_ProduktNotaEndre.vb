@@ -14,7 +14,7 @@ Public Class frm_ProduktNotaEndre
         If isAutoLoad Then Me.Visible = False
 
         rs = New ADODB.Recordset
-        rs.Open("Select * From Journal Where ID=" & ID, LabCon, 1, 3)
+        rs.Open("Select * From Journal Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
             txtVareNr.Text = BStr(rs.Fields("VareNr").Value)
             txtBesk.Text = BStr(rs.Fields("Tekst").Value)
@@ -84,7 +84,7 @@ Public Class frm_ProduktNotaEndre
             txtHon.ReadOnly = True
 
             Dim RS As New ADODB.Recordset
-            RS.Open(Grid.RecordSource, LabCon, 1, 3)
+            RS.Open(Grid.RecordSource, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             While RS.EOF = False
                 xsum = xsum + RS.Fields("Hon").Value
                 xpris = xpris + (RS.Fields("Ant").Value * RS.Fields("pris").Value)
@@ -219,7 +219,7 @@ Public Class frm_ProduktNotaEndre
     ''' </summary>
     Private Sub Lagre()
         rs = New ADODB.Recordset
-        rs.Open("Select * From Journal Where ID=" & ID, LabCon, 1, 3)
+        rs.Open("Select * From Journal Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
 
             LabCon.BeginTrans()
@@ -253,7 +253,7 @@ Public Class frm_ProduktNotaEndre
                 xLinje = oKodeMvaRab
                 If Rab <> 0 Then
                     Rs1 = New ADODB.Recordset
-                    Rs1.Open("Select * From journal Where ID=0", LabCon, 1, 3)
+                    Rs1.Open("Select * From journal Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     Rs1.AddNew()
                     Rs1.Fields("WID").Value = Wkr.ID
                     Rs1.Fields("LinkID").Value = rs.Fields("ID").Value
@@ -280,7 +280,7 @@ Public Class frm_ProduktNotaEndre
 
                 If Rab <> 0 Then
                     Rs1 = New ADODB.Recordset
-                    Rs1.Open("Select * From journal Where ID=0", LabCon, 1, 3)
+                    Rs1.Open("Select * From journal Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     Rs1.AddNew()
                     Rs1.Fields("WID").Value = Wkr.ID
                     Rs1.Fields("LinkID").Value = rs.Fields("ID").Value

@@ -16,7 +16,7 @@ Module mod_Faktura
             With New rpt_Faktura
                 Dim rstKredit As ADODB.Recordset
                 rstKredit = New ADODB.Recordset
-                rstKredit.Open("Select ID,Kredit From Faktura Where ID=" & ID, LabCon, 1, 3)
+                rstKredit.Open("Select ID,Kredit From Faktura Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Kreditnota is only set when the invoice row exists; otherwise the report keeps
                 ' its own default.
                 If Not rstKredit.EOF Then .Kreditnota = rstKredit.Fields("Kredit").Value
@@ -306,7 +306,7 @@ Module mod_Faktura
             rst = New ADODB.Recordset
             ' Collects the 12th character, the sub-id, of every existing OCR that shares this
             ' base.
-            rst.Open("SELECT OCR FROM Faktura WHERE LEFT(OCR, 11) = '" & Replace(strRefNo, "'", "''") & "'", LabCon, 1, 3)
+            rst.Open("SELECT OCR FROM Faktura WHERE LEFT(OCR, 11) = '" & Replace(strRefNo, "'", "''") & "'", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not rst.EOF
                 If Len(Trim(rst.Fields("OCR").Value)) >= 12 Then
                     If strSubRef = "" Then
@@ -421,7 +421,7 @@ Module mod_Faktura
         Dim rst As ADODB.Recordset
 
         rst = New ADODB.Recordset
-        rst.Open("Select * From Kontakt Where ID=" & ID, LabCon, 1, 3)
+        rst.Open("Select * From Kontakt Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rst.EOF Then
             If rst.Fields("RabSamle").Value <> 0 Then
                 If Hon >= rst.Fields("Rabmin1").Value And Hon <= rst.Fields("Rabmax1").Value Then

@@ -510,7 +510,7 @@ End Sub
             rsLinje.Open("SELECT Sum(Journal.Pris) AS SumOfPris" & _
             " From Journal WHERE (((Journal.KID)=" & rsKunde.Fields("ID").Value & ")" & _
             " AND ((Journal.Kode)=3100 Or (Journal.Kode)=3120)" & _
-            " AND ((Journal.Slettet)=0) AND ((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & "));", mod_Main.LabCon, 1, 3)
+            " AND ((Journal.Slettet)=0) AND ((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & "));", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLinje.EOF <> True Then
                 If IsDBNull(rsLinje.Fields("SumOfPris").Value) <> True Then
                     txtFakt.Text = Format(mod_Main.BNum(rsLinje.Fields("SumOfPris").Value), "Fixed")
@@ -531,7 +531,7 @@ End Sub
             rsLinje.Open("SELECT Sum(Journal.Hon) AS SumOfHon" & _
             " From Journal WHERE (((Journal.KID)=" & rsKunde.Fields("ID").Value & ")" & _
             " AND ((Journal.Kode)=1020 Or (Journal.Kode)=1030)" & _
-            " AND ((Journal.Slettet)=0) AND ((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & "));", mod_Main.LabCon, 1, 3)
+            " AND ((Journal.Slettet)=0) AND ((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & "));", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLinje.EOF <> True Then
                 If IsDBNull(rsLinje.Fields("SumOfHon").Value) <> True Then
                     txtInnb.Text = Format(mod_Main.BNum(rsLinje.Fields("SumOfHon").Value * -1), "Fixed")
@@ -554,7 +554,7 @@ End Sub
             rsLinje.Open("SELECT Sum(Journal.Hon) AS SumOfHon" & _
             " From Journal WHERE (((Journal.KID)=" & rsKunde.Fields("ID").Value & ")" & _
             " AND ((Journal.Kode)=1040)" & _
-            " AND ((Journal.Slettet)=0) AND ((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & "));", mod_Main.LabCon, 1, 3)
+            " AND ((Journal.Slettet)=0) AND ((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & "));", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLinje.EOF <> True Then
                 If IsDBNull(rsLinje.Fields("SumOfHon").Value) <> True Then
                     txtTap.Text = Format(mod_Main.BNum(rsLinje.Fields("SumOfHon").Value * -1), "Fixed")
@@ -621,7 +621,7 @@ End Sub
         rsKunde.Open("SELECT Kontakt.ID, Kontakt.Firma FROM Kontakt LEFT JOIN Journal ON Kontakt.ID = Journal.KID " & _
         "WHERE (((Journal.Dato) Between " & mod_Main.sqlDato(Fra) & " And " & mod_Main.sqlDato(Til) & ") " & _
         "AND ((Journal.Kode)=3100 Or (Journal.Kode)=3120 Or (Journal.Kode)=1010 Or (Journal.Kode)=1015 Or (Journal.Kode)=1020 Or (Journal.Kode)=1030) " & _
-        "AND ((Journal.Slettet)=0)) GROUP BY Kontakt.ID, Kontakt.Firma ORDER BY Kontakt.Firma", mod_Main.LabCon, 1, 3)
+        "AND ((Journal.Slettet)=0)) GROUP BY Kontakt.ID, Kontakt.Firma ORDER BY Kontakt.Firma", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rsKunde.EOF <> True Then
             ' Moving to the last row makes RecordCount complete on this keyset cursor. MoveFirst
             ' then rewinds so Detail_Format starts at the first customer. On an empty set

@@ -21,7 +21,7 @@ Public Class rpt_FirmaInfo
         End If
 
         Rs = New Recordset
-        Rs.Open("Select * From Company Where ID=" & Firm.ID, LabCon, 1, 2)
+        Rs.Open("Select * From Company Where ID=" & Firm.ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         ' If no Company row matches, every text box stays empty. The name and address come from
         ' Firm; only phone, fax and org number come from this row.
         If Not Rs.EOF Then

@@ -198,7 +198,7 @@ Public Class rpt_Kundeinfo
 
 
         rs = New ADODB.Recordset
-        rs.Open("Select * From Kontakt Where ID=" & KID, LabCon, 1, 3)
+        rs.Open("Select * From Kontakt Where ID=" & KID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         If Not rs.EOF Then
 

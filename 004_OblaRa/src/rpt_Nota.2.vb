@@ -10,7 +10,7 @@ Partial Public Class rpt_Nota
         txtDekl.Text = Firm.Deklarasjon(Firm.ID)
 
         Dim Rs As New ADODB.Recordset
-        Rs.Open("Select * From TSkjema Where ID=" & TSkjemaID, LabCon, 1, 3)
+        Rs.Open("Select * From TSkjema Where ID=" & TSkjemaID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         txtDato.Text = dFormat(Rs.Fields("Ferdig").Value)
         txtRef.Text = BStr(Rs.Fields("Referanse").Value)
@@ -55,7 +55,7 @@ Partial Public Class rpt_Nota
         Me.DataSource = DataSource
 
         Rs = New ADODB.Recordset
-        Rs.Open(DataSource.SQL, LabCon, 1, 3)
+        Rs.Open(DataSource.SQL, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         Do While Not Rs.EOF
             ' Any single line with a discount above zero sets the flag. It stays False when there
@@ -69,7 +69,7 @@ Partial Public Class rpt_Nota
     Private Sub GroupFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter1.Format
         Dim Rs As New ADODB.Recordset
 
-        Rs.Open("Select ID, Arbeid, NotaTekst, Farge,Kommentar From TSkjema Where ID=" & TSkjemaID, LabCon, 1, 3)
+        Rs.Open("Select ID, Arbeid, NotaTekst, Farge,Kommentar From TSkjema Where ID=" & TSkjemaID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' If no form row is found, the comment and shade fields are left blank.
         If Not Rs.EOF Then

@@ -13,8 +13,7 @@ Partial Public Class rpt_Nota
 
         ' Ordering by Tann brings the rows for one tooth together. Among those rows the query sets
         ' no order, so for a tooth with duplicate rows it is not fixed which Kode ends up drawn.
-        ' Cursor type 1 and lock type 3 are the ADODB keyset cursor and optimistic locking.
-        oRs.Open("Select * From TJournal Where SkjemaID=" & TSkjemaID & " Order By Tann", LabCon, 1, 3)
+        oRs.Open("Select * From TJournal Where SkjemaID=" & TSkjemaID & " Order By Tann", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' If the order has no rows, the loop body never runs, and every tooth and marker keeps its
         ' design-time state.
         While Not oRs.EOF

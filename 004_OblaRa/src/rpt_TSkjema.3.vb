@@ -9,10 +9,9 @@ Partial Public Class rpt_TSkjema
     ''' </summary>
     Private Sub SettTenner()
         Dim rsTenner As New ADODB.Recordset
-        ' Cursor type 1 and lock type 3 are the ADO keyset cursor and optimistic locking. Ordering
-        ' by Tann means that when several rows carry the same tooth number, their effects are
-        ' applied in that order.
-        rsTenner.Open("Select * From TJournal Where SkjemaID=" & TSkjemaID & " Order By Tann", LabCon, 1, 3)
+        ' Ordering by Tann means that when several rows carry the same tooth number, their effects
+        ' are applied in that order.
+        rsTenner.Open("Select * From TJournal Where SkjemaID=" & TSkjemaID & " Order By Tann", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' With no rows for the form the loop never runs, and every tooth keeps the graphic and
         ' marker positions it was laid out with.
         Do While Not rsTenner.EOF

@@ -15,7 +15,7 @@ Partial Public Class rpt_TSkjema
 
         On Error GoTo feil
         Rs = New ADODB.Recordset
-        Rs.Open("Select TannMerk From TSkjema Where ID=" & CStr(TSkjemaID), LabCon, 1, 3)
+        Rs.Open("Select TannMerk From TSkjema Where ID=" & CStr(TSkjemaID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' If no TSkjema row exists, no tooth images are changed.
         If Rs.EOF = True Then Exit Sub
         Pos = 1
@@ -246,7 +246,7 @@ feil:
             SQL = "SELECT BID, RID FROM Journal WHERE Kode = " & oKodeTSkjema & " AND PID = " & _
                 .DataSource.Recordset("PID") & " AND RefTBID = " & TSkjemaID
             Rs = New Recordset
-            Rs.Open(SQL, LabCon, 1, 3)
+            Rs.Open(SQL, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             Rs.Close()
             Rs = Nothing
 
@@ -265,7 +265,7 @@ feil:
                 Rs2 = New Recordset
                 With Rs2
                     .Open("SELECT FDato, Persnr FROM Pasient WHERE ID = " _
-                    & DataSource.Recordset("PID"), LabCon, 1, 3)
+                    & DataSource.Recordset("PID"), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If .EOF = False Then
                         ' If the patient exists but FDato is null, txtPasFDato keeps its designed
                         ' text instead of being cleared.
