@@ -239,9 +239,9 @@ ErrHand:
 
         cboFarge.Items.Clear()
         cboFarge.Items.Add(New VB6.ListBoxItem("<Ingen>", 0))
-        cboFarge.Items.Add(New VB6.ListBoxItem("Vita", 1))
-        cboFarge.Items.Add(New VB6.ListBoxItem("Chromaskop", 2))
-        cboFarge.Items.Add(New VB6.ListBoxItem("Biodent", 3))
+        cboFarge.Items.Add(New VB6.ListBoxItem("Vita", FargeVita))
+        cboFarge.Items.Add(New VB6.ListBoxItem("Chromaskop", FargeChroma))
+        cboFarge.Items.Add(New VB6.ListBoxItem("Biodent", FargeBiodent))
         cboFarge.SelectedIndex = 0
         SettKode(0)
 		

@@ -151,8 +151,8 @@ Partial Public Class frm_Nota
 
     Private Sub txtPasRef_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPasRef.KeyDown, txtPasNavn.KeyDown
         Try
-            ' 40 is the Down arrow key. It moves focus into the visible match list.
-            If e.KeyValue = 40 Then
+            ' Down moves focus into the visible match list.
+            If e.KeyValue = Keys.Down Then
                 If GridPas.Visible = True Then
                     GridPas.Focus()
                 End If
@@ -211,8 +211,8 @@ Partial Public Class frm_Nota
 
     Private Sub GridPas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridPas.KeyDown
         Try
-            ' 13 is Enter, which takes the patient. 27 is Escape, which clears the pick.
-            If e.KeyValue = 13 Then
+            ' Enter takes the patient. Escape clears the pick.
+            If e.KeyValue = Keys.Enter Then
                 GettingData = True
 
                 Dim oRow As Janus.Windows.GridEX.GridEXSelectedItem
@@ -225,7 +225,7 @@ Partial Public Class frm_Nota
                 Next
                 GridPas.Visible = False
                 GettingData = False
-            ElseIf e.KeyValue = 27 Then
+            ElseIf e.KeyValue = Keys.Escape Then
                 ' The clearing below is not guarded by GettingData, so the lookup runs again. The
                 ' grid is hidden afterwards regardless of what that lookup shows.
                 PasientID = 0

@@ -332,8 +332,8 @@ Public Class frm_NyNota
 
     Private Sub txtPasNavn_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPasNavn.KeyDown
         Try
-            ' 40 is the Down arrow key; it moves focus into the suggestion grid.
-            If e.KeyValue = 40 Then
+            ' Down moves focus into the suggestion grid.
+            If e.KeyValue = Keys.Down Then
                 If GridPas.Visible = True Then
                     GridPas.Focus()
                 End If
@@ -417,7 +417,7 @@ Public Class frm_NyNota
 
     Private Sub txtPasRef_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPasRef.KeyDown
         Try
-            If e.KeyValue = 40 Then
+            If e.KeyValue = Keys.Down Then
                 If GridPas.Visible = True Then
                     GridPas.Focus()
                 End If
@@ -448,8 +448,8 @@ Public Class frm_NyNota
 
     Private Sub GridPas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridPas.KeyDown
         Try
-            ' 13 is Enter and takes the selected row; 27 is Escape and clears the patient.
-            If e.KeyValue = 13 Then
+            ' Enter takes the selected row; Escape clears the patient.
+            If e.KeyValue = Keys.Enter Then
                 GettingData = True
                 Dim sel As Janus.Windows.GridEX.GridEXSelectedItem
                 For Each sel In GridPas.SelectedItems
@@ -460,7 +460,7 @@ Public Class frm_NyNota
                 GridPas.Visible = False
                 GroupBox4.Height = 50
                 GettingData = False
-            ElseIf e.KeyValue = 27 Then
+            ElseIf e.KeyValue = Keys.Escape Then
                 PasientID = 0
                 txtPasRef.Text = ""
                 txtPasNavn.Text = ""
