@@ -269,7 +269,7 @@ Partial Public Class frm_Nota
         ' Runs after the commit so it reads the saved Ferdig and Ut values.
         Skjema.OppTimebok(ID)
 
-        '076 Oppdater oversikten
+        ' Oppdater oversikten
         bUpdateNotaoversikt = True
 
     End Sub

@@ -28,7 +28,7 @@ Public Class frm_Ordre
             CloseMe()
         End If
 
-        '076 Oppdater oversikten
+        ' Oppdater oversikten
         bUpdateNotaoversikt = True
         ' The half-second pause runs on the UI thread and delays the close.
         System.Threading.Thread.Sleep(500)
@@ -645,7 +645,7 @@ Public Class frm_Ordre
         ' Runs after the commit so it reads the saved Ferdig and Ut values.
         Skjema.OppTimebok(ID)
 
-        '076 Oppdater oversikten
+        ' Oppdater oversikten
         bUpdateNotaoversikt = True
 
     End Sub
