@@ -282,7 +282,7 @@ Partial Public Class frm_Nota
         'Sjekk at pasienten har fått riktig
         '         - Beregn Mva og total
         'NB: Rabattbeløpet skal fortsatt kunne velges som basis for rabatt
-        Dim Ant As Single = 0, Pris As Double = 0, rs1 As Recordset, HonNetto As Double = 0, HonMva As Double = 0, i As Double = 0, Hon As Double = 0, Rabatt As Single = 0, Totalrabatt As Double = 0
+        Dim Ant As Single = 0, Pris As Double = 0, rs1 As Recordset, HonNetto As Double = 0, HonMva As Double = 0, Hon As Double = 0, Rabatt As Single = 0, Totalrabatt As Double = 0
 
         If ID > 0 Then
             TotalHon = Skjema.Regn_TotalHon(ID)
@@ -311,7 +311,7 @@ Partial Public Class frm_Nota
 
                             ' Adds up the discount amount given on the rewritten lines, for the
                             ' Rabatt box.
-                            i = i + ((Ant * Pris / 100) * Rabatt)
+                            Totalrabatt = Totalrabatt + ((Ant * Pris / 100) * Rabatt)
                         Else
                             rs1.Fields("Hon").Value = rs1.Fields("Ant").Value * rs1.Fields("Pris").Value
                             rs1.Fields("Rabatt").Value = 0
@@ -347,7 +347,7 @@ Partial Public Class frm_Nota
                 LabCon.CommitTrans()
             End If
             txtNetto.Text = HonMva + HonNetto
-            txtRabatt.Text = i
+            txtRabatt.Text = Totalrabatt
             txtMva.Text = (HonMva / 100) * Firm.MvaSats
             txtTotal.Text = HonMva + HonNetto + ((HonMva / 100) * Firm.MvaSats)
         End If

@@ -752,8 +752,6 @@ feil:
         Dim SpesOrdre As Boolean
         Dim FaktNr As Long
 
-        'Fakt Nr
-        Dim FaktSum As Long
         Dim TotFaktHon As Double
         Dim TotAkontoHon As Double
 
@@ -767,7 +765,7 @@ feil:
 
             If jID(i) > 0 Then
 
-                FaktSum = jID(i)
+                OrdreID = jID(i)
 
                 Fakt = New ADODB.Recordset
                 Fakt.Open("Select * From TSkjema Where ID=" & jID(i), mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -782,10 +780,10 @@ feil:
                         Ja = True
                         ' The order is set to Fakturert here, in the first pass. Its combined
                         ' invoice is only created in the second pass below.
-                        Call SettNotaStatus(FaktSum, Ordrestatus.nFakturert)
+                        Call SettNotaStatus(OrdreID, Ordrestatus.nFakturert)
                         k = k + 1
                         ReDim Preserve OrdreFakt(k)
-                        OrdreFakt(k).OrdreID = CInt(FaktSum)
+                        OrdreFakt(k).OrdreID = OrdreID
                     ElseIf BNum(Fakt.Fields("StatusID").Value) = mod_Main.Ordrestatus.nKreditNota Then
 
                         LagFaktura2(i)
@@ -1124,12 +1122,12 @@ feil:
     End Sub
 
     ''' <summary>
-    ''' Bills one status 7 order on its own. The OrdreID parameter is a position in jID, not a
+    ''' Bills one status 7 order on its own. The Pos parameter is a position in jID, not a
     ''' TSkjema ID. The method sums un-invoiced code 110000 lines split by VAT, creates a Faktura
     ''' row and a 3100 or 3120 journal line, adds discount lines, marks all the order's journal
     ''' rows, and sets the order status.
     ''' </summary>
-    Private Sub LagFaktura2(ByVal OrdreID As Integer)
+    Private Sub LagFaktura2(ByVal Pos As Integer)
         '*************Ta opp sum av faktisk Fakturaen aktuelle kunden
         Dim FaktTot As Double
         Dim FaktID As Long
@@ -1157,16 +1155,16 @@ feil:
 
         FaktAnt = 0
 
-        If jID(OrdreID) > 0 Then
+        If jID(Pos) > 0 Then
 
             FaktTot = 0
             MvaHon = 0
             NonMvaHon = 0
             Beløp = 0
 
-            KID = mod_Main.Kunde.KundeIDAvTSkjemaID(jID(OrdreID))
+            KID = mod_Main.Kunde.KundeIDAvTSkjemaID(jID(Pos))
             Ordre = New ADODB.Recordset
-            Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(OrdreID) & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Ordre.Open("SELECT Sum(Journal.Hon) AS SumOfHon FROM Journal WHERE (((Journal.TSkjemaID)=" & jID(Pos) & ") AND ((Journal.Kode)=" & oKodeVare & "))", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Ordre.EOF Then
                 Beløp = IIf(IsDBNull(Ordre.Fields("SumOfHon").Value) = True, 0, Ordre.Fields("SumOfHon").Value)
             Else
@@ -1178,7 +1176,7 @@ feil:
             Fakt = New ADODB.Recordset
             Fakt.Open("Select * From Faktura Where Slettet=0", a, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             Ordre1 = New ADODB.Recordset
-            Ordre1.Open("Select ID,StatusID From TSkjema Where ID=" & jID(OrdreID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Ordre1.Open("Select ID,StatusID From TSkjema Where ID=" & jID(Pos), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Ordre1.EOF Then
                 Ordrestatus = Ordre1.Fields("StatusID").Value
             End If
@@ -1187,7 +1185,7 @@ feil:
             Jrn2 = New ADODB.Recordset
             ' This query covers every code 110000 line of the order, whatever its Fakturert or
             ' Slettet value. It gathers line discounts where the Rabatt field is above 0.
-            Jrn2.Open("Select * From Journal Where Kode=" & oKodeVare & " AND TSkjemaID=" & jID(OrdreID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Jrn2.Open("Select * From Journal Where Kode=" & oKodeVare & " AND TSkjemaID=" & jID(Pos), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Jrn2.EOF Then
                 SamleRabatt = 0
                 NonMvaRabHon = 0
@@ -1218,7 +1216,7 @@ feil:
             End If
 
             Jrn2 = New ADODB.Recordset
-            Jrn2.Open("Select * From Journal Where TSkjemaID=" & jID(OrdreID) & " And Fakturert=0 And Slettet=0 And Kode=110000 Order By Dato", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            Jrn2.Open("Select * From Journal Where TSkjemaID=" & jID(Pos) & " And Fakturert=0 And Slettet=0 And Kode=110000 Order By Dato", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not Jrn2.EOF Then
                 Do While Not Jrn2.EOF
                     If Rabatt > 0 Then
@@ -1359,13 +1357,13 @@ feil:
                 FaktPID(FaktAnt) = Fakt.Fields("ID").Value
 
                 '20050911
-                LabCon.Execute("Update TSkjema Set FaktID=" & Fakt.Fields("ID").Value & " Where ID=" & jID(OrdreID))
+                LabCon.Execute("Update TSkjema Set FaktID=" & Fakt.Fields("ID").Value & " Where ID=" & jID(Pos))
 
                 'Sette join rader til fakturert
                 Jrn2 = New ADODB.Recordset
                 ' Every journal row of the order is tied to the new invoice, not only the code
                 ' 110000 lines.
-                Jrn2.Open("Select * From Journal Where TSkjemaID=" & jID(OrdreID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                Jrn2.Open("Select * From Journal Where TSkjemaID=" & jID(Pos), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 Do While Not Jrn2.EOF
                     Jrn2.Fields("Fakturert").Value = -1
                     Jrn2.Fields("FaktID").Value = Fakt.Fields("ID").Value
@@ -1376,9 +1374,9 @@ feil:
                 Jrn2.Close()
 
                 If Ordrestatus = Ordrestatus.nKlarTilFakturering Then
-                    Call SettNotaStatus(jID(OrdreID), Ordrestatus.nFakturert)
+                    Call SettNotaStatus(jID(Pos), Ordrestatus.nFakturert)
                 ElseIf Ordrestatus = Ordrestatus.nKreditNota Then
-                    Call SettNotaStatus(jID(OrdreID), Ordrestatus.nKreditert)
+                    Call SettNotaStatus(jID(Pos), Ordrestatus.nKreditert)
                 End If
             End If
         End If
@@ -1400,7 +1398,7 @@ feil:
     ''' un-invoiced code 110000 amounts split into VAT-liable and VAT-free parts, plus the VAT
     ''' amount and the total. SjekkOgLagFaktura groups these rows by KID later.
     ''' </summary>
-    Private Sub LagSamleFaktura2(ByVal OrdreID As Integer)
+    Private Sub LagSamleFaktura2(ByVal Pos As Integer)
         '*************Ta opp sum av faktisk Fakturaen aktuelle kunden
         Dim FaktTot As Double
         Dim k As Integer
@@ -1425,7 +1423,7 @@ feil:
         SamleRec5 = New ADODB.Recordset
         SamleRec5.Open("Select * From SamleFaktura Where ID=0", a, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
-        If jID(OrdreID) > 0 Then
+        If jID(Pos) > 0 Then
 
             FaktTot = 0
             MvaHon = 0
@@ -1433,7 +1431,7 @@ feil:
             Rabatt = 0
 
             SamleRec = New ADODB.Recordset
-            SamleRec.Open("Select * From TSkjema Where ID=" & jID(OrdreID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+            SamleRec.Open("Select * From TSkjema Where ID=" & jID(Pos), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not SamleRec.EOF Then
                 Ordrestatus = SamleRec.Fields("StatusID").Value
                 SamleRec5.AddNew()
@@ -1445,7 +1443,7 @@ feil:
                 '20030409
                 'Mva og Non-Mva avsnitt
                 Jrn2 = New ADODB.Recordset
-                Jrn2.Open("Select * From Journal Where TSkjemaID=" & jID(OrdreID) & " And Fakturert=0 And Slettet=0 And Kode=110000 Order By Dato", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                Jrn2.Open("Select * From Journal Where TSkjemaID=" & jID(Pos) & " And Fakturert=0 And Slettet=0 And Kode=110000 Order By Dato", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not Jrn2.EOF Then
                     Do While Not Jrn2.EOF
                         '17.09.02

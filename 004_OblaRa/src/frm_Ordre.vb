@@ -8,7 +8,7 @@ Public Class frm_Ordre
     Public IsKreditNota As Boolean = False      'Skal vi lage kreditnota ved lagring?
     ''' <summary>
     ''' Opened only in Load when ID &gt; 0, with a keyset, optimistic cursor kept for the life of
-    ''' the form. CloseMe, the toolbar and the double-click handlers write or read through it.
+    ''' the form. Lagre, the toolbar and the double-click handlers write or read through it.
     ''' </summary>
     Private rsNota As Recordset
     ''' <summary>
@@ -25,7 +25,7 @@ Public Class frm_Ordre
         If IsKreditNota Then
         Else    'Lagring av rutinen
             ' Saves on every close unless IsKreditNota is set, whether or not IsDirty was raised.
-            CloseMe()
+            Lagre()
         End If
 
         ' Oppdater oversikten
@@ -45,7 +45,7 @@ Public Class frm_Ordre
             TotalHon = Skjema.Regn_TotalHon(ID)
             'Sett forhåndsbestemmelser
             rsNota = New Recordset
-            ' This recordset stays open after Load so that CloseMe and txtFerdig_ButtonClick can
+            ' This recordset stays open after Load so that Lagre and txtFerdig_ButtonClick can
             ' update the same row.
             rsNota.Open("Select * From TSkjema Where ID=" & ID, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             If Not rsNota.EOF Then
@@ -93,7 +93,7 @@ Public Class frm_Ordre
 
                 HentKunde(rsNota.Fields("KID").Value)
                 ' If no item matches, the first item that Set_cbo selected stays chosen, and
-                ' CloseMe will write that status back on close.
+                ' Lagre will write that status back on close.
                 For i = 0 To cboStatus.Items.Count - 1
                     If VB6.GetItemData(cboStatus, i) = rsNota.Fields("StatusID").Value Then
                         cboStatus.SelectedIndex = i
@@ -106,7 +106,7 @@ Public Class frm_Ordre
                 If Not IsDBNull(rsNota.Fields("Kommentar").Value) Then txtKommentar.Text = rsNota.Fields("Kommentar").Value
                 If Not IsDBNull(rsNota.Fields("NotaTekst").Value) Then txtNotaTekst.Text = rsNota.Fields("NotaTekst").Value
                 If IsDate(rsNota.Fields("Innmeldt").Value) Then txtInnmeldt.Text = dFormat(rsNota.Fields("Innmeldt").Value)
-                ' The date is held in the hidden cboFerdig, and CloseMe saves it from there.
+                ' The date is held in the hidden cboFerdig, and Lagre saves it from there.
                 If IsDate(rsNota.Fields("Ferdig").Value) Then cboFerdig.Value = dFormat(rsNota.Fields("Ferdig").Value)
                 If IsDate(rsNota.Fields("Ut").Value) Then txtKlokke.Text = Format(rsNota.Fields("Ut").Value, "Short Time")
                 txtTimebok.Text = rsNota.Fields("Bok").Value
@@ -247,7 +247,7 @@ Public Class frm_Ordre
 
     ''' <summary>
     ''' Status lists only StatusID below 6. Each staff and department list starts with an empty item
-    ''' of value 0, which CloseMe stores when nothing is picked.
+    ''' of value 0, which Lagre stores when nothing is picked.
     ''' </summary>
     Private Sub Set_cbo()
         'Fyll cbo'er med forhåndsbestemte verdier
@@ -537,7 +537,7 @@ Public Class frm_Ordre
         If Ferdig_Dato <> CDate("00:00:00") Then cboFerdig.Value = Ferdig_Dato
         If Ferdig_Klokke <> CDate("00:00:00") Then txtKlokke.Text = Ferdig_Klokke
         If Ferdig_Timebok Then txtTimebok.Text = Ferdig_Timebok
-        ' The new date and time reach TSkjema only when CloseMe runs, since rsNota is not written
+        ' The new date and time reach TSkjema only when Lagre runs, since rsNota is not written
         ' here.
         Skjema.OppTimebok(ID)
         IsDirty = True
@@ -553,7 +553,7 @@ Public Class frm_Ordre
                 If ID > 0 Then
                     ' Saves first so that the report reads the current form values from the
                     ' database.
-                    CloseMe()                   'Lagre endringer
+                    Lagre()                     'Lagre endringer
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                     ' The last argument is True for preview and False for printing.
                     Rpt.Nota(ID, rsNota.Fields("StatusID").Value, True)
@@ -561,7 +561,7 @@ Public Class frm_Ordre
                 End If
             Case "Print"
                 If ID > 0 Then
-                    CloseMe()                    'Lagre endringer
+                    Lagre()                      'Lagre endringer
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                     Rpt.Nota(ID, rsNota.Fields("StatusID").Value, False)
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -574,7 +574,7 @@ Public Class frm_Ordre
                     End If
                 End If
             Case "Lukk"
-                ' Closing goes through FormClosing, so this path also saves through CloseMe.
+                ' Closing goes through FormClosing, so this path also saves through Lagre.
                 bUpdateTimebok = True
                 Me.Close()
         End Select
@@ -584,7 +584,7 @@ Public Class frm_Ordre
     ''' Writes every editable field back to the TSkjema row through rsNota in one transaction, then
     ''' refreshes the time book. Needs rsNota, which Load opens only for ID &gt; 0.
     ''' </summary>
-    Private Sub CloseMe()
+    Private Sub Lagre()
         'En bedre utgave av Oppdater. Hver ny felt i tabell TSkjema bør legges til her!!!!
 
         LabCon.BeginTrans()
@@ -651,8 +651,8 @@ Public Class frm_Ordre
     End Sub
 
     ''' <summary>
-    ''' Saves Ferdig and Ut to the row at once, without waiting for CloseMe. The other edits on the
-    ''' form are still written only when CloseMe runs.
+    ''' Saves Ferdig and Ut to the row at once, without waiting for Lagre. The other edits on the
+    ''' form are still written only when Lagre runs.
     ''' </summary>
     Private Sub txtFerdig_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFerdig.ButtonClick
         Dim f As New frm_VelgFerdig
@@ -727,7 +727,7 @@ Public Class frm_Ordre
         'Sjekk at pasienten har fått riktig
         '         - Beregn Mva og total
         'NB: Rabattbeløpet skal fortsatt kunne velges som basis for rabatt
-        Dim Ant As Single = 0, Pris As Double = 0, rs1 As Recordset, HonNetto As Double = 0, HonMva As Double = 0, i As Double = 0, Hon As Double = 0, Rabatt As Single = 0, Totalrabatt As Double = 0
+        Dim Ant As Single = 0, Pris As Double = 0, rs1 As Recordset, HonNetto As Double = 0, HonMva As Double = 0, Hon As Double = 0, Rabatt As Single = 0, Totalrabatt As Double = 0
 
         If ID > 0 Then
             TotalHon = Skjema.Regn_TotalHon(ID)
@@ -756,7 +756,7 @@ Public Class frm_Ordre
 
                             ' Adds up the discount amount given on the rewritten lines, for the
                             ' Rabatt box.
-                            i = i + ((Ant * Pris / 100) * Rabatt)
+                            Totalrabatt = Totalrabatt + ((Ant * Pris / 100) * Rabatt)
                         Else
                             rs1.Fields("Hon").Value = rs1.Fields("Ant").Value * rs1.Fields("Pris").Value
                             rs1.Fields("Rabatt").Value = 0
@@ -792,7 +792,7 @@ Public Class frm_Ordre
                 LabCon.CommitTrans()
             End If
             txtNetto.Text = HonMva + HonNetto
-            txtRabatt.Text = i
+            txtRabatt.Text = Totalrabatt
             txtMva.Text = (HonMva / 100) * Firm.MvaSats
             txtTotal.Text = HonMva + HonNetto + ((HonMva / 100) * Firm.MvaSats)
         End If

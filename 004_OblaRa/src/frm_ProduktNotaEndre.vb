@@ -168,9 +168,9 @@ Public Class frm_ProduktNotaEndre
 
     Private Sub cmdMEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMEdit.Click
         If txtID.Text > 0 Then
-            Dim [ME] As New frm_MatEndre
-            [ME].ID = txtID.Text
-            [ME].ShowDialog()
+            Dim frmMat As New frm_MatEndre
+            frmMat.ID = txtID.Text
+            frmMat.ShowDialog()
             Grid.HoldFields()
             Grid.Rebind()
             Calc()
@@ -186,9 +186,9 @@ Public Class frm_ProduktNotaEndre
         txtID.Text = rd.Value(1)
 
         If txtID.Text > 0 Then
-            Dim [ME] As New frm_MatEndre
-            [ME].ID = txtID.Text
-            [ME].ShowDialog()
+            Dim frmMat As New frm_MatEndre
+            frmMat.ID = txtID.Text
+            frmMat.ShowDialog()
             Grid.HoldFields()
             Grid.Rebind()
             Calc()

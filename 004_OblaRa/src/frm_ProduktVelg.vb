@@ -118,7 +118,7 @@ Public Class frm_ProduktVelg
         Dim From_rs As Recordset
         Dim To_rs As Recordset
         Dim Vare_rs As Recordset
-        Dim MvaFra_rs As Recordset
+        Dim Matr_rs As Recordset
         Dim JId As Long
         Dim KomProd_rs As Recordset
 
@@ -243,12 +243,12 @@ Public Class frm_ProduktVelg
                             End If
                         End If
 
-                        MvaFra_rs = New Recordset
+                        Matr_rs = New Recordset
                         ' Finds the materials linked to the product through lnkVareMatr. Each
                         ' material gets one JournalMatr row, whatever the product quantity is.
-                        MvaFra_rs.Open("SELECT VareMatr.* FROM lnkVareMatr INNER JOIN VareMatr ON lnkVareMatr.MatrID = VareMatr.ID WHERE (((lnkVareMatr.VareID)=" & txtID.Text & "));", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
-                        If Not MvaFra_rs.EOF Then                       'Once for each Prod..
-                            Do While Not MvaFra_rs.EOF
+                        Matr_rs.Open("SELECT VareMatr.* FROM lnkVareMatr INNER JOIN VareMatr ON lnkVareMatr.MatrID = VareMatr.ID WHERE (((lnkVareMatr.VareID)=" & txtID.Text & "));", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+                        If Not Matr_rs.EOF Then                       'Once for each Prod..
+                            Do While Not Matr_rs.EOF
                                 With KomProd_rs
                                     .AddNew()
                                     .Fields("LinkID").Value = JId
@@ -256,32 +256,32 @@ Public Class frm_ProduktVelg
                                     .Fields("WID").Value = Wkr.ID
                                     .Fields("TSkjemaID").Value = TSkjemaID
                                     ' VareID and MatrID both receive the material's ID.
-                                    .Fields("VareID").Value = MvaFra_rs.Fields("ID").Value
-                                    .Fields("MatrID").Value = MvaFra_rs.Fields("ID").Value
+                                    .Fields("VareID").Value = Matr_rs.Fields("ID").Value
+                                    .Fields("MatrID").Value = Matr_rs.Fields("ID").Value
                                     ' Batch and BatchID are looked up separately for each material
                                     ' when it is saved.
-                                    .Fields("Batch").Value = GetOpenBatch(MvaFra_rs.Fields("ID").Value)
-                                    .Fields("BatchID").Value = GetOpenBatchID(MvaFra_rs.Fields("ID").Value)
+                                    .Fields("Batch").Value = GetOpenBatch(Matr_rs.Fields("ID").Value)
+                                    .Fields("BatchID").Value = GetOpenBatchID(Matr_rs.Fields("ID").Value)
                                     .Fields("Dato").Value = dFormat(Now)
-                                    .Fields("VareNr").Value = MvaFra_rs.Fields("VareNr").Value
-                                    .Fields("Tekst").Value = MvaFra_rs.Fields("Tekst").Value
+                                    .Fields("VareNr").Value = Matr_rs.Fields("VareNr").Value
+                                    .Fields("Tekst").Value = Matr_rs.Fields("Tekst").Value
                                     ' Uses the same price-group rule as the catalogue query, here
                                     ' reading the material's own Pris1 to Pris3.
                                     If PrisGruppe = 0 Or PrisGruppe = 1 Then
-                                        .Fields("Pris").Value = MvaFra_rs.Fields("Pris1").Value
+                                        .Fields("Pris").Value = Matr_rs.Fields("Pris1").Value
                                     ElseIf PrisGruppe = 2 Then
-                                        .Fields("Pris").Value = MvaFra_rs.Fields("Pris2").Value
+                                        .Fields("Pris").Value = Matr_rs.Fields("Pris2").Value
                                     ElseIf PrisGruppe = 3 Then
-                                        .Fields("Pris").Value = MvaFra_rs.Fields("Pris3").Value
+                                        .Fields("Pris").Value = Matr_rs.Fields("Pris3").Value
                                     Else
-                                        .Fields("Pris").Value = MvaFra_rs.Fields("Pris1").Value
+                                        .Fields("Pris").Value = Matr_rs.Fields("Pris1").Value
                                     End If
                                     .Fields("Ant").Value = 1
                                     ' Ant is always 1 here, so Hon equals Pris.
                                     .Fields("Hon").Value = .Fields("Pris").Value
                                     .Update()
                                 End With
-                                MvaFra_rs.MoveNext()
+                                Matr_rs.MoveNext()
                             Loop
                         End If
                     End If
@@ -378,39 +378,39 @@ Public Class frm_ProduktVelg
                         End If
                     End If
 
-                    MvaFra_rs = New Recordset
+                    Matr_rs = New Recordset
 
-                    MvaFra_rs.Open("SELECT VareMatr.* FROM lnkVareMatr INNER JOIN VareMatr ON lnkVareMatr.MatrID = VareMatr.ID WHERE (((lnkVareMatr.VareID)=" & txtID.Text & "));", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
-                    If Not MvaFra_rs.EOF Then                       'Once for each Prod..
-                        Do While Not MvaFra_rs.EOF
+                    Matr_rs.Open("SELECT VareMatr.* FROM lnkVareMatr INNER JOIN VareMatr ON lnkVareMatr.MatrID = VareMatr.ID WHERE (((lnkVareMatr.VareID)=" & txtID.Text & "));", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
+                    If Not Matr_rs.EOF Then                       'Once for each Prod..
+                        Do While Not Matr_rs.EOF
                             With KomProd_rs
                                 .AddNew()
                                 .Fields("LinkID").Value = JId
                                 .Fields("KID").Value = KundeID
                                 .Fields("WID").Value = Wkr.ID
                                 .Fields("TSkjemaID").Value = TSkjemaID
-                                .Fields("VareID").Value = MvaFra_rs.Fields("ID").Value
-                                .Fields("MatrID").Value = MvaFra_rs.Fields("ID").Value
-                                .Fields("Batch").Value = GetOpenBatch(MvaFra_rs.Fields("ID").Value)
-                                .Fields("BatchID").Value = GetOpenBatchID(MvaFra_rs.Fields("ID").Value)
+                                .Fields("VareID").Value = Matr_rs.Fields("ID").Value
+                                .Fields("MatrID").Value = Matr_rs.Fields("ID").Value
+                                .Fields("Batch").Value = GetOpenBatch(Matr_rs.Fields("ID").Value)
+                                .Fields("BatchID").Value = GetOpenBatchID(Matr_rs.Fields("ID").Value)
                                 .Fields("Dato").Value = dFormat(Now)
-                                .Fields("VareNr").Value = MvaFra_rs.Fields("VareNr").Value
-                                .Fields("Tekst").Value = MvaFra_rs.Fields("Tekst").Value
+                                .Fields("VareNr").Value = Matr_rs.Fields("VareNr").Value
+                                .Fields("Tekst").Value = Matr_rs.Fields("Tekst").Value
                                 If PrisGruppe = 0 Or PrisGruppe = 1 Then
-                                    .Fields("Pris").Value = MvaFra_rs.Fields("Pris1").Value
+                                    .Fields("Pris").Value = Matr_rs.Fields("Pris1").Value
                                 ElseIf PrisGruppe = 2 Then
-                                    .Fields("Pris").Value = MvaFra_rs.Fields("Pris2").Value
+                                    .Fields("Pris").Value = Matr_rs.Fields("Pris2").Value
                                 ElseIf PrisGruppe = 3 Then
-                                    .Fields("Pris").Value = MvaFra_rs.Fields("Pris3").Value
+                                    .Fields("Pris").Value = Matr_rs.Fields("Pris3").Value
                                 Else
-                                    .Fields("Pris").Value = MvaFra_rs.Fields("Pris1").Value
+                                    .Fields("Pris").Value = Matr_rs.Fields("Pris1").Value
                                 End If
 
                                 .Fields("Ant").Value = 1
                                 .Fields("Hon").Value = .Fields("Pris").Value
                                 .Update()
                             End With
-                            MvaFra_rs.MoveNext()
+                            Matr_rs.MoveNext()
                         Loop
                     End If
                 End If

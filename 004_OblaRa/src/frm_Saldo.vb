@@ -44,27 +44,27 @@ Public Class frm_Saldo
     ''' </summary>
     Private Sub HentData(ByVal ID As Long)
         Dim sSQL As String = ""
-        Dim KID As Integer
+        Dim Utvalg As Integer
         Try
             ' Item value 0 means the selected customer and 1 means all customers. If the lookup
-            ' throws, KID stays 0 and the selected-customer mode is used.
-            KID = cboKunde.Items(cboKunde.SelectedIndex).Value
+            ' throws, Utvalg stays 0 and the selected-customer mode is used.
+            Utvalg = cboKunde.Items(cboKunde.SelectedIndex).Value
         Catch ex As Exception
 
         End Try
 
         ' With no customer selected in that mode there is nothing to show, so the grid is emptied.
-        If KID = 0 And ID = 0 Then
+        If Utvalg = 0 And ID = 0 Then
             sGrid.DataSource = ""
             Exit Sub
         End If
-        If KID = 1 Then
+        If Utvalg = 1 Then
         ' The outer join and GROUP BY list each Kontakt once, even one with no journal postings.
         sSQL = "SELECT Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma " & _
                         "FROM Journal RIGHT OUTER JOIN Kontakt ON Journal.KID = Kontakt.ID " & _
                         "GROUP BY Kontakt.ID, Kontakt.KundeNr, Kontakt.Firma " & _
             "ORDER BY Kontakt.Firma"
-        ElseIf KID = 0 Then
+        ElseIf Utvalg = 0 Then
             sSQL = "SELECT ID, KundeNr, Firma " & _
                         "FROM Kontakt WHERE (ID = " & ID & ") ORDER BY Firma"
         End If

@@ -34,11 +34,11 @@ Friend Class frm_SettBruker
     End Sub
 	
 	Private Sub frm_SettBruker_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Dim fscnt As Integer
+		Dim i As Integer
 		cboB.Items.Clear()
-		' Element 0 of arr_Worker is skipped, so list index i holds arr_Worker(i + 1).
-		For fscnt = 1 To UBound(arr_Worker)
-            cboB.Items.Add(New VB6.ListBoxItem(arr_Worker(fscnt).WrkNo & " " & arr_Worker(fscnt).Navn, arr_Worker(fscnt).ID))
+		' Element 0 of arr_Worker is skipped, so list index n holds arr_Worker(n + 1).
+		For i = 1 To UBound(arr_Worker)
+            cboB.Items.Add(New VB6.ListBoxItem(arr_Worker(i).WrkNo & " " & arr_Worker(i).Navn, arr_Worker(i).ID))
 		Next 
 		' Throws if arr_Worker has no entries past element 0.
 		cboB.SelectedIndex = 0

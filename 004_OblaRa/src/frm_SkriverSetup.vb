@@ -190,7 +190,7 @@ PROC_ERR:
 
     Private Sub HentSkrivere()
         Dim PCount As Integer = 0, FCount As Integer = 0
-        Dim zw As Integer = 0, xw As Integer = 0
+        Dim ArkNr As Integer = 0, SkuffNr As Integer = 0
         Dim pd As System.Drawing.Printing.PrintDocument
 
         ' The same index PCount ties a printer to its trays and paper sizes, so these three arrays
@@ -205,22 +205,22 @@ PROC_ERR:
                 If pd.PrinterSettings.IsDefaultPrinter Then .DefPrinter = True Else .DefPrinter = False
 
                 For FCount = 0 To pd.PrinterSettings.PaperSources.Count - 1
-                    ReDim Preserve Skuff(xw)
-                    With Skuff(xw)
+                    ReDim Preserve Skuff(SkuffNr)
+                    With Skuff(SkuffNr)
                         .ID = PCount
                         .Navn = pd.PrinterSettings.PaperSources.Item(FCount).SourceName
                         .Nr = FCount
-                        xw = xw + 1
+                        SkuffNr = SkuffNr + 1
                     End With
                 Next
 
                 For ArkCount As Integer = 0 To pd.PrinterSettings.PaperSizes.Count - 1
-                    ReDim Preserve Ark(zw)
-                    With Ark(zw)
+                    ReDim Preserve Ark(ArkNr)
+                    With Ark(ArkNr)
                         .ID = PCount
                         .Navn = pd.PrinterSettings.PaperSizes.Item(ArkCount).PaperName
                         .Nr = ArkCount
-                        zw = zw + 1
+                        ArkNr = ArkNr + 1
                     End With
                 Next
             End With

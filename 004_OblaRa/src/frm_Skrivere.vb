@@ -129,13 +129,13 @@ Err_Handler:
 
 		Dim Temp As Integer
 		Dim iSkuff As Short
-		Dim iTery As Short
+		Dim iSkuff7 As Short
 		Dim lpBin() As Short
 		Dim lpPaper() As Short
 		Dim Pr As Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6.Printer
 		
 		Dim tmpStr As String
-		Dim Dpska As Short
+		Dim NyIdx As Short
 		
 		For Each Pr In Printers
 			If Pr.DeviceName = cboSkriver.Text Then
@@ -143,7 +143,7 @@ Err_Handler:
 		Next Pr
 
 		iSkuff = -1
-		iTery = -1
+		iSkuff7 = -1
 
 		Pr = Printers.Item(VB6.GetItemData(cboSkriver, cboSkriver.SelectedIndex))
 
@@ -169,28 +169,28 @@ Err_Handler:
 			' Pads the number to width 6, and Val reads it back. For example, 15 becomes "    15",
 			' which Val turns into 15.
 			tmpStr = New String(" ", 6 - VB.Len(CStr(lpBin(Temp)))) & CStr(lpBin(Temp))
-			Dpska = cboSkuff.Items.Add(New VB6.ListBoxItem(Tmp2, VB.Val(tmpStr)))
+			NyIdx = cboSkuff.Items.Add(New VB6.ListBoxItem(Tmp2, VB.Val(tmpStr)))
 			' A bin matching the saved PaperBin of the current document type takes precedence.
 			' Otherwise the bin numbered 7 is chosen, and failing both, the first entry.
 			If VB.Val(tmpStr) = VB.Val(GetSetting(AppName, GetRegName(lst.SelectedIndex), "PaperBin", CStr(7))) Then
-				iSkuff = Dpska
+				iSkuff = NyIdx
 			End If
 			If VB.Val(tmpStr) = 7 Then
-				iTery = Dpska
+				iSkuff7 = NyIdx
 			End If
 		Next Temp
 
 		If iSkuff <> -1 Then
 			cboSkuff.SelectedIndex = iSkuff
 		Else
-			If iTery <> -1 Then
-				cboSkuff.SelectedIndex = iTery
+			If iSkuff7 <> -1 Then
+				cboSkuff.SelectedIndex = iSkuff7
 			Else
 				cboSkuff.SelectedIndex = 0
 			End If
 		End If
 		iSkuff = -1
-		iTery = -1
+		iSkuff7 = -1
 
 		'-- Fyll papirliste
 		cboArk.Items.Clear()
@@ -206,22 +206,22 @@ Err_Handler:
 			tmpStr = New String(" ", 6 - VB.Len(CStr(lpPaper(Temp)))) & CStr(lpPaper(Temp))
 
 			If Tmp2 <> "" Then
-				Dpska = cboArk.Items.Add(New VB6.ListBoxItem(Tmp2, VB.Val(tmpStr)))
+				NyIdx = cboArk.Items.Add(New VB6.ListBoxItem(Tmp2, VB.Val(tmpStr)))
 			End If
 
 			If VB.Val(tmpStr) = VB.Val(GetSetting(AppName, GetRegName(lst.SelectedIndex), "PaperSize", CStr(9))) Then
-				iSkuff = Dpska
+				iSkuff = NyIdx
 			End If
 			If VB.Val(tmpStr) = 9 Then
-				iSkuff = Dpska
+				iSkuff = NyIdx
 			End If
 		Next Temp
 		
 		If iSkuff <> -1 Then
 			cboArk.SelectedIndex = iSkuff
 		Else
-			If iTery <> -1 Then
-				cboArk.SelectedIndex = iTery
+			If iSkuff7 <> -1 Then
+				cboArk.SelectedIndex = iSkuff7
 			Else
 				cboArk.SelectedIndex = 0
 			End If

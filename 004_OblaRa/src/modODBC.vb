@@ -54,25 +54,25 @@ ErrHandler:
         Return False
     End Function
     Function sqlGetString(ByVal strSQL As String, Optional ByVal bErrorHandler As Boolean = True, Optional ByVal tmpADOCon As ADODB.Connection = Nothing) As String
-        Dim tmpCmd As ADODB.Recordset
+        Dim tmpRs As ADODB.Recordset
         Dim adoError As ADODB.Error
         Dim sString As String
         On Error GoTo ErrHandler
 
         ' A missing connection falls back to the shared LabCon.
         If IsReference(tmpADOCon) = False Or tmpADOCon Is Nothing Then tmpADOCon = LabCon
-        tmpCmd = tmpADOCon.Execute(strSQL)
+        tmpRs = tmpADOCon.Execute(strSQL)
         ' EOF and BOF are both true only when the result has no rows, and then an empty string is
         ' returned. Only the first column of the first row is read.
-        If Not (tmpCmd.EOF And tmpCmd.BOF) Then
+        If Not (tmpRs.EOF And tmpRs.BOF) Then
             ' A DBNull value cannot be assigned to a String, so it lands in the handler, which
             ' also returns an empty string.
-            sString = tmpCmd.Fields.Item(0).Value
+            sString = tmpRs.Fields.Item(0).Value
         Else
             sString = ""
         End If
-        tmpCmd.Close()
-        tmpCmd = Nothing
+        tmpRs.Close()
+        tmpRs = Nothing
         Return sString
 ErrHandler:
         If bErrorHandler Then
@@ -89,21 +89,21 @@ ErrHandler:
     ''' errors both give an empty string rather than Nothing.
     ''' </summary>
     Function sqlGet(ByVal strSQL As String, Optional ByVal bErrorHandler As Boolean = True, Optional ByVal tmpADOCon As ADODB.Connection = Nothing) As Object
-        Dim tmpCmd As ADODB.Recordset
+        Dim tmpRs As ADODB.Recordset
         Dim adoError As ADODB.Error
         On Error GoTo ErrHandler
         Dim retVal As Object
 
         If IsReference(tmpADOCon) = False Or tmpADOCon Is Nothing Then tmpADOCon = LabCon
 
-        tmpCmd = tmpADOCon.Execute(strSQL)
-        If Not (tmpCmd.EOF And tmpCmd.BOF) Then
-            retVal = tmpCmd.Fields.Item(0).Value
+        tmpRs = tmpADOCon.Execute(strSQL)
+        If Not (tmpRs.EOF And tmpRs.BOF) Then
+            retVal = tmpRs.Fields.Item(0).Value
         Else
             retVal = ""
         End If
-        tmpCmd.Close()
-        tmpCmd = Nothing
+        tmpRs.Close()
+        tmpRs = Nothing
         Return retVal
 ErrHandler:
         If bErrorHandler Then
@@ -119,21 +119,21 @@ ErrHandler:
     ''' zero from a failure.
     ''' </summary>
     Function sqlGetNumber(ByVal strSQL As String, Optional ByVal bErrorHandler As Boolean = True, Optional ByVal tmpADOCon As ADODB.Connection = Nothing) As Object
-        Dim tmpCmd As ADODB.Recordset
+        Dim tmpRs As ADODB.Recordset
         Dim adoError As ADODB.Error
         On Error GoTo ErrHandler
         Dim retVal As Object
 
         If IsReference(tmpADOCon) = False Or tmpADOCon Is Nothing Then tmpADOCon = LabCon
 
-        tmpCmd = tmpADOCon.Execute(strSQL)
-        If Not (tmpCmd.EOF And tmpCmd.BOF) Then
-            retVal = tmpCmd.Fields.Item(0).Value
+        tmpRs = tmpADOCon.Execute(strSQL)
+        If Not (tmpRs.EOF And tmpRs.BOF) Then
+            retVal = tmpRs.Fields.Item(0).Value
         Else
             retVal = 0
         End If
-        tmpCmd.Close()
-        tmpCmd = Nothing
+        tmpRs.Close()
+        tmpRs = Nothing
         Return retVal
 ErrHandler:
         If bErrorHandler Then

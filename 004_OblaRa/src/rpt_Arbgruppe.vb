@@ -2,7 +2,7 @@ Public Class rpt_Arbgruppe
 
     Public Fra As Date
     Public Til As Date
-    Public AVDNR As Long = oKodeVare
+    Public Kode As Long = oKodeVare
     Private TotalSum As Double
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
 
@@ -23,7 +23,7 @@ Public Class rpt_Arbgruppe
                 "Sum(Journal.Ant) AS SumOfAnt FROM VGTekst LEFT JOIN Journal " & _
                 "ON VGTekst.ID = Journal.VareGruppeID " & _
                 "WHERE (((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") " & _
-                "AND ((Journal.Kode)=" & AVDNR & ")) " & _
+                "AND ((Journal.Kode)=" & Kode & ")) " & _
                 "GROUP BY VGTekst.Tekst ORDER BY VGTekst.Tekst;"
         End With
         Me.DataSource = ds

@@ -355,7 +355,7 @@ Public Class rpt_FaktOrdreHead
     End Sub
 
     Private Sub rpt_FaktOrdreHead_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
-        Dim SvarKjedeFakt As String = ""
+        Dim InfoTekst As String = ""
 
         'Denne brukes til å vise firma logoen automatisk hvis den finnes
         DiskFile = Firm.GetLogoFromDatabase
@@ -390,41 +390,41 @@ Public Class rpt_FaktOrdreHead
             C2.Text = BStr(Firm.Adr1)
             C3.Text = BStr(Firm.Adr2)
             C4.Text = BStr(Firm.Post) & " " & FinnPostSted(Firm.Post)
-            SvarKjedeFakt = ""
+            InfoTekst = ""
             If Not IsDBNull(Rs.Fields("Telefon1").Value) Then
                 If Len(Rs.Fields("Telefon1").Value) > 0 Then
                     ' The separator is added only when something precedes it. Telefon1 "123" with
                     ' Telefax "456" gives "Tlf: 123 Fax: 456", and fax alone gives "Fax: 456".
-                    If Len(SvarKjedeFakt) = 0 Then
-                        SvarKjedeFakt += "Tlf: " & Rs.Fields("Telefon1").Value
+                    If Len(InfoTekst) = 0 Then
+                        InfoTekst += "Tlf: " & Rs.Fields("Telefon1").Value
                     Else
-                        SvarKjedeFakt += " Tlf: " & Rs.Fields("Telefon1").Value
+                        InfoTekst += " Tlf: " & Rs.Fields("Telefon1").Value
                     End If
                 End If
             End If
             If Not IsDBNull(Rs.Fields("Telefax").Value) Then
                 If Len(Rs.Fields("Telefax").Value) > 0 Then
-                    If Len(SvarKjedeFakt) = 0 Then
-                        SvarKjedeFakt += "Fax: " & Rs.Fields("Telefax").Value
+                    If Len(InfoTekst) = 0 Then
+                        InfoTekst += "Fax: " & Rs.Fields("Telefax").Value
                     Else
-                        SvarKjedeFakt += " Fax: " & Rs.Fields("Telefax").Value
+                        InfoTekst += " Fax: " & Rs.Fields("Telefax").Value
                     End If
                 End If
             End If
-            C5.Text = SvarKjedeFakt
+            C5.Text = InfoTekst
             ' Cleared so the org number gets its own line in C6 instead of being appended to phone
             ' and fax.
-            SvarKjedeFakt = ""
+            InfoTekst = ""
             If Not IsDBNull(Rs.Fields("OrgNr").Value) Then
                 If Len(Rs.Fields("OrgNr").Value) > 0 Then
-                    If Len(SvarKjedeFakt) = 0 Then
-                        SvarKjedeFakt += "Org.nr.: " & Rs.Fields("OrgNr").Value
+                    If Len(InfoTekst) = 0 Then
+                        InfoTekst += "Org.nr.: " & Rs.Fields("OrgNr").Value
                     Else
-                        SvarKjedeFakt += " Org.nr.: " & Rs.Fields("OrgNr").Value
+                        InfoTekst += " Org.nr.: " & Rs.Fields("OrgNr").Value
                     End If
                 End If
             End If
-            C6.Text = SvarKjedeFakt
+            C6.Text = InfoTekst
             ' Each check moves a line up by one slot only, in a single top-down pass. With C1 and
             ' C2 empty and C3 = "A", C3 moves to C2 and C1 stays blank.
             If Len(C1.Text) = 0 And Len(C2.Text) > 0 Then

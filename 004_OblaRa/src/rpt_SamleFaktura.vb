@@ -38,20 +38,20 @@ Public Class rpt_SamleFaktura
     Private Sub GroupFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter1.Format
         Dim rs As ADODB.Recordset
         Dim Akonto As Double
-        Dim Gebyr As Boolean = False
+        Dim FantRabPro As Boolean = False
         Dim RabPro As Integer
         txtFakturaTekst.Text = Firm.FakturaTekst(Firm.ID)
         txtDekl.Text = Firm.Deklarasjon(Firm.ID)
         rs = New ADODB.Recordset
         rs.Open("Select * From SamleFaktura Where FaktID=" & FaktID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
-        ' The loop stops at the first row with a positive RabPro. Gebyr only marks that one was
+        ' The loop stops at the first row with a positive RabPro. FantRabPro only marks that one was
         ' found.
-        While rs.EOF = False And Gebyr = False
+        While rs.EOF = False And FantRabPro = False
             If BNum(rs.Fields("RabPro").Value) > 0 Then
                 ' Assigning to the Integer local rounds a fractional percentage. This local hides
                 ' the Single field of the same name.
                 RabPro = BNum(rs.Fields("RabPro").Value)
-                Gebyr = True
+                FantRabPro = True
             End If
             rs.MoveNext()
         End While
