@@ -61,7 +61,7 @@ Friend Class frm_NyFaktura
         rs.Fields("Status").Value = "F"
         rs.Fields("Dato").Value = dFormat(Now)
         rs.Fields("Ant").Value = 1
-        rs.Fields("Pris").Value = CDbl(FaktSum)
+        rs.Fields("Pris").Value = FaktSum
         rs.Fields("Hon").Value = 0
         rs.Fields("Tekst").Value = "Spesifisert Faktura nr. " & RsFaktura.Fields("Nr").Value & " Kr " & VB6.Format(FaktSum, "Fixed")
         rs.Fields("KID").Value = Kunde.ID
@@ -73,9 +73,9 @@ Friend Class frm_NyFaktura
         ' The due date is today plus the customer's credit days. 14 credit days give a date two
         ' weeks ahead.
         RsFaktura.Fields("Forfall").Value = dFormat(DateAdd(DateInterval.Day, Kunde.KredittDager(Kunde.ID), Today))
-        RsFaktura.Fields("Hon").Value = CDbl(FaktSum)
+        RsFaktura.Fields("Hon").Value = FaktSum
         ' Nothing is paid yet, so the remaining amount starts equal to the invoice amount.
-        RsFaktura.Fields("RestBel").Value = CDbl(FaktSum)
+        RsFaktura.Fields("RestBel").Value = FaktSum
         RsFaktura.Update()
 
         ' The invoice row must be updated first. Only then is its ID available to link the summary
@@ -86,7 +86,7 @@ Friend Class frm_NyFaktura
 
         'Oppdater journal med fakturanr
 
-        For I = 1 To CInt(UBound(jID))
+        For I = 1 To UBound(jID)
             SettFakturert(jID(I), RsFaktura.Fields("ID").Value)
         Next
 
@@ -146,18 +146,18 @@ Friend Class frm_NyFaktura
         ' A payment line is never stored as positive. A total of 500 is written as -500, and a
         ' total of -200 stays -200.
         If FaktSum > 0 Then
-            Rs.Fields("Hon").Value = CDbl(FaktSum * -1)
-            Rs.Fields("Pris").Value = CDbl(FaktSum * -1)
+            Rs.Fields("Hon").Value = FaktSum * -1
+            Rs.Fields("Pris").Value = FaktSum * -1
         Else
 
-            Rs.Fields("Hon").Value = CDbl(FaktSum)
-            Rs.Fields("Pris").Value = CDbl(FaktSum)
+            Rs.Fields("Hon").Value = FaktSum
+            Rs.Fields("Pris").Value = FaktSum
         End If
 
         Rs.Update()
 
         ' Each paid line gets the receipt number and leaves the open list.
-        For I = 1 To CInt(UBound(jID))
+        For I = 1 To UBound(jID)
             SettBetalt(jID(I), QID)
         Next
         Rpt.Kvittering(QID)

@@ -885,7 +885,7 @@ feil:
                                 MvaBel = (MvaHon - MvaRabHon) / 100 * Firm.MvaSats
 
                                 SamleRec3.Fields("RabPro").Value = Rabatt
-                                SamleRec3.Fields("RabBel").Value = CDbl(RabHon)
+                                SamleRec3.Fields("RabBel").Value = RabHon
                                 SamleRec3.Fields("FaktMvaBel").Value = MvaBel
                                 SamleRec3.Fields("MvaRabBel").Value = MvaRabHon
                                 SamleRec3.Fields("NonMvaRabBel").Value = NonMvaRabHon
@@ -1493,7 +1493,6 @@ feil:
         Dim WFakt As ADODB.Recordset
         Dim Kredittdger As Short
         Dim FaktNr As Long
-        Dim FaktID As Long
 
         WFakt = New ADODB.Recordset
         WFakt.Open("Select * From Faktura Where ID=0", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -1530,8 +1529,7 @@ feil:
         '************
         WFakt.Update()
         '************
-        FaktID = WFakt.Fields("ID").Value
-        Return FaktID
+        Return WFakt.Fields("ID").Value
     End Function
 
     Private Sub fGrid_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles fGrid.SelectionChanged

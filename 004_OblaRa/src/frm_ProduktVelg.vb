@@ -141,7 +141,7 @@ Public Class frm_ProduktVelg
                 txtPris.Text = SelItem.GetRow().Cells(3).Value
                 chkMva.Checked = SelItem.GetRow().Cells(4).Value
                 chkProduktPris.Checked = SelItem.GetRow().Cells(5).Value
-                txtAntall.Text = CInt(1)
+                txtAntall.Text = 1
                 Calc()
 
                 If BNum(txtID.Text) > 0 Then                        'Går inn hvis den valgte vare ID er større en 0
@@ -438,7 +438,7 @@ Public Class frm_ProduktVelg
             txtPris.Text = SelItem.GetRow().Cells(3).Value
             chkMva.Checked = SelItem.GetRow().Cells(4).Value
             chkProduktPris.Checked = SelItem.GetRow().Cells(5).Value
-            txtAntall.Text = CInt(1)
+            txtAntall.Text = 1
             Calc()
             AntallValgt = AntallValgt + 1
         Next

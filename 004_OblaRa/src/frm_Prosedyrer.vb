@@ -19,8 +19,7 @@ Public Class frm_Prosedyrer
     End Sub
 
     Private Sub TBar_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles TBar.ToolClick
-        Dim KS As String = e.Tool.Key
-        Select Case KS
+        Select Case e.Tool.Key
             Case "Lukk"
                 Me.Close()
             Case "Skriv ut"

@@ -60,7 +60,7 @@ cmdNew_Click_Error:
 		' through a field the user never sees.
 		frm_Password.OldPassword = txtPassword.Text
 
-        Dim AdminAccess = frm_Password.ShowDialog()
+        frm_Password.ShowDialog()
 	End Sub
 	Private Sub frm_Worker_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		On Error Resume Next

@@ -80,9 +80,7 @@ Module mod_Main
     Public strPub2 As String
 
     Function App_Path() As String
-        Dim strPath As String
-        strPath = AppDomain.CurrentDomain.BaseDirectory
-        Return strPath
+        Return AppDomain.CurrentDomain.BaseDirectory
     End Function
 
     ''' <summary>
@@ -170,7 +168,7 @@ Module mod_Main
 
         RsNeste.Open("SELECT Max(" & tb & "." & fd & ") AS MaxOfField FROM " & tb, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If Not RsNeste.EOF Then
-            FinnNesteNr = (CDbl(BNum(RsNeste.Fields("MaxOfField").Value)) + 1)
+            FinnNesteNr = (BNum(RsNeste.Fields("MaxOfField").Value) + 1)
         Else
             FinnNesteNr = 0
         End If
@@ -220,12 +218,9 @@ Module mod_Main
     Function tFormat(ByVal Dato) As String   'Fornuftig Tidpsunkt
         On Error Resume Next
 
-        Dim tid As String
-
         If Not IsDBNull(Dato) Then
             If IsDate(Dato) Then
-                tid = Format(Dato, "Short Time")
-                tFormat = tid
+                tFormat = Format(Dato, "Short Time")
             Else
                 tFormat = ""
             End If

@@ -14,7 +14,6 @@ Public Class rpt_Journal
 	End Sub
 	
     Private Sub rpt_Journal_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        Dim sql As String = ""
         Dim ss As DataDynamics.ActiveReports.DataSources.OleDBDataSource = New DataDynamics.ActiveReports.DataSources.OleDBDataSource
 
         Prn.SettPrinter2(Me, "rptStandard", False)
@@ -24,13 +23,11 @@ Public Class rpt_Journal
 
             ' LinjeSum, the amount with VAT, feeds both the detail amount and the running balance.
             ' Ordering by Dato and then ID fixes the order in which the balance builds up.
-            sql = "SELECT Journal.*, Hon + MvaBel AS LinjeSum" & _
+            ss.SQL = "SELECT Journal.*, Hon + MvaBel AS LinjeSum" & _
                 " FROM Journal" & _
                 " WHERE ((((Journal.Kode) IN(1010,1015,1020,1030,1040,3100,3110,3120)) OR ((Journal.Kode)=" & oKodeTekst & "))" & _
                 " AND ((Journal.Slettet)=0) AND ((Journal.KID)=" & KID & ") AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & "))" & _
                 " ORDER BY Journal.Dato, Journal.ID"
-
-            ss.SQL = sql
 
             Me.DataSource = ss
 

@@ -413,7 +413,6 @@ Public Class rpt_OrdreLevert
     End Sub
 
     Private Sub rpt_OrdreLevert_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
-        Dim Sql As String
         ' This local ds, not the public field ds, becomes the DataSource.
         Dim ds As New DataDynamics.ActiveReports.DataSources.OleDBDataSource
 
@@ -429,14 +428,13 @@ Public Class rpt_OrdreLevert
         ' Only orders with FaktID above zero are listed, and SumOfHon adds Hon from journal lines
         ' with Kode 4000 only. GROUP BY repeats the same CONVERT expression used in the select
         ' list.
-        Sql = "SELECT TSkjema.ID, TSkjema.JobbNr, TSkjema.Ferdig, CONVERT(nvarchar(4000), TSkjema.Arbeid) AS Arbeid, " _
+        ds.SQL = "SELECT TSkjema.ID, TSkjema.JobbNr, TSkjema.Ferdig, CONVERT(nvarchar(4000), TSkjema.Arbeid) AS Arbeid, " _
             & "TSkjema.PasNavn, SUM(Journal.Hon) AS SumOfHon " _
             & "FROM TSkjema LEFT OUTER JOIN Journal ON TSkjema.ID = Journal.TSkjemaID " _
             & "GROUP BY TSkjema.ID, TSkjema.JobbNr, TSkjema.Ferdig, CONVERT(nvarchar(4000), TSkjema.Arbeid), TSkjema.PasNavn, TSkjema.FaktID, Journal.Kode " _
             & "HAVING (TSkjema.Ferdig BETWEEN " & sqlDatoTid(Fra & " 00:00:01") & " AND " & sqlDatoTid(Til & " 23:59:59") & ") " _
             & "AND (TSkjema.FaktID > 0) AND (Journal.Kode = 4000) " _
             & "ORDER BY TSkjema.JobbNr"
-        ds.SQL = Sql
         Me.DataSource = ds
         Exit Sub
 

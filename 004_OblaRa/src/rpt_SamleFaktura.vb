@@ -174,7 +174,6 @@ Public Class rpt_SamleFaktura
     End Sub
     Private Sub rpt_SamleFaktura_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim DA As New DataDynamics.ActiveReports.DataSources.OleDBDataSource
-        Dim SQL As String
         Prn.SettPrinter2(Me, "rptFaktura", False)
         C12.Text = BStr(Firm.Navn)
         C22.Text = BStr(Firm.Adr1)
@@ -182,8 +181,7 @@ Public Class rpt_SamleFaktura
         C42.Text = BStr(Firm.Post) & " " & FinnPostSted(Firm.Post)
         DA.ConnectionString = ConStr
         ' The outer joins keep every order row for the invoice. Rows are sorted by JobbNr.
-        SQL = "SELECT TSkjema.JobbNr, TSkjema.PasNavn, TSkjema.Ferdig, SamleFaktura.*, Faktura.Nr, Faktura.Dato, Faktura.Forfall, Faktura.Ocr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, Kontakt.Kundenr, PostNr.Poststedsnavn FROM PostNr FULL OUTER JOIN Kontakt RIGHT OUTER JOIN SamleFaktura RIGHT OUTER JOIN TSkjema ON SamleFaktura.OrdreID = TSkjema.ID LEFT OUTER JOIN Faktura ON SamleFaktura.FaktID = Faktura.ID ON Kontakt.ID = Faktura.KID ON PostNr.Postnr = Kontakt.Post WHERE (Faktura.ID = " & FaktID & ") ORDER BY TSkjema.JobbNr"
-        DA.SQL = SQL
+        DA.SQL = "SELECT TSkjema.JobbNr, TSkjema.PasNavn, TSkjema.Ferdig, SamleFaktura.*, Faktura.Nr, Faktura.Dato, Faktura.Forfall, Faktura.Ocr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, Kontakt.Kundenr, PostNr.Poststedsnavn FROM PostNr FULL OUTER JOIN Kontakt RIGHT OUTER JOIN SamleFaktura RIGHT OUTER JOIN TSkjema ON SamleFaktura.OrdreID = TSkjema.ID LEFT OUTER JOIN Faktura ON SamleFaktura.FaktID = Faktura.ID ON Kontakt.ID = Faktura.KID ON PostNr.Postnr = Kontakt.Post WHERE (Faktura.ID = " & FaktID & ") ORDER BY TSkjema.JobbNr"
         Me.DataSource = DA
         If SpesOrdre Then Rpt.SamleNota(FaktID, True)
     End Sub
