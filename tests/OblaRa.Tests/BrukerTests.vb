@@ -127,7 +127,7 @@ Public Class BrukerTests
         Try
             LisensStatus = eLisensstatus.lsOK
             Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Per")
-            Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "JobbNr", 4711, "StatusID", 1, "Innmeldt", Today)
+            Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "JobbNr", 4711, "StatusID", CInt(Ordrestatus.nInnmeldt), "Innmeldt", Today)
             Dim f As New frm_Nota With {.MdiParent = Hoved, .Tag = "Ordre" & ID, .ID = ID}
             f.Show()
             For Each Valg In {New With {.Nøkkel = "Preview", .Tittel = "Utskrift ordre nr:4711"},
@@ -167,8 +167,8 @@ Public Class BrukerTests
     <Fact>
     Sub TotalhonoraretErAntallGangerPrisPåOrdrensProduktlinjer()
         StartetDatabase()
-        Dim ID As Integer = Ny("TSkjema", "KID", 1, "StatusID", 1)
-        Dim Annen As Integer = Ny("TSkjema", "KID", 1, "StatusID", 1)
+        Dim ID As Integer = Ny("TSkjema", "KID", 1, "StatusID", CInt(Ordrestatus.nInnmeldt))
+        Dim Annen As Integer = Ny("TSkjema", "KID", 1, "StatusID", CInt(Ordrestatus.nInnmeldt))
         Ny("Journal", "TSkjemaID", ID, "Kode", 110000, "Ant", 2, "Pris", 500, "Rabatt", 10, "Hon", 900)
         Ny("Journal", "TSkjemaID", ID, "Kode", 110000, "Ant", 1, "Pris", 300, "Hon", 300)
         Ny("Journal", "TSkjemaID", ID, "Kode", 112000, "Ant", 1, "Pris", 250, "Hon", 250)

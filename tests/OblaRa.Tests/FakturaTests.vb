@@ -25,7 +25,7 @@ Public Class FakturaTests
 
     ''' <summary>An order ready for invoicing: the order with its Sum, its Kode 4000 head line and a
     ''' product line (Kode 110000) with VAT and/or one without.</summary>
-    Private Shared Function NyOrdre(ByVal KID As Integer, ByVal MedMva As Double, Optional ByVal UtenMva As Double = 0, Optional ByVal Status As Integer = 3) As Integer
+    Private Shared Function NyOrdre(ByVal KID As Integer, ByVal MedMva As Double, Optional ByVal UtenMva As Double = 0, Optional ByVal Status As Integer = CInt(Ordrestatus.nKlarTilFakturering)) As Integer
         Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "StatusID", Status, "PasNavn", "Pasient " & KID, "Arbeid", "Krone", "Innmeldt", Today, "Sum", MedMva + UtenMva)
         Ny("Journal", "KID", KID, "WID", 111111, "TSkjemaID", ID, "Kode", 4000, "Status", "T", "Dato", Today, "Fakturert", True, "Tekst", "Ordre")
         For Each L In {New With {.Hon = MedMva, .Mva = True}, New With {.Hon = UtenMva, .Mva = False}}
@@ -89,7 +89,7 @@ Public Class FakturaTests
         Assert.Equal(Today.AddDays(30), Verdi("Select Forfall From Faktura Where KID=" & B))
         Assert.Equal({1.0, 2.0}, {Tall("Select Nr From Faktura Where KID=" & A), Tall("Select Nr From Faktura Where KID=" & B)})
         For Each O As Integer In {A1, A2, B1}
-            Assert.Equal(6, GetNotaStatus(O))
+            Assert.Equal(CInt(Ordrestatus.nFakturert), GetNotaStatus(O))
         Next
         Assert.Equal(FA, CInt(Tall("Select FaktID From TSkjema Where ID=" & A2)))
         Assert.Equal(0.0, Tall("Select Count(*) From Journal Where TSkjemaID In (" & A1 & "," & A2 & ") And (Fakturert=0 Or FaktID<>" & FA & ")"))
@@ -134,7 +134,7 @@ Public Class FakturaTests
         StartetDatabase()
         NyttHovedvindu()
         Dim A As Integer = NyKunde(1000), B As Integer = NyKunde(1001)
-        Dim A1 As Integer = NyOrdre(A, 1000, Status:=1), A2 As Integer = NyOrdre(A, 2000, Status:=1), B1 As Integer = NyOrdre(B, 500, Status:=1)
+        Dim A1 As Integer = NyOrdre(A, 1000, Status:=CInt(Ordrestatus.nInnmeldt)), A2 As Integer = NyOrdre(A, 2000, Status:=CInt(Ordrestatus.nInnmeldt)), B1 As Integer = NyOrdre(B, 500, Status:=CInt(Ordrestatus.nInnmeldt))
         For Each O As Integer In {A1, A2, B1}
             SettNotaStatus(O, Ordrestatus.nKlarTilFakturering)
         Next
@@ -148,7 +148,7 @@ Public Class FakturaTests
         Kall(f, "cboHentUtvalg_Click", f.cboHentUtvalg, EventArgs.Empty)
         f.chkForfall.Checked = False
         Kall(f, "cmdOK_Click", f, EventArgs.Empty)
-        Assert.Equal({6, 3, 3}, {GetNotaStatus(A1), GetNotaStatus(A2), GetNotaStatus(B1)})
+        Assert.Equal({CInt(Ordrestatus.nFakturert), CInt(Ordrestatus.nKlarTilFakturering), CInt(Ordrestatus.nKlarTilFakturering)}, {GetNotaStatus(A1), GetNotaStatus(A2), GetNotaStatus(B1)})
     End Sub
 
     <Fact>
@@ -163,7 +163,7 @@ Public Class FakturaTests
         Kall(Hovedvindu(), "Toolbar_ToolClick", Nothing, New ToolClickEventArgs(New ButtonTool("Samlefaktura")))
         Assert.NotNull(Svar)
         Assert.IsNotType(Of frm_NyFakturaT)(Svar)
-        Assert.Equal(3, GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nKlarTilFakturering), GetNotaStatus(O))
     End Sub
 
     ''' <summary>Slett Ordre takes an order under invoicing out (status 9, its appointment removed);
@@ -173,19 +173,19 @@ Public Class FakturaTests
         StartetDatabase()
         NyttHovedvindu()
         Dim K As Integer = NyKunde(1000)
-        Dim O As Integer = NyOrdre(K, 1000, Status:=2), Fakturert As Integer = NyOrdre(K, 500, Status:=6)
+        Dim O As Integer = NyOrdre(K, 1000, Status:=CInt(Ordrestatus.nPaabegynt)), Fakturert As Integer = NyOrdre(K, 500, Status:=CInt(Ordrestatus.nFakturert))
         Ny("Timebok", "TSkjemaID", O, "KID", K, "Dato", Today)
         Dim f As New frm_NotaOversikt With {.MdiParent = Hoved}
         f.Show()
         Velg(f, f.oGrid, "ID", O)
         SvarNesteDialog(DialogResult.Yes)
         Verktøy(f, f.Tbar, "Slett Nota")
-        Assert.Equal(9, GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nSlettet), GetNotaStatus(O))
         Assert.Null(Verdi("Select ID From Timebok Where TSkjemaID=" & O))
         Velg(f, f.oGrid, "ID", Fakturert)
         SvarNesteDialog(DialogResult.OK)
         Verktøy(f, f.Tbar, "Slett Nota")
-        Assert.Equal(6, GetNotaStatus(Fakturert))
+        Assert.Equal(CInt(Ordrestatus.nFakturert), GetNotaStatus(Fakturert))
     End Sub
 
     ''' <summary>Krediter Ordre makes a credit note order (shown in frm_Nota); Faktura then bills it
@@ -206,14 +206,14 @@ Public Class FakturaTests
         Dim KN As Integer = Tall("Select ID From TSkjema Where KreditertOrdreID=" & O)
         Assert.True(Nota.IsKreditNota)
         Assert.Equal(KN, CInt(Nota.ID))
-        Assert.Equal(8, GetNotaStatus(O))
-        Assert.Equal(7, GetNotaStatus(KN))
+        Assert.Equal(CInt(Ordrestatus.nKreditert), GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nKreditNota), GetNotaStatus(KN))
         Assert.Equal(-1000.0, Tall("Select Hon From Journal Where Kode=110000 And TSkjemaID=" & KN))
         Fakturer()
         Assert.Equal(1.0, Tall("Select Nr From Faktura Where Kredit<>0"))
         Assert.Equal(-1250.0, Tall("Select Hon From Faktura Where Kredit<>0"))
         Assert.Equal(-1250.0, Tall("Select Hon From Journal Where Kode=3120"))
-        Assert.Equal(8, GetNotaStatus(KN))
+        Assert.Equal(CInt(Ordrestatus.nKreditert), GetNotaStatus(KN))
         Assert.Contains("Kreditnota", Vist("Fakturakopi: 1"))
         ' New orders and credit notes draw their job numbers from one counter.
         NyOrdre(K, 100)
@@ -254,7 +254,7 @@ Public Class FakturaTests
         Verktøy(f, f.Tbar, "Full betaling")
         Assert.Equal(0.0, Tall("Select RestBel From Faktura"))
         Assert.Equal(True, Verdi("Select Betalt From Faktura"))
-        Assert.Equal(10, GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nFaktBetalt), GetNotaStatus(O))
         Assert.Equal(0, f.iGrid.RowCount)
     End Sub
 
@@ -339,7 +339,7 @@ Public Class FakturaTests
         Assert.Equal(0.0, Tall("Select RestBel From Faktura"))
         Assert.Equal(True, Verdi("Select Betalt From Faktura"))
         Assert.Equal(-1250.0, Tall("Select Hon From Journal Where Kode=1040 And FaktID=" & FaktID))
-        Assert.Equal(12, GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nFaktTap), GetNotaStatus(O))
         Assert.True(Fakt.FaktIsTap(FaktID))
     End Sub
 
@@ -427,14 +427,14 @@ Public Class FakturaTests
         Slett(3120)
         Assert.Null(Verdi("Select ID From Faktura Where Kredit<>0"))
         Assert.Null(Verdi("Select ID From TSkjema Where KreditertOrdreID=" & O))
-        Assert.Equal(6, GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nFakturert), GetNotaStatus(O))
         Assert.Equal(850.0, Saldo())
         Slett(1030)
         Assert.Equal(1250.0, Tall("Select RestBel From Faktura Where ID=" & FaktID))
         Assert.Equal(1250.0, Saldo())
         Slett(3100)
         Assert.Equal(True, Verdi("Select Slettet From Faktura Where ID=" & FaktID))
-        Assert.Equal(3, GetNotaStatus(O))
+        Assert.Equal(CInt(Ordrestatus.nKlarTilFakturering), GetNotaStatus(O))
         Assert.Equal(0.0, Tall("Select Count(*) From Journal Where Fakturert<>0 And Kode=110000"))
         Assert.Equal(0.0, Saldo())
     End Sub

@@ -39,7 +39,7 @@ Public Class FeilTests
         Try
             LisensStatus = eLisensstatus.lsOK
             Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Per")
-            Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "JobbNr", 17, "StatusID", 1)
+            Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "JobbNr", 17, "StatusID", CInt(Ordrestatus.nInnmeldt))
             Dim o As New frm_NotaOversikt With {.MdiParent = Hoved}
             o.Show()
             o.cboStatus.SelectedIndex = 0

@@ -97,9 +97,9 @@ Public Class GridTests
     Sub KundekortetsOrdrerListesOgDobbeltklikkÅpnerOrdren()
         StartetDatabase()
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola", "Post", "")
-        Dim Krone As Integer = Ny("TSkjema", "KID", KID, "JobbNr", 11, "WID", 111111, "StatusID", 1, "Innmeldt", Today, "Arbeid", "Krone 11")
-        Ny("TSkjema", "KID", KID, "JobbNr", 12, "WID", 111111, "StatusID", 1, "Innmeldt", Today, "Arbeid", "Bro 21-23")
-        Ny("TSkjema", "KID", Ny("Kontakt", "KundeNr", 1001, "Firma", "Tannlege Kari"), "JobbNr", 13, "StatusID", 1, "Arbeid", "Annen kunde")
+        Dim Krone As Integer = Ny("TSkjema", "KID", KID, "JobbNr", 11, "WID", 111111, "StatusID", CInt(Ordrestatus.nInnmeldt), "Innmeldt", Today, "Arbeid", "Krone 11")
+        Ny("TSkjema", "KID", KID, "JobbNr", 12, "WID", 111111, "StatusID", CInt(Ordrestatus.nInnmeldt), "Innmeldt", Today, "Arbeid", "Bro 21-23")
+        Ny("TSkjema", "KID", Ny("Kontakt", "KundeNr", 1001, "Firma", "Tannlege Kari"), "JobbNr", 13, "StatusID", CInt(Ordrestatus.nInnmeldt), "Arbeid", "Annen kunde")
         Dim f As New frm_Kontakt With {.ID = KID}
         f.Show()
         Try

@@ -88,15 +88,15 @@ Public Class JanusTests
         LukkVinduer()
         Dim Hansen As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Hansen Ola")
         Dim Berg As Integer = Ny("Kontakt", "KundeNr", 1001, "Firma", "Berg Kari")
-        Ny("TSkjema", "KID", Hansen, "JobbNr", 1, "StatusID", 1, "Sum", 1500)
-        Ny("TSkjema", "KID", Berg, "JobbNr", 2, "StatusID", 3, "Sum", 3000)
-        Dim Kreditnota As Integer = Ny("TSkjema", "KID", Hansen, "JobbNr", 3, "StatusID", 7, "Sum", -1500)
+        Ny("TSkjema", "KID", Hansen, "JobbNr", 1, "StatusID", CInt(Ordrestatus.nInnmeldt), "Sum", 1500)
+        Ny("TSkjema", "KID", Berg, "JobbNr", 2, "StatusID", CInt(Ordrestatus.nKlarTilFakturering), "Sum", 3000)
+        Dim Kreditnota As Integer = Ny("TSkjema", "KID", Hansen, "JobbNr", 3, "StatusID", CInt(Ordrestatus.nKreditNota), "Sum", -1500)
         Dim f As New frm_NotaOversikt
         f.Show()
         Try
             f.cboStatus.SelectedIndex = 0
             Assert.Equal(3, Poster(f.oGrid))
-            f.cboStatus.SelectedIndex = Enumerable.Range(0, f.cboStatus.Items.Count).First(Function(i) f.cboStatus.Items(i).Value = 7)
+            f.cboStatus.SelectedIndex = Enumerable.Range(0, f.cboStatus.Items.Count).First(Function(i) f.cboStatus.Items(i).Value = CInt(Ordrestatus.nKreditNota))
             Assert.Equal(1, Poster(f.oGrid))
             Assert.Equal(Kreditnota, CInt(f.oGrid.GetRow(0).Cells("ID").Value))
             ' The credit note's row is drawn in red.
@@ -123,7 +123,7 @@ Public Class JanusTests
         StartetDatabase()
         LukkVinduer()
         Dim Hansen As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Hansen Ola")
-        Dim Ordre As Integer = Ny("TSkjema", "KID", Hansen, "WID", 111111, "JobbNr", 1, "StatusID", 1, "Ferdig", Today.AddDays(2).AddHours(10), "Bok", 1)
+        Dim Ordre As Integer = Ny("TSkjema", "KID", Hansen, "WID", 111111, "JobbNr", 1, "StatusID", CInt(Ordrestatus.nInnmeldt), "Ferdig", Today.AddDays(2).AddHours(10), "Bok", 1)
         Ny("Timebok", "KID", Hansen, "WID", 111111, "Dato", Today.AddDays(2).AddHours(10), "Lengde", 60, "Tekst", "Krone", "TSkjemaID", Ordre, "Bok", 1)
         Ny("Timebok", "KID", Hansen, "WID", 111111, "Dato", Today.AddDays(9).AddHours(10), "Lengde", 60, "Tekst", "Neste uke", "TSkjemaID", Ordre, "Bok", 1)
         Dim Per As Integer = Ny("Worker", "ID", 222222, "Navn", "Per", "Aktiv", True, "TimebokFarge", "0,0,0,0")

@@ -43,7 +43,7 @@ Public Class KomponentTests
         Dim Hoved As New Form With {.IsMdiContainer = True}
         Hoved.Show()
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola")
-        Dim O As Integer = Ny("TSkjema", "KID", KID, "StatusID", 1)
+        Dim O As Integer = Ny("TSkjema", "KID", KID, "StatusID", CInt(Ordrestatus.nInnmeldt))
         Ny("Journal", "TSkjemaID", O, "Kode", 110000, "Tekst", "Krone", "Ant", 1, "Pris", 1000, "Hon", 1000)
         Dim Navn As String = New PrinterSettings().PrinterName
         Dim f As New frm_SkriverSetup
@@ -75,7 +75,7 @@ Public Class KomponentTests
     Sub TannmerkerPåOrdrenVisesIgjenNårDenÅpnes()
         StartetDatabase()
         LisensStatus = eLisensstatus.lsOK
-        Dim O As Integer = Ny("TSkjema", "KID", Ny("Kontakt", "Firma", "Tannlege Ola"), "StatusID", 1)
+        Dim O As Integer = Ny("TSkjema", "KID", Ny("Kontakt", "Firma", "Tannlege Ola"), "StatusID", CInt(Ordrestatus.nInnmeldt))
         Dim Tenner As Integer() = GetType(AxTechTeethctrl.Axctl_Tenner).GetField("Teeth", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim Rute = Function(k As AxTechTeethctrl.Axctl_Tenner, Tann As Integer) CType(Kall(k, "ToothRect", Array.IndexOf(Tenner, Tann)), Rectangle)
         Dim f As New frm_Nota With {.ID = O}

@@ -54,7 +54,7 @@ Public Class NotaTests
     ''' <summary>A customer and an order for it, as frm_NyNota leaves them.</summary>
     Private Shared Function NyOrdre(Optional ByVal Pasient As Integer = 0) As Integer
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola", "Adr1", "Kirkeveien 5", "Post", "0150")
-        Return Ny("TSkjema", "KID", KID, "WID", 111111, "StatusID", 1, "PasientID", Pasient, "Arbeid", "Krone 36", "Innmeldt", Today, "Bok", 1)
+        Return Ny("TSkjema", "KID", KID, "WID", 111111, "StatusID", CInt(Ordrestatus.nInnmeldt), "PasientID", Pasient, "Arbeid", "Krone 36", "Innmeldt", Today, "Bok", 1)
     End Function
 
     Private Shared Function Linje(ByVal Ordre As Integer, ByVal VareNr As String, ByVal Ant As Double, ByVal Pris As Double, ByVal Rabatt As Double, ByVal Mva As Boolean) As Integer
@@ -208,7 +208,7 @@ Public Class NotaTests
         Assert.Equal("Glasert, levere til klinikk", f.txtKommentar.Text)
         Assert.Equal("Ring kunden ved levering", f.txtNotater.Text)
         Assert.Equal("A2", f.txtFarge.Text)
-        Assert.Equal(2, Microsoft.VisualBasic.Compatibility.VB6.GetItemData(f.cboStatus, f.cboStatus.SelectedIndex))
+        Assert.Equal(CInt(Ordrestatus.nPaabegynt), Microsoft.VisualBasic.Compatibility.VB6.GetItemData(f.cboStatus, f.cboStatus.SelectedIndex))
         Assert.Equal(Ferdig, CDate(f.txtFerdigTid.Text))
         Assert.Equal(Format(Ferdig, "Short Time"), f.txtKlokke.Text)
         Assert.Equal({"P18", "Per Hansen"}, {f.txtPasRef.Text, f.txtPasNavn.Text})
@@ -293,7 +293,7 @@ Public Class NotaTests
     Sub RabattVedValgAvProduktGirRabattlinjeEtterMvaOgPrisgruppe()
         StartetDatabase()
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola", "PrisGruppe", 2)
-        Dim O As Integer = Ny("TSkjema", "KID", KID, "StatusID", 1)
+        Dim O As Integer = Ny("TSkjema", "KID", KID, "StatusID", CInt(Ordrestatus.nInnmeldt))
         Ny("Vare", "VareNr", "K1", "Tekst", "Krone", "Pris1", 1, "Pris2", 1000, "Mva", True, "ProduktPris", True)
         Ny("Vare", "VareNr", "M1", "Tekst", "Modell", "Pris1", 1, "Pris2", 200, "ProduktPris", True)
         Ny("Vare", "VareNr", "S1", "Tekst", "Stift", "Pris1", 1, "Pris2", 50, "ProduktPris", True)
@@ -338,7 +338,7 @@ Public Class NotaTests
         f.txtKommentar.Text = "Endret"
         Verktøy(f, "Lukk")
         Assert.True(IsDBNull(Verdi("Select Kommentar From TSkjema Where ID=" & Fakturert)))
-        Assert.Equal(6, CInt(Verdi("Select StatusID From TSkjema Where ID=" & Fakturert)))
+        Assert.Equal(CInt(Ordrestatus.nFakturert), CInt(Verdi("Select StatusID From TSkjema Where ID=" & Fakturert)))
         Hoved.Close()
     End Sub
 End Class

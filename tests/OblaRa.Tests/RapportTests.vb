@@ -45,7 +45,7 @@ Public Class RapportTests
 
     ''' <summary>An order as the new-order dialog and the order window leave it: the order, its
     ''' head line (Kode 4000, holding the total) and one product line.</summary>
-    Private Function Ordre(ByVal KID As Integer, ByVal WID As Integer, ByVal JobbNr As Integer, ByVal Innmeldt As Date, ByVal Sum As Double, Optional ByVal StatusID As Integer = 3) As Integer
+    Private Function Ordre(ByVal KID As Integer, ByVal WID As Integer, ByVal JobbNr As Integer, ByVal Innmeldt As Date, ByVal Sum As Double, Optional ByVal StatusID As Integer = CInt(Ordrestatus.nKlarTilFakturering)) As Integer
         Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", WID, "JobbNr", JobbNr, "Innmeldt", Innmeldt, "Ferdig", Innmeldt.AddDays(2),
                                "PasNavn", "Pasient " & JobbNr, "Arbeid", "Krone " & JobbNr, "StatusID", StatusID, "Sum", Sum)
         Ny("Journal", "KID", KID, "WID", WID, "TSkjemaID", ID, "JobbNr", JobbNr, "Kode", 4000, "Dato", Innmeldt, "Fakturert", True, "Hon", Sum, "Tekst", "Ordre nr. " & JobbNr)
@@ -110,7 +110,7 @@ Public Class RapportTests
         StartetDatabase()
         Dim K As Integer = Kunde("Tannlege Aas", 1000)
         For Each O In {New With {.Nr = 1, .Dager = -5, .Sum = 2500}, New With {.Nr = 2, .Dager = -4, .Sum = 3000}, New With {.Nr = 3, .Dager = -40, .Sum = 700}}
-            Dim ID As Integer = Ordre(K, 111111, O.Nr, Today.AddDays(O.Dager - 2), O.Sum, 6)
+            Dim ID As Integer = Ordre(K, 111111, O.Nr, Today.AddDays(O.Dager - 2), O.Sum, CInt(Ordrestatus.nFakturert))
             LabCon.Execute("Update TSkjema Set FaktID=1 Where ID=" & ID)
         Next
         Ordre(K, 111111, 4, Today.AddDays(-5), 400)
@@ -270,7 +270,7 @@ Public Class RapportTests
     Sub SidehodetOgUnderrapporteneFårDataFraFørsteSide()
         StartetDatabase()
         Dim K As Integer = Kunde("Tannlege Aas", 1000)
-        Dim O As Integer = Ordre(K, 111111, 41, #12/1/2026#, 1000, 6)
+        Dim O As Integer = Ordre(K, 111111, 41, #12/1/2026#, 1000, CInt(Ordrestatus.nFakturert))
         Dim F As Integer = Ny("Faktura", "KID", K, "Nr", 4711, "Dato", #12/14/2026#, "Forfall", #12/28/2026#, "Hon", 1000, "RestBel", 1000)
         LabCon.Execute("Update Journal Set FaktID=" & F & " Where TSkjemaID=" & O)
         Ny("SamleFaktura", "OrdreID", O, "KID", K, "FaktID", F, "NonMvaHon", 1000, "TotalSum", 1000, "FaktHon", 1000)
