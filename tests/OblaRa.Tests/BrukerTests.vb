@@ -153,7 +153,7 @@ Public Class BrukerTests
             Dim Kreditert As Integer = Ny("TSkjema", "KID", KID, "StatusID", CInt(Ordrestatus.nKreditert), "FaktID", FaktID)
             Dim Kreditnota As Integer = Ny("TSkjema", "KID", KID, "StatusID", CInt(Ordrestatus.nKreditNota), "KreditertOrdreID", Kreditert)
             Dim KreditFakt As Integer = Ny("Faktura", "Nr", 2, "KID", KID, "Hon", -1000, "RestBel", -1000)
-            Ny("Journal", "Kode", 4000, "FaktID", KreditFakt, "TSkjemaID", Kreditnota)
+            Ny("Journal", "Kode", oKodeTSkjema, "FaktID", KreditFakt, "TSkjemaID", Kreditnota)
             Assert.Equal(Kreditert, CInt(Fakt.RevKreditnota(KreditFakt)))
             Assert.Equal(If(Rest = 0, Ordrestatus.nFaktBetalt, Ordrestatus.nFakturert), CType(GetNotaStatus(Kreditert), Ordrestatus))
             Assert.Null(Verdi("Select ID From TSkjema Where ID=" & Kreditnota))
@@ -169,10 +169,10 @@ Public Class BrukerTests
         StartetDatabase()
         Dim ID As Integer = Ny("TSkjema", "KID", 1, "StatusID", CInt(Ordrestatus.nInnmeldt))
         Dim Annen As Integer = Ny("TSkjema", "KID", 1, "StatusID", CInt(Ordrestatus.nInnmeldt))
-        Ny("Journal", "TSkjemaID", ID, "Kode", 110000, "Ant", 2, "Pris", 500, "Rabatt", 10, "Hon", 900)
-        Ny("Journal", "TSkjemaID", ID, "Kode", 110000, "Ant", 1, "Pris", 300, "Hon", 300)
-        Ny("Journal", "TSkjemaID", ID, "Kode", 112000, "Ant", 1, "Pris", 250, "Hon", 250)
-        Ny("Journal", "TSkjemaID", Annen, "Kode", 110000, "Ant", 1, "Pris", 700, "Hon", 700)
+        Ny("Journal", "TSkjemaID", ID, "Kode", oKodeVare, "Ant", 2, "Pris", 500, "Rabatt", 10, "Hon", 900)
+        Ny("Journal", "TSkjemaID", ID, "Kode", oKodeVare, "Ant", 1, "Pris", 300, "Hon", 300)
+        Ny("Journal", "TSkjemaID", ID, "Kode", oKodeTillegg, "Ant", 1, "Pris", 250, "Hon", 250)
+        Ny("Journal", "TSkjemaID", Annen, "Kode", oKodeVare, "Ant", 1, "Pris", 700, "Hon", 700)
         Assert.Equal(1300.0, Skjema.Regn_TotalHon(ID))
     End Sub
 End Class

@@ -27,9 +27,9 @@ Public Class FakturaTests
     ''' product line (Kode 110000) with VAT and/or one without.</summary>
     Private Shared Function NyOrdre(ByVal KID As Integer, ByVal MedMva As Double, Optional ByVal UtenMva As Double = 0, Optional ByVal Status As Integer = CInt(Ordrestatus.nKlarTilFakturering)) As Integer
         Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "StatusID", Status, "PasNavn", "Pasient " & KID, "Arbeid", "Krone", "Innmeldt", Today, "Sum", MedMva + UtenMva)
-        Ny("Journal", "KID", KID, "WID", 111111, "TSkjemaID", ID, "Kode", 4000, "Status", "T", "Dato", Today, "Fakturert", True, "Tekst", "Ordre")
+        Ny("Journal", "KID", KID, "WID", 111111, "TSkjemaID", ID, "Kode", oKodeTSkjema, "Status", "T", "Dato", Today, "Fakturert", True, "Tekst", "Ordre")
         For Each L In {New With {.Hon = MedMva, .Mva = True}, New With {.Hon = UtenMva, .Mva = False}}
-            If L.Hon <> 0 Then Ny("Journal", "KID", KID, "WID", 111111, "TSkjemaID", ID, "Kode", 110000, "Status", "U", "Dato", Today, "VareNr", "K1",
+            If L.Hon <> 0 Then Ny("Journal", "KID", KID, "WID", 111111, "TSkjemaID", ID, "Kode", oKodeVare, "Status", "U", "Dato", Today, "VareNr", "K1",
                                  "Tekst", "Krone", "Ant", 1, "Pris", L.Hon, "Hon", L.Hon, "Mva", L.Mva, "MvaSats", 25, "MvaBel", L.Hon / 4)
         Next
         Return ID
@@ -424,15 +424,15 @@ Public Class FakturaTests
                         Kall(f, "Timer1_Tick", f, EventArgs.Empty)
                     End Sub
         Assert.Equal(1250.0 - 1250.0 - 400.0, Saldo())
-        Slett(3120)
+        Slett(oKodeKreditnota)
         Assert.Null(Verdi("Select ID From Faktura Where Kredit<>0"))
         Assert.Null(Verdi("Select ID From TSkjema Where KreditertOrdreID=" & O))
         Assert.Equal(CInt(Ordrestatus.nFakturert), GetNotaStatus(O))
         Assert.Equal(850.0, Saldo())
-        Slett(1030)
+        Slett(oKodeBank)
         Assert.Equal(1250.0, Tall("Select RestBel From Faktura Where ID=" & FaktID))
         Assert.Equal(1250.0, Saldo())
-        Slett(3100)
+        Slett(oKodeFaktura)
         Assert.Equal(True, Verdi("Select Slettet From Faktura Where ID=" & FaktID))
         Assert.Equal(CInt(Ordrestatus.nKlarTilFakturering), GetNotaStatus(O))
         Assert.Equal(0.0, Tall("Select Count(*) From Journal Where Fakturert<>0 And Kode=110000"))
@@ -472,10 +472,10 @@ Public Class FakturaTests
         StartetDatabase()
         NyttHovedvindu()
         Dim A As Integer = NyKunde(1000), B As Integer = NyKunde(1001)
-        Ny("Journal", "KID", A, "Kode", 3100, "Dato", Today.AddDays(-40), "Hon", 1000, "Pris", 1000)
-        Ny("Journal", "KID", A, "Kode", 1030, "Dato", Today, "Hon", -300, "Pris", -300)
-        Ny("Journal", "KID", B, "Kode", 3100, "Dato", Today, "Hon", 500, "Pris", 500)
-        Ny("Journal", "KID", B, "Kode", 3200, "Dato", Today, "Hon", 0, "Pris", 500)
+        Ny("Journal", "KID", A, "Kode", oKodeFaktura, "Dato", Today.AddDays(-40), "Hon", 1000, "Pris", 1000)
+        Ny("Journal", "KID", A, "Kode", oKodeBank, "Dato", Today, "Hon", -300, "Pris", -300)
+        Ny("Journal", "KID", B, "Kode", oKodeFaktura, "Dato", Today, "Hon", 500, "Pris", 500)
+        Ny("Journal", "KID", B, "Kode", oKodePurring, "Dato", Today, "Hon", 0, "Pris", 500)
         Dim f As New frm_Saldo With {.MdiParent = Hoved}
         f.Show()
         f.cboFra.Value = Today.AddDays(-7)

@@ -154,9 +154,9 @@ Public Class JanusTests
         Dim Hansen As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Hansen Ola")
         Dim Krone As Integer = Ny("Vare", "VareNr", "K100", "Tekst", "Krone")
         Dim Bro As Integer = Ny("Vare", "VareNr", "B200", "Tekst", "Bro")
-        Ny("Journal", "KID", Hansen, "VareID", Krone, "Kode", 110000, "Dato", Today, "Ant", 2, "Hon", 3000)
-        Ny("Journal", "KID", Hansen, "VareID", Krone, "Kode", 110000, "Dato", Today, "Ant", -1, "Hon", -1500)
-        Ny("Journal", "KID", Hansen, "VareID", Bro, "Kode", 110000, "Dato", Today.AddYears(-1), "Ant", 1, "Hon", 1000)
+        Ny("Journal", "KID", Hansen, "VareID", Krone, "Kode", oKodeVare, "Dato", Today, "Ant", 2, "Hon", 3000)
+        Ny("Journal", "KID", Hansen, "VareID", Krone, "Kode", oKodeVare, "Dato", Today, "Ant", -1, "Hon", -1500)
+        Ny("Journal", "KID", Hansen, "VareID", Bro, "Kode", oKodeVare, "Dato", Today.AddYears(-1), "Ant", 1, "Hon", 1000)
         Dim f As New frm_ProduktStatistikk
         f.Show()
         Try

@@ -44,7 +44,7 @@ Public Class KomponentTests
         Hoved.Show()
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola")
         Dim O As Integer = Ny("TSkjema", "KID", KID, "StatusID", CInt(Ordrestatus.nInnmeldt))
-        Ny("Journal", "TSkjemaID", O, "Kode", 110000, "Tekst", "Krone", "Ant", 1, "Pris", 1000, "Hon", 1000)
+        Ny("Journal", "TSkjemaID", O, "Kode", oKodeVare, "Tekst", "Krone", "Ant", 1, "Pris", 1000, "Hon", 1000)
         Dim Navn As String = New PrinterSettings().PrinterName
         Dim f As New frm_SkriverSetup
         Try

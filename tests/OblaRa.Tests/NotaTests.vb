@@ -58,7 +58,7 @@ Public Class NotaTests
     End Function
 
     Private Shared Function Linje(ByVal Ordre As Integer, ByVal VareNr As String, ByVal Ant As Double, ByVal Pris As Double, ByVal Rabatt As Double, ByVal Mva As Boolean) As Integer
-        Return Ny("Journal", "TSkjemaID", Ordre, "Kode", 110000, "VareNr", VareNr, "Tekst", VareNr, "Ant", Ant, "Pris", Pris, "Rabatt", Rabatt,
+        Return Ny("Journal", "TSkjemaID", Ordre, "Kode", oKodeVare, "VareNr", VareNr, "Tekst", VareNr, "Ant", Ant, "Pris", Pris, "Rabatt", Rabatt,
                   "Hon", Ant * Pris - Ant * Pris / 100 * Rabatt, "Mva", Mva)
     End Function
 
@@ -275,7 +275,7 @@ Public Class NotaTests
         Linje(O, "K1", 2, 500, 10, True)
         Linje(O, "M1", 1, 300, 0, False)
         Linje(Annen, "K1", 1, 9999, 0, True)
-        Ny("Journal", "TSkjemaID", O, "Kode", 1060, "Hon", -100, "LinkID", 1)
+        Ny("Journal", "TSkjemaID", O, "Kode", oKodeMvaRab, "Hon", -100, "LinkID", 1)
         Dim f As frm_Nota = Åpne(O)
         ' VAT (25 %) only of the VAT-liable 900; the discount shown is recomputed from price and quantity.
         Assert.Equal({"1200", "100", "225", "1425"}, {f.txtNetto.Text, f.txtRabatt.Text, f.txtMva.Text, f.txtTotal.Text})

@@ -48,8 +48,8 @@ Public Class RapportTests
     Private Function Ordre(ByVal KID As Integer, ByVal WID As Integer, ByVal JobbNr As Integer, ByVal Innmeldt As Date, ByVal Sum As Double, Optional ByVal StatusID As Integer = CInt(Ordrestatus.nKlarTilFakturering)) As Integer
         Dim ID As Integer = Ny("TSkjema", "KID", KID, "WID", WID, "JobbNr", JobbNr, "Innmeldt", Innmeldt, "Ferdig", Innmeldt.AddDays(2),
                                "PasNavn", "Pasient " & JobbNr, "Arbeid", "Krone " & JobbNr, "StatusID", StatusID, "Sum", Sum)
-        Ny("Journal", "KID", KID, "WID", WID, "TSkjemaID", ID, "JobbNr", JobbNr, "Kode", 4000, "Dato", Innmeldt, "Fakturert", True, "Hon", Sum, "Tekst", "Ordre nr. " & JobbNr)
-        Ny("Journal", "KID", KID, "WID", WID, "TSkjemaID", ID, "JobbNr", JobbNr, "Kode", 110000, "Dato", Innmeldt, "VareNr", "V" & JobbNr,
+        Ny("Journal", "KID", KID, "WID", WID, "TSkjemaID", ID, "JobbNr", JobbNr, "Kode", oKodeTSkjema, "Dato", Innmeldt, "Fakturert", True, "Hon", Sum, "Tekst", "Ordre nr. " & JobbNr)
+        Ny("Journal", "KID", KID, "WID", WID, "TSkjemaID", ID, "JobbNr", JobbNr, "Kode", oKodeVare, "Dato", Innmeldt, "VareNr", "V" & JobbNr,
            "Tekst", "Vare " & JobbNr, "Ant", 1, "Pris", Sum, "Hon", Sum, "MvaSats", 25, "Status", "U")
         Return ID
     End Function
@@ -132,9 +132,9 @@ Public Class RapportTests
         StartetDatabase()
         Dim K As Integer = Kunde("Tannlege Aas", 1000)
         Dim Annen As Integer = Kunde("Tannlege Berg", 1001)
-        Ny("Journal", "KID", K, "Kode", 3100, "Dato", #12/1/2026#, "Tekst", "Faktura nr. 7", "Hon", 4000, "MvaBel", 1000)
-        Ny("Journal", "KID", K, "Kode", 1030, "Dato", #12/10/2026#, "Tekst", "Innbetaling bank", "Hon", -2000)
-        Ny("Journal", "KID", Annen, "Kode", 3100, "Dato", #12/1/2026#, "Tekst", "Faktura nr. 8", "Hon", 900)
+        Ny("Journal", "KID", K, "Kode", oKodeFaktura, "Dato", #12/1/2026#, "Tekst", "Faktura nr. 7", "Hon", 4000, "MvaBel", 1000)
+        Ny("Journal", "KID", K, "Kode", oKodeBank, "Dato", #12/10/2026#, "Tekst", "Innbetaling bank", "Hon", -2000)
+        Ny("Journal", "KID", Annen, "Kode", oKodeFaktura, "Dato", #12/1/2026#, "Tekst", "Faktura nr. 8", "Hon", 900)
         Global.OblaRa.mod_Main.Kunde.ID = K
         Dim Vist = Forhåndsvis(Sub()
                                    Dim f As New frm_rptJournal
@@ -233,8 +233,8 @@ Public Class RapportTests
         StartetDatabase()
         Dim K As Integer = Kunde("Tannlege Aas", 1000)
         Dim O As Integer = Ordre(K, 111111, 31, #12/1/2026#, 1000)
-        Dim Model As Integer = Ny("Journal", "KID", K, "TSkjemaID", O, "Kode", 120000, "VareNr", "P10", "Tekst", "Modellering")
-        Ny("Journal", "KID", K, "TSkjemaID", O, "Kode", 111000, "VareNr", "M55", "Tekst", "Porselen A2", "LinkID", Model)
+        Dim Model As Integer = Ny("Journal", "KID", K, "TSkjemaID", O, "Kode", oKodeArbeid, "VareNr", "P10", "Tekst", "Modellering")
+        Ny("Journal", "KID", K, "TSkjemaID", O, "Kode", oKodeVareMatr, "VareNr", "M55", "Tekst", "Porselen A2", "LinkID", Model)
         Dim Vist = Forhåndsvis(Sub() Rpt.ArbeidsKort(O))
         Assert.StartsWith("Arbeidskort ordre: 31", Vist(0))
         Assert.Contains("Pasient 31", Vist(0))
@@ -274,7 +274,7 @@ Public Class RapportTests
         Dim F As Integer = Ny("Faktura", "KID", K, "Nr", 4711, "Dato", #12/14/2026#, "Forfall", #12/28/2026#, "Hon", 1000, "RestBel", 1000)
         LabCon.Execute("Update Journal Set FaktID=" & F & " Where TSkjemaID=" & O)
         Ny("SamleFaktura", "OrdreID", O, "KID", K, "FaktID", F, "NonMvaHon", 1000, "TotalSum", 1000, "FaktHon", 1000)
-        Ny("Journal", "KID", K, "FaktID", F, "Kode", 100000, "Dato", #12/14/2026#, "Tekst", "Kopi sendt")
+        Ny("Journal", "KID", K, "FaktID", F, "Kode", oKodeTekst, "Dato", #12/14/2026#, "Tekst", "Kopi sendt")
         Dim Vist = Forhåndsvis(Sub()
                                    PrintFaktura(F, False)
                                    PrintFaktura(F, True, True, False)

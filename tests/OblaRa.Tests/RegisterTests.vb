@@ -85,7 +85,7 @@ Public Class RegisterTests
         Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Berg Kari", "Post", "0150", "RabMax1", 5000, "Rabatt1", 10)
         Ny("Faktura", "KID", KID, "Dato", New Date(Today.Year, 1, 15), "Hon", 4000)
         Ny("Faktura", "KID", KID, "Dato", New Date(Today.Year - 1, 6, 1), "Hon", 700)
-        Ny("Journal", "KID", KID, "Kode", 1030, "Dato", New Date(Today.Year, 2, 1), "Hon", -1500)
+        Ny("Journal", "KID", KID, "Kode", oKodeBank, "Dato", New Date(Today.Year, 2, 1), "Hon", -1500)
         Dim k As New frm_Kontakt With {.ID = KID}
         k.Show()
         Assert.Equal(Format(4000, "Standard"), k.txtFakturert_1.Text)
