@@ -41,7 +41,7 @@ Public Class DatabaseTests
     Sub KundegridetListerKunderPerGruppe()
         StartetDatabase()
         Dim rs As New ADODB.Recordset
-        rs.Open("Select * From Kontakt Where ID=0", LabCon, 1, 3)
+        rs.Open("Select * From Kontakt Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         For Each Gruppe As Integer In {1, 2}
             rs.AddNew()
             rs.Fields("Firma").Value = "Tannlege " & Gruppe
@@ -61,7 +61,7 @@ Public Class DatabaseTests
     Sub DatoerBitsOgNyeIDerHolderSomPåSqlServer()
         StartetDatabase()
         Dim rs As New ADODB.Recordset
-        rs.Open("Select * From Faktura Where ID=0", LabCon, 1, 3)
+        rs.Open("Select * From Faktura Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs.Fields("Dato").Value = dFormat(#1/5/2024#)
         rs.Fields("Forfall").Value = #1/19/2024 2:30:00 PM#

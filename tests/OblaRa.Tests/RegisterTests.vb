@@ -20,7 +20,7 @@ Public Class RegisterTests
     Sub LisensvinduetViserAtIngenLisensErRegistrert()
         StartetDatabase()
         Dim rs As New ADODB.Recordset
-        rs.Open("Select * From Ini", LabCon, 1, 3)
+        rs.Open("Select * From Ini", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.Fields("Bin").Value = New Byte() {1, 2, 3}
         rs.Update()
         LisensStatus = eLisensstatus.lsNone
@@ -266,7 +266,7 @@ Public Class RegisterTests
             b.Save(Bilde, Imaging.ImageFormat.Png)
         End Using
         Dim rs As New ADODB.Recordset
-        rs.Open("Select * From Company", LabCon, 1, 3)
+        rs.Open("Select * From Company", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.Fields("Logo").Value = Bilde.ToArray()
         rs.Update()
         Dim f As New frm_Firma

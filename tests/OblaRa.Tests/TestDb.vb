@@ -69,12 +69,12 @@ Module TestDb
         StartetDatabase = NyDatabase()
         StartBase(ConStr)
         Firm.rs = New ADODB.Recordset
-        Firm.rs.Open("Select * From Company", LabCon, 1, 3)
+        Firm.rs.Open("Select * From Company", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Firm.SettFirmaInfo()
         Wkr.rs = New ADODB.Recordset
-        Wkr.rs.Open("Select * From Worker", LabCon, 1, 3)
+        Wkr.rs.Open("Select * From Worker", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Jr.rs = New ADODB.Recordset
-        Jr.rs.Open("Select * From Journal", LabCon, 1, 3)
+        Jr.rs.Open("Select * From Journal", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Sjekk_OrdreStatus()
         Wkr.SettBruker(111111)
     End Function
@@ -102,7 +102,7 @@ Module TestDb
 
     Function Verdi(ByVal SQL As String) As Object
         Dim rs As New ADODB.Recordset
-        rs.Open(SQL, LabCon, 1, 3)
+        rs.Open(SQL, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF Then Return Nothing
         Return rs.Fields(0).Value
     End Function
@@ -110,7 +110,7 @@ Module TestDb
     ''' <summary>Adds a row as the program does (AddNew, Fields, Update) and gives its new ID.</summary>
     Function Ny(ByVal Tabell As String, ByVal ParamArray NavnOgVerdi() As Object) As Integer
         Dim rs As New ADODB.Recordset
-        rs.Open("Select * From " & Tabell & " Where 1=0", LabCon, 1, 3)
+        rs.Open("Select * From " & Tabell & " Where 1=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         For i As Integer = 0 To UBound(NavnOgVerdi) Step 2
             rs.Fields(NavnOgVerdi(i)).Value = NavnOgVerdi(i + 1)
