@@ -371,12 +371,12 @@ Public Class RegisterTests
         Dim f As New frm_Timebok With {.MdiParent = Hoved}
         f.Show()
         Try
-            Dim Tekster = Function() f.Kal.Appointments.Cast(Of Janus.Windows.Schedule.ScheduleAppointment).Select(Function(a) a.Description).OrderBy(Function(s) s).ToArray()
+            Dim Tekster = Function() f.Kal.Appointments.Select(Function(a) a.Description).OrderBy(Function(s) s).ToArray()
             Assert.Equal({"Krone"}, Tekster())
             f.cboBeh.SelectedIndex = 0
             Assert.Equal({"Bro", "Krone"}, Tekster())
             Verktøy(f, f.Tbar, "Frem", "Tbar_ToolClick")
-            Assert.Equal(Today.AddDays(7), f.Kal.Dates.Cast(Of Date).First())
+            Assert.Equal(Today.AddDays(7), f.Kal.Dates.First())
             Assert.Equal({"Neste uke"}, Tekster())
         Finally
             Hoved.Dispose()
