@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
 ''' <summary>
-''' The program's own classes and helpers (issue 9): users and their passwords (cls_Worker, oEncrypt,
+''' The program's own classes and helpers: users and their passwords (cls_Worker, oEncrypt,
 ''' frm_Bruker, frm_Login, frm_Passord), the finish date (FERDIG_*, cls_Skjema.OppTimebok), the order
 ''' number in preview titles, the order status and the total fee.
 ''' </summary>

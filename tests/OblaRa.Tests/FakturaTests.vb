@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
 ''' <summary>
-''' Invoicing, payments and accounts (issue 13): Faktura (frm_NyFakturaT), the order overview's
+''' Invoicing, payments and accounts: Faktura (frm_NyFakturaT), the order overview's
 ''' delete and credit, Innbetaling with its dialogs, reminders, Kundekonto, Omsetningsskjema and
 ''' Saldoliste. Orders are set up as frm_NyNota, frm_ProduktVelg and frm_Nota leave them.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
-''' <summary>The slips mended from issue 15, each shown by the job it spoilt.</summary>
+''' <summary>Slips in the program, each shown by the job it spoilt.</summary>
 Public Class FeilTests
 
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports OblaRa
 
 ''' <summary>
-''' The jobs on the GridEX 2000 grid (AxGridEX20.AxGridEX, issue 3), driven through the grid's own
+''' The jobs on the GridEX 2000 grid (AxGridEX20.AxGridEX), driven through the grid's own
 ''' rows as a user clicks, double-clicks, types and presses Delete in them.
 ''' </summary>
 Public Class GridTests

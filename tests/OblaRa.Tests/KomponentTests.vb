@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
-''' <summary>The jobs that rest on the stand-ins of issue 8: printers, the tooth chart, the OCR reader.</summary>
+''' <summary>The jobs that rest on the stand-ins: printers, the tooth chart, the OCR reader.</summary>
 Public Class KomponentTests
     Implements IDisposable
 

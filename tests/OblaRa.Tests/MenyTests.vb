@@ -1,7 +1,7 @@
 Imports OblaRa
 
 ''' <summary>
-''' The menus and toolbars (Infragistics toolbars manager, issue 6): the items the toolbars show,
+''' The menus and toolbars (Infragistics toolbars manager): the items the toolbars show,
 ''' clicked as a user clicks them, and what frm_Main's timer changes on them.
 ''' </summary>
 Public Class MenyTests

@@ -1,7 +1,7 @@
 Imports OblaRa
 
 ''' <summary>
-''' The order form frm_Nota and the order print rpt_Nota (issue 11). Editing orders lies behind the
+''' The order form frm_Nota and the order print rpt_Nota. Editing orders lies behind the
 ''' licence check, so each test begins where the check ends: LisensStatus lsOK.
 ''' </summary>
 Public Class NotaTests

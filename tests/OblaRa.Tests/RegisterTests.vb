@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
 ''' <summary>
-''' The start, the registers and planning (issue 14), through their forms as the user runs them.
+''' The start, the registers and planning, through their forms as the user runs them.
 ''' Login, the licence timer, Kunder, Timebok's week, Produktstatistikk, Skrivere and the report
 ''' forms have their tests in BrukerTests, MenyTests, JanusTests, KomponentTests and RapportTests.
 ''' </summary>

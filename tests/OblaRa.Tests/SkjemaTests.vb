@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports OblaRa
 
 ''' <summary>
-''' The forms frm_Main opens that were missing (issue 10): Pasienter, Fargekoder, Avdelinger, Om and
+''' The forms frm_Main opens that were missing: Pasienter, Fargekoder, Avdelinger, Om and
 ''' Fakturaliste. Switching user (frm_Passord) is in BrukerTests.
 ''' </summary>
 Public Class SkjemaTests
