@@ -1,6 +1,6 @@
 // Stand-in declarations for the COM interop of the GridEX 2000 type library (not to be had here): the grid's and
 // the preview's event (sink) interfaces, their event delegates, and the grid's sink helper that its event provider
-// advises. Signatures follow the sinks in 001_AxGridEX20 and the providers here.
+// advises. Signatures follow the sinks in AxGridEX20 and the providers here.
 using System;
 using System.Runtime.InteropServices;
 
