@@ -10,7 +10,7 @@ Friend Class cls_Import
 		Dim I As Short
 		Dim JobbNr As Integer
 		Dim KundeID As Integer
-               Dim kas As String
+               Dim FilFirma As String
 		Dim KunData As Boolean
 		Dim Temp As String = ""
 		Dim ReturneringID As Integer
@@ -30,13 +30,13 @@ Friend Class cls_Import
 			rsKunde.Close()
 		End If
 		
-               ' An empty Kontakt table in the file gives an empty kas and a ReturneringID of 0.
+               ' An empty Kontakt table in the file gives an empty FilFirma and a ReturneringID of 0.
                rsKunde.Open("Select * From Kontakt;", Conn2, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                If Not rsKunde.EOF Then
-                       kas = BStr(rsKunde.Fields("Firma").Value)
+                       FilFirma = BStr(rsKunde.Fields("Firma").Value)
                        ReturneringID = BNum(rsKunde.Fields("RID").Value)
                Else
-                       kas = ""
+                       FilFirma = ""
                        ReturneringID = 0
                End If
 

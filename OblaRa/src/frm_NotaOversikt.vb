@@ -287,17 +287,17 @@ Public Class frm_NotaOversikt
     ''' filter. Customer values 1 and 0 must match the test in HentData.
     ''' </summary>
     Private Sub Set_cbo()
-        Dim AstDs As New ADODB.Recordset
-        AstDs.Open("Select * From OrdreStatus Order By StatusID", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        Dim StatusDs As New ADODB.Recordset
+        StatusDs.Open("Select * From OrdreStatus Order By StatusID", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         With Me.cboStatus.Items
             .Clear()
             .Add("<Vis alle>", 0)
-            While AstDs.EOF = False
-                .Add(AstDs("Status").Value, AstDs("StatusID").Value)
-                AstDs.MoveNext()
+            While StatusDs.EOF = False
+                .Add(StatusDs("Status").Value, StatusDs("StatusID").Value)
+                StatusDs.MoveNext()
             End While
         End With
-        AstDs.Close()
+        StatusDs.Close()
 
         Me.cboStatus.SelectedIndex = 0
         With Me.cboKunde.Items
@@ -513,28 +513,28 @@ Public Class frm_NotaOversikt
                     ' above.
                     MatrDs.Open("Select * From JournalMatr Where LinkID=" & jourDs.Fields("ID").Value, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not MatrDs.EOF Then
-                        Dim ErDS As New ADODB.Recordset
-                        ErDS.Open("Select * From JournalMatr Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                        Dim KreditMatrDs As New ADODB.Recordset
+                        KreditMatrDs.Open("Select * From JournalMatr Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                         Do While Not MatrDs.EOF
-                            ErDS.AddNew()
+                            KreditMatrDs.AddNew()
                             For i As Int16 = 0 To (MatrDs.Fields.Count - 1)
                                 If MatrDs.Fields(i).Name <> "ID" Then
                                     If Not IsDBNull(MatrDs.Fields(i).Value) Then
                                         If MatrDs.Fields(i).Name = "Ant" Then
-                                            ErDS.Fields(i).Value = (MatrDs.Fields(i).Value * -1)
+                                            KreditMatrDs.Fields(i).Value = (MatrDs.Fields(i).Value * -1)
                                         ElseIf MatrDs.Fields(i).Name = "TSkjemaID" Then
-                                            ErDS.Fields(i).Value = KreditNotaDs.Fields("ID").Value
+                                            KreditMatrDs.Fields(i).Value = KreditNotaDs.Fields("ID").Value
                                         ElseIf MatrDs.Fields(i).Name = "LinkID" Then
-                                            ErDS.Fields(i).Value = JournalDs.Fields("ID").Value
+                                            KreditMatrDs.Fields(i).Value = JournalDs.Fields("ID").Value
                                         ElseIf MatrDs.Fields(i).Name = "WID" Then
-                                            ErDS.Fields(i).Value = Wkr.ID
+                                            KreditMatrDs.Fields(i).Value = Wkr.ID
                                         Else
-                                            ErDS.Fields(i).Value = MatrDs.Fields(i).Value
+                                            KreditMatrDs.Fields(i).Value = MatrDs.Fields(i).Value
                                         End If
                                     End If
                                 End If
                             Next
-                            ErDS.Update()
+                            KreditMatrDs.Update()
                             MatrDs.MoveNext()
                         Loop
                     End If
