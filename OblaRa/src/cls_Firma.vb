@@ -132,11 +132,15 @@ Feil:
 			GetLogoFromDatabase = ""
 		End If
 		
+		If s.State = ADODB.ObjectStateEnum.adStateOpen Then s.Close()
+		c.Close()
 		Exit Function
 		
 PROC_ERR: 
 		MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
 		Err.Clear()
+		If s.State = ADODB.ObjectStateEnum.adStateOpen Then s.Close()
+		If c.State = ADODB.ObjectStateEnum.adStateOpen Then c.Close()
 	End Function
 	
 	''' <summary>
@@ -158,11 +162,13 @@ PROC_ERR:
 			FakturaTekst = ""
 		End If
 		
+		rs.Close()
 		Exit Function
 		
 PROC_ERR: 
 		MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
 		Err.Clear()
+		If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
 	End Function
 	
 	''' <summary>
@@ -184,11 +190,13 @@ PROC_ERR:
 			Deklarasjon = ""
 		End If
 		
+		rs.Close()
 		Exit Function
 		
 PROC_ERR: 
 		MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
 		Err.Clear()
+		If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
 	End Function
 	
 	''' <summary>

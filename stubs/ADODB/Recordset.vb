@@ -415,6 +415,12 @@ Namespace ADODB
         Private Data As IO.MemoryStream
         Public Property Type As StreamTypeEnum = StreamTypeEnum.adTypeText
 
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(Data Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
+
         Public Sub Open()
             Data = New IO.MemoryStream()
         End Sub
