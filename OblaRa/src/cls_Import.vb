@@ -25,6 +25,7 @@ Friend Class cls_Import
 		Conn2.ConnectionString = "Provider=MSDataShape;Data Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=" & FilNavn & ";Persist Security Info=False"
 		Conn2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 		Conn2.Open()
+		Try
 		
 		If rsKunde.State Then
 			rsKunde.Close()
@@ -170,11 +171,17 @@ Friend Class cls_Import
                        Jr.rs.Update()
 
 			End If
+			rsTSkjema.Close()
+			rsTSkjema2.Close()
+			rsTJournal2.Close()
 			' Shows the last job number, or 0 when the file held no jobs.
 			MsgBox("Importen er ferdig!" & vbCrLf & vbCrLf & "Jobben har fått nummer: " & JobbNr, MsgBoxStyle.Information)
 		Else
 			MsgBox("Importen ble avbrutt." & vbCrLf & "Prøv igjen!", MsgBoxStyle.Critical)
 		End If
+		Finally
+			Conn2.Close()
+		End Try
 		
 	End Sub
 End Class
