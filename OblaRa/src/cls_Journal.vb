@@ -22,8 +22,7 @@ Friend Class cls_Journal
         On Error GoTo foundError
         R.Open("Select ID, Fakturert From Journal Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not R.EOF Then
-            If Not R.Fields("Fakturert").Value = 0 Then Return True
-            Return False
+            If Not R.Fields("Fakturert").Value = 0 Then ErFakturert = True
         End If
         R.Close()
         Exit Function
@@ -51,6 +50,7 @@ foundError:
 			Else
 				IOrdre = 0
 			End If
+			.Close()
 		End With
 	End Function
 	''' <summary>
@@ -69,6 +69,7 @@ foundError:
 			Else
 				Fakturert = 0
 			End If
+			.Close()
 		End With
 	End Function
 	''' <summary>
@@ -87,6 +88,7 @@ foundError:
             Else
                 Innbet = 0
             End If
+            .Close()
         End With
     End Function
 	Public Function Kontant(ByRef KID As Long, ByRef Fra As Date, ByRef Til As Date) As Double
@@ -102,6 +104,7 @@ foundError:
             Else
                 Kontant = 0
             End If
+            .Close()
         End With
     End Function
 	''' <summary>
@@ -120,6 +123,7 @@ foundError:
             Else
                 Saldo = 0
             End If
+            .Close()
         End With
     End Function
 	''' <summary>
