@@ -35,6 +35,7 @@ Class cls_Kunde
                 ' An unknown ID gives an empty string, not an error.
                 KundeNavnAvID = ""
             End If
+            .Close()
         End With
     End Function
     ''' <summary>
@@ -74,10 +75,12 @@ Class cls_Kunde
                     Else
                         KundeNrAvTSkjemaID = 0
                     End If
+                    .Close()
                 End With
             Else
                 KundeNrAvTSkjemaID = 0
             End If
+            .Close()
         End With
     End Function
     ''' <summary>
@@ -167,6 +170,7 @@ NoGoTo:
             Else
                 KID = 0
             End If
+            .Close()
         End With
         KundeIDAvTSkjemaID = KID
     End Function
@@ -183,6 +187,7 @@ NoGoTo:
             Else
                 KundeIDAvNr = 0
             End If
+            .Close()
         End With
     End Function
 
@@ -191,6 +196,7 @@ NoGoTo:
     ''' afterwards.
     ''' </summary>
     Public Function PrisGruppe(ByVal KundeID As Long) As Integer
+        If Not rs.State = 0 Then rs.Close()
         rs = New ADODB.Recordset
         With rs
             .Open("Select ID, PrisGruppe From Kontakt Where ID=" & KundeID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -199,6 +205,7 @@ NoGoTo:
             Else
                 PrisGruppe = 0
             End If
+            .Close()
         End With
     End Function
     ''' <summary>
@@ -224,6 +231,7 @@ NoGoTo:
             Else
                 antDager = Firm.FaktDager
             End If
+            .Close()
         End With
         ' The clamp keeps the result non-negative even when the company default is negative, e.g.
         ' FaktDager -5 gives 0.
