@@ -25,6 +25,7 @@ Public Class cls_Nota
 		Else
 			AvvikTypeAvID = ""
 		End If
+		rs.Close()
 		
 	End Function
 
@@ -100,6 +101,7 @@ Public Class cls_Nota
         Else
             sSum = 0
         End If
+        rs.Close()
         GetSum = sSum
 
     End Function
