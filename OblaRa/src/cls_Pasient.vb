@@ -13,6 +13,7 @@ Public Class cls_Pasient
         rs.Open("Select ID, PasientID From TSkjema Where ID=" & TSkjemaID, mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If Not rs.EOF Then
             lngPasientID = BNum(rs.Fields("PasientID").Value)
+            rs.Close()
             rs = New ADODB.Recordset
             rs.Open("Select * From Pasient Where ID=" & lngPasientID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If Not rs.EOF Then
@@ -29,6 +30,7 @@ Public Class cls_Pasient
         Else
             sReturn = ""
         End If
+        rs.Close()
         Return sReturn
     End Function
 End Class
