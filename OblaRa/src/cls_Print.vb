@@ -151,7 +151,7 @@ FeilPrinter:
             End Select
 
             'Set Format
-            sFormat = GetSetting(mod_Main.AppName, "rptFaktura", "Format", "Stående")
+            sFormat = GetSetting(mod_Main.AppName, rptStr, "Format", "Stående")
             Select Case sFormat
                 Case "Stående" : SaveSetting(mod_Main.AppName, rptStr, "Format", 1)
                 Case "Liggende" : SaveSetting(mod_Main.AppName, rptStr, "Format", 2)
