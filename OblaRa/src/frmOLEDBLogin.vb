@@ -71,6 +71,7 @@ ErrorHandler:
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
 
         MsgBox(Err.Description, MsgBoxStyle.Critical)
+        If AdoCon.State <> ObjectStateEnum.adStateClosed Then AdoCon.Close()
         Err.Clear()
     End Sub
 
@@ -112,7 +113,8 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox("FillEmptyDatabaseCombo, frmOLEDBLogin", MsgBoxStyle.Critical, "ERROR")
-        Err.Clear()
+        If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
+        Err.Raise(Err.Number, , Err.Description)
     End Sub
 
     Private Sub txtPWD_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPWD.KeyDown
@@ -145,6 +147,7 @@ ErrorHandler:
             'OK om tilkobling er etablert
             If bConnected = True Then
                 'Tilkoblingsstreng
+                If LabCon IsNot Nothing AndAlso LabCon.State <> ObjectStateEnum.adStateClosed Then LabCon.Close()
                 LabCon = New ADODB.Connection
                 LabCon.Provider = "sqloledb"
 
@@ -215,6 +218,10 @@ ErrorHandler:
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         On Error Resume Next
         Me.Close()
+    End Sub
+
+    Private Sub frmOLEDBLogin_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If AdoCon.State <> ObjectStateEnum.adStateClosed Then AdoCon.Close()
     End Sub
 
     Private Sub cmdConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConnect.Click
