@@ -139,6 +139,7 @@ Err_:
             rs1.MoveNext()
         Loop
         cboBesk.SelectedIndex = 0
+        rs1.Close()
 
         rs1 = New ADODB.Recordset
         rs1.Open("Select * From AvvikType Order By Tekst", LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -150,6 +151,7 @@ Err_:
             rs1.MoveNext()
         Loop
         cboAvvikstype.SelectedIndex = 0
+        rs1.Close()
 
         cboTiltak.Items.Clear()
         cboTiltak.Items.Add(New VB6.ListBoxItem("<Ingen>", 0))
@@ -180,6 +182,7 @@ Err_:
                 rs1.MoveNext()
             Loop
         End If
+        rs1.Close()
 
         Exit Sub
 Err_:
