@@ -62,4 +62,14 @@ Feil:
 		MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
 		Err.Clear()
 	End Sub
+	
+	Private Sub frm_AvviksBesk2_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If rs Is Nothing Then Exit Sub
+		On Error Resume Next
+		If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+			If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+			rs.Close()
+		End If
+		rs = Nothing
+	End Sub
 End Class

@@ -29,6 +29,11 @@ Namespace ADODB
         adStateClosed = 0
         adStateOpen = 1
     End Enum
+    Public Enum EditModeEnum
+        adEditNone = 0
+        adEditInProgress = 1
+        adEditAdd = 2
+    End Enum
     Public Enum SearchDirectionEnum
         adSearchBackward = -1
         adSearchForward = 1

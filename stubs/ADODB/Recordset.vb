@@ -155,6 +155,20 @@ Namespace ADODB
             Editing = False : Adding = False : Changed.Clear()
         End Sub
 
+        ''' <summary>adEditAdd after AddNew, adEditInProgress once a field is set, else adEditNone.</summary>
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                Check()
+                Return If(Adding, EditModeEnum.adEditAdd, If(Editing, EditModeEnum.adEditInProgress, EditModeEnum.adEditNone))
+            End Get
+        End Property
+
+        ''' <summary>Drops the new or edited row's changes.</summary>
+        Public Sub CancelUpdate()
+            Check()
+            Discard()
+        End Sub
+
         ''' <summary>The row of table t in the database: by its key columns, else by all its columns.</summary>
         Private Function KeyWhere(t As String, vals As Object(), ps As List(Of Object)) As String
             Dim own = Enumerable.Range(0, Cols.Count).Where(Function(i) Cols(i).Table = t).ToList(), where As New List(Of String)
