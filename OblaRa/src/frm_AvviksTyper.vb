@@ -35,6 +35,7 @@ Friend Class frm_AvviksTyper
 			Dim F As New frm_AvviksTyper2
 			F.ID = BNum(txtID.Text)
 			F.ShowDialog()
+			F.Dispose()
 			Grid.HoldFields()
 			Grid.Rebind()
 		Else
@@ -48,6 +49,7 @@ Friend Class frm_AvviksTyper
 		Dim F As New frm_AvviksTyper2
 		F.ID = 0
 		F.ShowDialog()
+		F.Dispose()
 		Grid.HoldFields()
 		Grid.Rebind()
 	End Sub
@@ -109,6 +111,7 @@ L0: MsgBox(Err.Number & " " & Err.Description)
 			Dim F As New frm_AvviksTyper2
 			F.ID = BNum(txtID.Text)
 			F.ShowDialog()
+			F.Dispose()
 			Grid.HoldFields()
 			Grid.Rebind()
 			txtID.Text = CStr(0)
@@ -137,6 +140,7 @@ L0: MsgBox(Err.Number & " " & Err.Description)
 				Dim F As New frm_AvviksTyper2
 				F.ID = 0
 				F.ShowDialog()
+				F.Dispose()
 				Grid.HoldFields()
 				Grid.Rebind()
 				
@@ -146,6 +150,7 @@ L0: MsgBox(Err.Number & " " & Err.Description)
 					Dim F2 As New frm_AvviksTyper2
 					F2.ID = BNum(txtID.Text)
 					F2.ShowDialog()
+					F2.Dispose()
 					Grid.HoldFields()
 					Grid.Rebind()
 				Else
