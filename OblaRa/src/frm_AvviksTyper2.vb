@@ -65,4 +65,12 @@ err_Form_Load:
 		MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical) : Err.Clear()
 	End Sub
 	
+	Private Sub frm_AvviksTyper2_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		On Error Resume Next
+		If Not rs Is Nothing Then
+			If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+			rs = Nothing
+		End If
+	End Sub
+	
 End Class
