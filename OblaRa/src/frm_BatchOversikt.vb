@@ -90,6 +90,7 @@ Public Class frm_BatchOversikt
             Case "Skriv ut"
                 ' The index follows the order of the tab pages in the designer: 0 open, 1 used up,
                 ' 2 stock, 3 search.
+                PrintGrid.DefaultPageSettings.Landscape = False
                 Select Case UiTab.SelectedTab.Index
                     Case 0
                         PrintGrid.DocumentName = "Åpne batcher"
