@@ -21,6 +21,11 @@ Friend Class frm_BetalingGiro
 		' On-account payments have no invoice loaded, so they skip the amount and date checks
 		' below.
 		If Akonto = True Then
+			If Not IsNumeric(txtHon.Text) Then
+				MessageBox.Show("Beløp må være ett tall.", "Feil!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+				txtHon.Focus()
+				GoTo EventExitSub
+			End If
 			RegAKonto()
 			Me.Close()
 			GoTo EventExitSub
@@ -77,6 +82,7 @@ Friend Class frm_BetalingGiro
 						JourOv.MoveNext()
 					Loop
 				End If
+				JourOv.Close()
 				
 			Else
 				FaktRS.Fields("RestBel").Value = FaktRS.Fields("RestBel").Value - CDbl(txtHon.Text)
