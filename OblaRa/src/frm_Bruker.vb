@@ -52,6 +52,7 @@ Public Class frm_Bruker
                     txtENavn.ReadOnly = False
                     txtFNavn.Focus()
                 End If
+                rs2.Close()
 
 
             End If
@@ -115,6 +116,7 @@ Public Class frm_Bruker
             Exit Sub
         End If
         If ID = 0 Then
+            If Not rs.EOF AndAlso Not rs.BOF AndAlso rs.EditMode = EditModeEnum.adEditAdd Then rs.CancelUpdate()
             rs.AddNew()
             rs.Fields("ID").Value = LagOgSjekkBID
             rs.Fields("Nr").Value = WkrNo()
@@ -145,7 +147,7 @@ Public Class frm_Bruker
                     MessageBox.Show("Du må oppgi gammelt passord ved bytte av passord.", "Bytte passord", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
-                rs.Fields("Passord").Value = oEncrypt.EncryptMD5(txtPassord.Text)
+                If txtPassord.Text <> BStr(rs.Fields("Passord").Value) Then rs.Fields("Passord").Value = oEncrypt.EncryptMD5(txtPassord.Text)
             Else
                 If oEncrypt.EncryptMD5(BStr(txtPassord.Text)) <> IIf(Len(BStr(rs.Fields("Passord").Value)) = 0, oEncrypt.EncryptMD5(""), rs.Fields("Passord").Value) And _
                     oEncrypt.EncryptMD5(BStr(txtGmlPassord.Text)) <> IIf(Len(BStr(rs.Fields("Passord").Value)) = 0, oEncrypt.EncryptMD5(""), rs.Fields("Passord").Value) Then
@@ -172,5 +174,12 @@ Public Class frm_Bruker
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
+    End Sub
+
+    Private Sub frm_Bruker_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If rs IsNot Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then
+            If Not rs.EOF AndAlso Not rs.BOF AndAlso rs.EditMode <> EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
     End Sub
 End Class
