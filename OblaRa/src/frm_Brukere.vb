@@ -29,13 +29,20 @@ Public Class frm_Brukere
         ' inactive. Val turns non-numeric text into 0.
         Rs.Open("Select * From TSkjema Where WID=" & CLng(Val(txtID.Text)), mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If Not Rs.EOF Then
+            Rs.Close()
             MessageBox.Show("Denne bruker kan ikke slettes da den er brukt på ordre." & vbCrLf & "Sett brukeren inaktiv i stedet.", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
+            Rs.Close()
             ' Button2 makes No the default, so pressing Enter keeps the worker.
             If MessageBox.Show("Ønsker du å slette denne brukeren?", "Slett bruker", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                 LabCon.BeginTrans()
-                LabCon.Execute("Delete From Worker Where ID=" & CLng(Val(txtID.Text)))
-                LabCon.CommitTrans()
+                Try
+                    LabCon.Execute("Delete From Worker Where ID=" & CLng(Val(txtID.Text)))
+                    LabCon.CommitTrans()
+                Catch ex As Exception
+                    LabCon.RollbackTrans()
+                    MessageBox.Show(ex.ToString(), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End Try
             End If
         End If
     End Sub
@@ -48,8 +55,9 @@ Public Class frm_Brukere
 
     Private Sub EndreBruker()
         Dim EndreNavn As New frm_Bruker
-        ' Unlike the delete path, there is no Val here, so txtID must hold a number or CLng
-        ' throws.
+        ' Unlike the delete path, there is no Val here, so nothing is done unless txtID holds a
+        ' number.
+        If Not IsNumeric(txtID.Text) Then Exit Sub
         EndreNavn.ID = CLng(txtID.Text)
         EndreNavn.ShowDialog()
     End Sub
