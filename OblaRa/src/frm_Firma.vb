@@ -34,6 +34,7 @@ Friend Class frm_Firma
         If IsDirty Then
             If MsgBox("Lagre endringer?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 LabCon.BeginTrans()
+                Try
 
                 ' An empty table gets its row created here. Otherwise the current row is
                 ' overwritten.
@@ -69,6 +70,10 @@ Friend Class frm_Firma
                 ' Firm.SettFirmaInfo runs only after the commit, and Success is set only on this
                 ' path.
                 LabCon.CommitTrans()
+                Catch
+                    LabCon.RollbackTrans()
+                    Throw
+                End Try
 
                 Firm.SettFirmaInfo()
                 Success = True
@@ -172,7 +177,9 @@ Friend Class frm_Firma
 				BS.LoadFromFile(FileS)
 				rs.Fields("Logo").Value = BS.Read
 				rs.Update()
+				BS.Close()
 			End If
+			rs.Close()
 
 		End If
 
@@ -208,6 +215,7 @@ err_:
 			rs.Fields("Logo").Value = System.DBNull.Value
 			rs.Update()
 		End If
+		rs.Close()
 		imgLogo.Image = Nothing
 
 		Try
