@@ -78,6 +78,8 @@ Friend Class frm_Import
 
         ' With a positive RID, the customer is matched by RID in LabCon. Otherwise it is matched
         ' by exact company name. An empty RID gives Val 0 and takes the name path.
+        txtFirma2.Text = ""
+        txtID.Text = ""
         If Val(txtRID.Text) > 0 Then
 
             rs = New Recordset
@@ -175,7 +177,15 @@ Friend Class frm_Import
 
         If Len(txtFilnavn.Text) > 0 Then
             cmdImport.Enabled = True
+            Err.Clear()
             HentData()
+            If Err.Number <> 0 Then
+                cmdImport.Enabled = False
+                BlankFelter()
+            End If
+            If Not tmpCon Is Nothing Then
+                If tmpCon.State <> ObjectStateEnum.adStateClosed Then tmpCon.Close()
+            End If
         Else
             cmdImport.Enabled = False
         End If
