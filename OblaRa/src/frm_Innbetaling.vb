@@ -98,7 +98,7 @@ Friend Class frm_Innbetaling
                         DR("Nestepurring") = DateAdd(DateInterval.Day, Firm.BankDager, CDate(RS.Fields("Forfall").Value))
                     End If
                 ElseIf RS.Fields("Status").Value = 1 Then
-                    DR("Nestepurring") = DateAdd(DateInterval.Day, Firm.BankDager, CDate(RS.Fields("PurreForfall").Value))
+                    If Not IsDBNull(RS.Fields("PurreForfall").Value) Then DR("Nestepurring") = DateAdd(DateInterval.Day, Firm.BankDager, CDate(RS.Fields("PurreForfall").Value))
                     If Not IsDBNull(RS.Fields("PurreForfall").Value) Then
                         ' From status 1 on, the Forfall column shows the reminder's or notice's
                         ' due date in place of the invoice's own due date. Row colouring and
@@ -106,7 +106,7 @@ Friend Class frm_Innbetaling
                         DR("Forfall") = dFormat(RS.Fields("PurreForfall").Value)
                     End If
                 ElseIf RS.Fields("Status").Value = 2 Then
-                    DR("Nestepurring") = DateAdd(DateInterval.Day, Firm.BankDager, CDate(RS.Fields("InkassoForfall").Value))
+                    If Not IsDBNull(RS.Fields("InkassoForfall").Value) Then DR("Nestepurring") = DateAdd(DateInterval.Day, Firm.BankDager, CDate(RS.Fields("InkassoForfall").Value))
                     If Not IsDBNull(RS.Fields("InkassoForfall").Value) Then
                         DR("Forfall") = dFormat(RS.Fields("InkassoForfall").Value)
                     End If
@@ -116,6 +116,7 @@ Friend Class frm_Innbetaling
             DT.Rows.Add(DR)
 			RS.MoveNext()
 		Loop
+        RS.Close()
         ' Binding a new table replaces the old rows. The selection is cleared so no toolbar state
         ' is based on a row that may be gone.
         iGrid.DataSource = DT
@@ -213,11 +214,11 @@ err:
                         Jr.rs.Fields("Hon").Value = 0
                         Jr.rs.Update()
                     End If
-                    PrintPurring(RS.Fields("FaktID").Value, True, Jr.rs.Fields("KID").Value, 2)
+                    If Not RS.EOF Then PrintPurring(RS.Fields("FaktID").Value, True, Jr.rs.Fields("KID").Value, 2)
                 End If
             End If
         End If
-        RS.Close()
+        If RS.State <> 0 Then RS.Close()
         txtID.Text = 0
     End Sub
     Private Sub cmdPurr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPurr.Click
@@ -262,7 +263,7 @@ err:
                         RS3.Fields("Hon").Value = 0
                         RS3.Update()
                     End If
-                    PrintPurring(RS2.Fields("FaktID").Value, False, RS2.Fields("KID").Value, 2)
+                    If Not RS2.EOF Then PrintPurring(RS2.Fields("FaktID").Value, False, RS2.Fields("KID").Value, 2)
                 End If
             End If
         End If
@@ -471,6 +472,7 @@ err:
                         Purre(RS.Fields("ID").Value)
                         RS.MoveNext()
                     Loop
+                    RS.Close()
                 End If
                 HentData()
             Case "Inkassovarsel"
@@ -754,7 +756,7 @@ err:
                         LabCon.CommitTrans()
                         ' The last argument differs per step (0 here, 2 for the notice, 3 for
                         ' PrintInkasso). Keep each step's value as it is.
-                        PrintPurring(RS2.Fields("FaktID").Value, False, RS2.Fields("KID").Value, 0)
+                        If Not RS2.EOF Then PrintPurring(RS2.Fields("FaktID").Value, False, RS2.Fields("KID").Value, 0)
                     End If
                 ElseIf RS.Fields("Status").Value = 1 Then
                     If DateAdd(DateInterval.Day, Firm.BankDager - 1, CDate(RS.Fields("PurreForfall").Value)) < CDate(dFormat(Now)) Then
@@ -788,7 +790,7 @@ err:
                             RS3.Update()
                         End If
                         LabCon.CommitTrans()
-                        PrintPurring(RS2.Fields("FaktID").Value, True, RS2.Fields("KID").Value, 2)
+                        If Not RS2.EOF Then PrintPurring(RS2.Fields("FaktID").Value, True, RS2.Fields("KID").Value, 2)
 
                     End If
                 ElseIf RS.Fields("Status").Value = 2 Then
@@ -822,7 +824,7 @@ err:
                             RS3.Update()
                         End If
                         LabCon.CommitTrans()
-                        PrintInkasso(RS2.Fields("FaktID").Value, RS2.Fields("KID").Value, 3)
+                        If Not RS2.EOF Then PrintInkasso(RS2.Fields("FaktID").Value, RS2.Fields("KID").Value, 3)
                     End If
                 End If
             End If
