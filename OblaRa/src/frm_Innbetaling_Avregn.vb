@@ -54,6 +54,7 @@ Public Class frm_Innbetaling_Avregn
             End If
             Rs.MoveNext()
         End While
+        Rs.Close()
         iGrid.DataSource = mTable
 
         ' No row is preselected, so a selection only comes from a click.
@@ -74,11 +75,12 @@ Public Class frm_Innbetaling_Avregn
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim mRs As ADODB.Recordset
-        Dim ERs As ADODB.Recordset
+        Dim mRs As ADODB.Recordset = Nothing
+        Dim ERs As ADODB.Recordset = Nothing
         ' txtID stays "0" until a row is clicked, so OK without a selection does nothing and
         ' leaves the dialog open.
         If BNum(txtID.Text) > 0 Then
+            Try
             mRs = New ADODB.Recordset
             mRs.Open("Select * From Faktura Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             ERs = New ADODB.Recordset
@@ -116,9 +118,20 @@ Public Class frm_Innbetaling_Avregn
                     ERs.Update()
                 End If
             End If
+            Finally
+                LukkRs(ERs)
+                LukkRs(mRs)
+            End Try
             Me.Close()
         End If
 
+    End Sub
+
+    Private Sub LukkRs(ByVal Rs As ADODB.Recordset)
+        If Rs Is Nothing Then Exit Sub
+        If Rs.State <> ADODB.ObjectStateEnum.adStateOpen Then Exit Sub
+        If Not (Rs.BOF Or Rs.EOF) AndAlso Rs.EditMode <> ADODB.EditModeEnum.adEditNone Then Rs.CancelUpdate()
+        Rs.Close()
     End Sub
 
     Private Sub UiGroupBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UiGroupBox1.Click
