@@ -33,19 +33,19 @@ Public Class frm_Innbetaling_Forfall
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If cboDato.Value <> rs.Fields("Forfall").Value Then
+        If dFormat(cboDato.Value) <> OldDato Then
             Dim rs2 As ADODB.Recordset = New ADODB.Recordset
             rs2.Open("Select * From Journal Where ID=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             ' Both recordsets use LabCon, so the journal row and the due-date change are committed
             ' together.
             LabCon.BeginTrans()
+            Try
             rs2.AddNew()
             rs2.Fields("KID").Value = rs.Fields("KID").Value
             rs2.Fields("WID").Value = Wkr.ID
             rs2.Fields("Fakturert").Value = 1
-            ' Built before the field assignments below, so the journal text still holds the stored
-            ' Forfall date as the old value.
-            rs2.Fields("Tekst").Value = "Endret forfall faktura " & BStr(rs.Fields("Nr").Value) & ": " & dFormat(rs.Fields("Forfall").Value) & " til " & dFormat(cboDato.Value)
+            ' The journal text holds the date shown at load as the old value.
+            rs2.Fields("Tekst").Value = "Endret forfall faktura " & BStr(rs.Fields("Nr").Value) & ": " & OldDato & " til " & dFormat(cboDato.Value)
             rs2.Fields("Kode").Value = oKodeTekst
             rs2.Fields("FaktID").Value = rs.Fields("ID").Value
             rs2.Fields("Dato").Value = dFormat(Now())
@@ -69,6 +69,14 @@ Public Class frm_Innbetaling_Forfall
             End If
             rs.Update()
             LabCon.CommitTrans()
+            Catch
+                LabCon.RollbackTrans()
+                If rs2.EditMode <> ADODB.EditModeEnum.adEditNone Then rs2.CancelUpdate()
+                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+                Throw
+            Finally
+                rs2.Close()
+            End Try
             Close()
         Else
             Close()
@@ -77,5 +85,9 @@ Public Class frm_Innbetaling_Forfall
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Close()
+    End Sub
+
+    Private Sub frm_Innbetaling_Forfall_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 End Class
