@@ -159,7 +159,7 @@ Feil:
     End Sub
 
     Private Sub nGrid_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles nGrid.DblClick
-        ' Errors from reading the row or opening the note are ignored.
+        ' Errors from opening the note are ignored. If the row cannot be read, no note is opened.
         On Error Resume Next
         Dim frm As New frm_Nota
         Dim row As GridEX20.JSRowData
@@ -167,7 +167,12 @@ Feil:
         ' Value(1) is TSkjema.ID, the first field of the grid's RecordSource, so that field must
         ' stay first there.
         frm.ID = row.Value(1)
+        If Err.Number <> 0 Then
+            frm.Dispose()
+            Exit Sub
+        End If
         frm.ShowDialog()
+        frm.Dispose()
         ' Rebinding after the dialog closes shows any changes made to the order.
         nGrid.HoldFields()
         nGrid.Rebind()
@@ -258,7 +263,7 @@ Feil:
 
         '        Forfalt 
         txtForfalt_1.Text = Return_Number("SELECT Sum(Faktura.Hon) AS SumOfField FROM Faktura WHERE (((Faktura.Forfall)<" & sqlDato(Format(Now, "dd.MM.") & iYear) & ") AND ((Faktura.Betalt)=0) AND ((Faktura.KID)=" & LngID & "))")
-        txtForfalt_2.Text = Return_Number("SELECT Sum(Faktura.Hon) AS SumOfField FROM Faktura WHERE (((Faktura.Forfall)<" & sqlDato(Format(Now, "dd.MM.") & lYear) & ") AND ((Faktura.Betalt)=0) AND ((Faktura.KID)=" & LngID & "))")
+        txtForfalt_2.Text = Return_Number("SELECT Sum(Faktura.Hon) AS SumOfField FROM Faktura WHERE (((Faktura.Forfall)<" & sqlDato(Format(DateAdd(DateInterval.Year, -1, Now), "dd.MM.yyyy")) & ") AND ((Faktura.Betalt)=0) AND ((Faktura.KID)=" & LngID & "))")
 
         ' Each pair below sums TSkjema.Sum for one StatusID over orders with Innmeldt in that
         ' year.
@@ -297,6 +302,7 @@ Feil:
             Else
                 Return_Number = Format(0, "Standard")
             End If
+            valueRS_.Close()
         Catch ex As Exception
             Return_Number = Format(0, "Standard")
         End Try
