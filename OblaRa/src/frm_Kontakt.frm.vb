@@ -4,6 +4,8 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6.Support
 Partial Friend Class frm_Kontakt
 	Inherits System.Windows.Forms.Form
 
+	Private bLagreFeil As Boolean
+
 	Private Sub HentData()
 		On Error GoTo ErrorHandler
 		' Null text fields show as an empty box, and Null discount fields show as 0.
@@ -79,6 +81,7 @@ ErrorHandler:
 	Private Sub LagreData()
 		Dim sTemp As String
 		On Error GoTo ErrorHandler
+		bLagreFeil = False
 		sTemp = ""
 		'''Kontrollerer om dette er et nytt kundeRec.
 		If (ID <= 0) Then
@@ -151,6 +154,7 @@ ErrorHandler:
 		Exit Sub
 ErrorHandler: 
 		MsgBox(ErrorToString(Err.Number))
+		bLagreFeil = True
 		Err.Clear()
 		
 	End Sub
@@ -175,6 +179,7 @@ ErrorHandler:
 			System.Windows.Forms.Application.DoEvents()
 		End If
 		LagreData()
+		If bLagreFeil Then Exit Sub
 		
 		' These flags are set only after LagreData returns, so the grids pick up the saved
 		' customer.
