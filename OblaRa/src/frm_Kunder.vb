@@ -94,6 +94,7 @@ ErrorHandler:
             Else
                 MessageBox.Show("Denne kunden kan ikke slettes da den har registrerte ordre.", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
+            rsc.Close()
         End If
     End Sub
 
@@ -108,6 +109,7 @@ ErrorHandler:
                     newForm.ShowDialog()
                     HentData()
 
+                    If Ordre.ID > 0 Then
                     Dim frm As New frm_Nota
                     ' The tag "Ordre" plus the ID is the key checked here, so it matches the Tag
                     ' set below.
@@ -120,6 +122,8 @@ ErrorHandler:
                         ' Clears the selection, so another customer must be clicked before the
                         ' next action.
                         txtID.Text = 0
+                    End If
+                    Ordre.ID = 0
                     End If
                 End If
             Case "Slett"
@@ -134,6 +138,7 @@ ErrorHandler:
                     Else
                         MessageBox.Show("Denne kunden kan ikke slettes da den har registrerte ordre.", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
+                    rsc.Close()
                 End If
             Case "Ny"
                 Dim frm As New frm_Kontakt
