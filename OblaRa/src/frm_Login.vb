@@ -35,7 +35,7 @@ Friend Class frm_Login
 	
 	Private Sub SetUsers()
 		'Set list of users
-        On Error Resume Next
+        On Error GoTo SetUsersErr
         Dim rs As New ADODB.Recordset
 		rs.Open("Select * From Worker Where Aktiv <> 0 AND Navn Not Like '' Order By Nr", LabCon, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly)
 		'Clear list
@@ -48,6 +48,12 @@ Friend Class frm_Login
 			Loop 
 			cboUserName.SelectedIndex = 0
 		End If
+		rs.Close()
+		Exit Sub
+SetUsersErr:
+		cboUserName.Items.Clear()
+		MsgBox("Kunne ikke hente brukerlisten." & vbCrLf & [Err].Description, MsgBoxStyle.Critical)
+		If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
 	End Sub
 	
 	Private Sub frm_Login_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -84,6 +90,7 @@ Friend Class frm_Login
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 		Dim WorkerID As Long
         Dim rs As New ADODB.Recordset
+		If cboUserName.SelectedIndex < 0 Then Exit Sub
 		WorkerID = cboUserName.Items.Item(cboUserName.SelectedIndex).Value
 		rs.Open("Select * From Worker Where ID=" & WorkerID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 		If rs.EOF = False Then
@@ -116,6 +123,7 @@ Friend Class frm_Login
 			MsgBox("Bruker ikke funnet." & vbCrLf & "Programmet avsluttes.", MsgBoxStyle.Critical)
 			End
 		End If
+		rs.Close()
 	End Sub
 
     Private Sub btnBytt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBytt.Click
@@ -128,7 +136,7 @@ Friend Class frm_Login
         CommonDialog1Open.CheckFileExists = True
         CommonDialog1Open.CheckPathExists = True
         CommonDialog1Open.ShowReadOnly = False
-        CommonDialog1Open.ShowDialog()
+        If CommonDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         If [Err].Number = 2 Then Exit Sub
         dbPath = CommonDialog1Open.FileName
         SaveSetting(AppName, "Database", "Path", CommonDialog1Open.FileName)
