@@ -555,6 +555,7 @@ Public Class frm_Main
             cboBrukere.Items.Add(iRs.Fields("Nr").Value & " " & iRs.Fields("Navn").Value, iRs.Fields("ID").Value)
             iRs.MoveNext()
         Loop
+        iRs.Close()
 
         Dim StartupBruker As Long = GetSetting(AppName, "Oppsett", "LastBID", CStr(BNum(0)))
         Dim i As Integer
