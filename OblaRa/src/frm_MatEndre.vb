@@ -40,7 +40,11 @@ Public Class frm_MatEndre
         rs.Open("Select ID, ProduktPris From Journal Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' No Journal row counts as not own price.
         If Not rs.EOF Then EgenPris = rs.Fields("ProduktPris").Value Else EgenPris = False
+        rs.Close()
     End Function
+    Private Sub frm_MatEndre_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not rs Is Nothing AndAlso rs.State <> 0 Then rs.Close()
+    End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         rs.Close()
         Me.Close()
@@ -48,6 +52,7 @@ Public Class frm_MatEndre
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         LabCon.BeginTrans()
+        Try
         rs.Fields("Tekst").Value = BStr(txtTekst.Text)
         rs.Fields("Ant").Value = BNum(txtAntall.Text)
         rs.Fields("Pris").Value = BNum(txtPris.Text)
@@ -58,6 +63,11 @@ Public Class frm_MatEndre
         rs.Fields("BatchID").Value = BNum(txtBatchID.Text)
         rs.Update()
         LabCon.CommitTrans()
+        Catch
+            LabCon.RollbackTrans()
+            If rs.EditMode <> 0 Then rs.CancelUpdate()
+            Throw
+        End Try
         rs.Close()
         Me.Close()
 
