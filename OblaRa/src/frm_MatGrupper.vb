@@ -30,7 +30,9 @@ Public Class frm_MatGrupper
                     ' A group may only be deleted when no VareMatr row still points to it through
                     ' GruppeID; an empty result (EOF) means it is unused.
                     Rs.Open("Select Id,GruppeID from VareMatr Where GruppeID=" & BNum(txtID.Text), LabCon, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                    If Rs.EOF Then
+                    Dim Ubrukt As Boolean = Rs.EOF
+                    Rs.Close()
+                    If Ubrukt Then
                         ' Button2 makes No the default, so pressing Enter does not delete.
                         If MessageBox.Show("Slett dette materiale?", "Slett?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                             LabCon.BeginTrans()
