@@ -36,9 +36,19 @@ Public Class frm_MatGrupperEndre
         ' For an existing ID the update writes to the row opened in Load, so rs must stay open
         ' until OK.
         If ID = 0 Then rs.AddNew()
-        rs.Fields("Tekst").Value = BStr(Me.txtGruppenavn.Text)
-        rs.Update()
+        Try
+            rs.Fields("Tekst").Value = BStr(Me.txtGruppenavn.Text)
+            rs.Update()
+        Catch
+            LabCon.RollbackTrans()
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+            Throw
+        End Try
         LabCon.CommitTrans()
         Me.Close()
+    End Sub
+
+    Private Sub frm_MatGrupperEndre_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 End Class
