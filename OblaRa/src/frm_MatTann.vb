@@ -18,11 +18,16 @@ Friend Class frm_MatTann
 				' Both deletes run in one transaction, so the material and its type prices are
 				' committed together.
 				LabCon.BeginTrans()
-				LabCon.Execute("Delete From VareMatr Where ID=" & txtID.Text)
-				' Type prices are keyed by MatrTypeID, which holds the VareMatr ID of the
-				' material.
-				LabCon.Execute("Delete From MatrTypePris Where MatrTypeID=" & txtID.Text)
-				LabCon.CommitTrans()
+				Try
+					LabCon.Execute("Delete From VareMatr Where ID=" & txtID.Text)
+					' Type prices are keyed by MatrTypeID, which holds the VareMatr ID of the
+					' material.
+					LabCon.Execute("Delete From MatrTypePris Where MatrTypeID=" & txtID.Text)
+					LabCon.CommitTrans()
+				Catch
+					LabCon.RollbackTrans()
+					Throw
+				End Try
 				Call HentData()
 			End If
 		Else
@@ -167,8 +172,15 @@ L0:
 			Case "Slett"
 				If CDbl(txtID.Text) > 0 Then 
 					If MsgBox("Ønsker du å slette denne posten?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then 
-						LabCon.Execute("Delete From VareMatr Where ID=" & txtID.Text)
-						LabCon.Execute("Delete From MatrTypePris Where MatrTypeID=" & txtID.Text)
+						LabCon.BeginTrans()
+						Try
+							LabCon.Execute("Delete From VareMatr Where ID=" & txtID.Text)
+							LabCon.Execute("Delete From MatrTypePris Where MatrTypeID=" & txtID.Text)
+							LabCon.CommitTrans()
+						Catch
+							LabCon.RollbackTrans()
+							Throw
+						End Try
 						Call HentData()
 					End If
 				Else
@@ -211,7 +223,12 @@ L0:
             frm = New frm_MatTann2
             frm.ID = txtID.Text
             frm.ShowDialog()
+            Err.Clear()
             Call HentData()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
+                Err.Clear()
+            End If
         End If
         txtID.Text = 0
     End Sub
