@@ -176,6 +176,11 @@ L0:
         Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         ' ID is cleared on every close, so a caller reading ID afterwards always gets 0.
         ID = 0
+        On Error Resume Next
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
         eventArgs.Cancel = Cancel
     End Sub
 
