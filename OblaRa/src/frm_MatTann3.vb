@@ -23,7 +23,7 @@ Friend Class frm_MatTann3
 			Exit Sub
 		End If
 		
-		If Not IsDate(cboDato.DateTime) Then
+		If Trim(cboDato.Text) = "" OrElse Not IsDate(cboDato.DateTime) Then
 			MsgBox("Gyldig fra må være en dato.")
 			Exit Sub
 		End If
@@ -85,6 +85,10 @@ LeaveFast:
         Dim Cancel As Boolean = eventArgs.Cancel
         Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         txtPris.Text = 0
+		If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+			If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+			rs.Close()
+		End If
 		eventArgs.Cancel = Cancel
 	End Sub
 End Class
