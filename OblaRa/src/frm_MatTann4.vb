@@ -14,6 +14,7 @@ Friend Class frm_MatTann4
 	
     Dim rs As New Recordset
     Dim IsLoaded As Boolean
+    Dim Lagret As Boolean
 
     Private Sub HentData()
         On Error GoTo ErrHand
@@ -84,10 +85,12 @@ ErrHand:
     End Sub
     Private Sub LagreData()
         On Error GoTo ErrHand
+        Lagret = False
 
         ' Only a new row gets AddNew and its material type. An edit writes into the row already
         ' loaded.
         If ID <= 0 Then
+            If Not rs.EOF AndAlso Not rs.BOF AndAlso rs.EditMode = EditModeEnum.adEditAdd Then rs.CancelUpdate()
             rs.AddNew()
             rs.Fields("MatrTypeID").Value = ID2
         End If
@@ -131,6 +134,7 @@ ErrHand:
         If ID <= 0 Then
             ID = rs.Fields("ID").Value
         End If
+        Lagret = True
         Exit Sub
 ErrHand: 
         MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical)
@@ -151,6 +155,7 @@ ErrHand:
 				rs.MoveNext()
 			Loop 
 		End If
+		rs.Close()
         cboStasjon.SelectedIndex = 0
 		
 		Exit Sub
@@ -169,8 +174,8 @@ ErrHand:
             cboKode.SelectedIndex = 0
         Else
             rs.Open("Select * From FargeSkala Where Type=" & Farge & " Order by Farge", LabCon, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
+            cboKode.Items.Clear()
             If Not rs.EOF Then
-                cboKode.Items.Clear()
                 cboKode.Items.Add("<Alle>")
                 Do While Not rs.EOF
                     cboKode.Items.Add(BStr(rs.Fields("Farge").Value))
@@ -213,6 +218,7 @@ ErrHand:
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 		On Error GoTo ErrHand
 		LagreData()
+		If Not Lagret Then Exit Sub
 		If FromNota = True Then
 			' Hands the saved batch ID, batch number and shade code to the invoice screen.
 			MLong = BNum(ID)
