@@ -141,6 +141,7 @@ Friend Class frm_MatVelg
                 ' written and it stays open.
                 Me.Close()
             End If
+            Rs.Close()
         Else
             MessageBox.Show("Velg Material", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
