@@ -54,6 +54,7 @@ Partial Public Class frm_Nota
                         If RsStatus.EOF = False Then
                             cboStatus.Items.Add(New Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem(CStr(RsStatus.Fields("Status").Value), CInt(RsStatus.Fields("StatusID").Value)))
                         End If
+                        RsStatus.Close()
                         ' Index 0 is only a starting choice. The loop after HentKunde reselects
                         ' the item whose item data equals StatusID.
                         cboStatus.SelectedIndex = 0
@@ -83,6 +84,7 @@ Partial Public Class frm_Nota
                         If RsStatus.EOF = False Then
                             cboStatus.Items.Add(New Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem(CStr(RsStatus.Fields("Status").Value), CInt(RsStatus.Fields("StatusID").Value)))
                         End If
+                        RsStatus.Close()
                         cboStatus.SelectedIndex = 0
                         GroupBox1.Enabled = False
                         Me.Text = "Kreditert ordre - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
@@ -149,7 +151,7 @@ Partial Public Class frm_Nota
 
                 If IsDate(rsNota.Fields("Ut").Value) Then txtKlokke.Text = Format(rsNota.Fields("Ut").Value, "Short Time")
 
-                txtTimebok.Text = rsNota.Fields("Bok").Value
+                If Not IsDBNull(rsNota.Fields("Bok").Value) Then txtTimebok.Text = CStr(rsNota.Fields("Bok").Value)
                 If IsDate(rsNota.Fields("Ferdig").Value) Then
                     ' The weekday is proper-cased because some cultures return it in lower case.
                     ' Long date and short time follow the current culture.
