@@ -120,6 +120,8 @@ Partial Public Class frm_Nota
 
 
             Catch ex As Exception
+            Finally
+                If Not rsP Is Nothing AndAlso rsP.State = ObjectStateEnum.adStateOpen Then rsP.Close()
             End Try
 
         End If
