@@ -92,7 +92,7 @@ Friend Class frm_NyFaktura
 
         PrintFaktura(RsFaktura.Fields("ID").Value, False, False, True, False)
         If chkArbBesk.Checked Then PrintArbBesk(RsFaktura.Fields("ID").Value, 0)
-        If chkNota.CheckState = True Then
+        If chkNota.Checked Then
             ' Prints one nota per linked journal line that has a TSkjemaID above 0, in TSkjemaID
             ' order.
             RsJournal.Open("SELECT Faktura.ID, Journal.TSkjemaID FROM Faktura INNER JOIN Journal ON Faktura.ID = Journal.FaktID WHERE(((Faktura.ID) = " & RsFaktura.Fields("ID").Value & ") And ((Journal.TSkjemaID) > 0)) ORDER BY Journal.TSkjemaID;", LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -104,6 +104,9 @@ Friend Class frm_NyFaktura
             End If
             RsJournal.Close()
         End If
+
+        RsFaktura.Close()
+        cn.Close()
 
         Me.Close()
 
@@ -155,6 +158,8 @@ Friend Class frm_NyFaktura
         End If
 
         Rs.Update()
+        Rs.Close()
+        cn.Close()
 
         ' Each paid line gets the receipt number and leaves the open list.
         For I = 1 To UBound(jID)
@@ -167,6 +172,8 @@ Gjenta:
         On Error Resume Next
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
         cn.RollbackTrans()
+        Rs.Close()
+        cn.Close()
         Exit Sub
 
     End Sub
