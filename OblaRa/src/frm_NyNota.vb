@@ -51,9 +51,10 @@ Public Class frm_NyNota
                 rs5.Fields("Ref").Value = BStr(txtPasRef.Text)
                 rs5.Fields("Navn").Value = BStr(txtPasNavn.Text)
                 rs5.Update()
-                ' Read after Update, once the database has assigned the new row's ID.
-                PasientID = BNum(rs5.Fields("ID").Value)
             End If
+            ' Read after Update, once the database has assigned a new row's ID.
+            PasientID = BNum(rs5.Fields("ID").Value)
+            rs5.Close()
         End If
         ' Ref "R7" and name "Test" give "R7 Test"; name only gives " Test", which the trim below
         ' turns into "Test".
@@ -104,6 +105,7 @@ Public Class frm_NyNota
             rs.Fields("Jobbnr").Value = rs4.Fields("Jobbnr").Value
             rs.Fields("TSkjemaID").Value = rs4.Fields("ID").Value
             rs.Update()
+            rs.Close()
         End If
         ' txtID holds the TSkjema ID of the chosen standard order, or 0 for none. This copy runs
         ' whether or not the order is new.
@@ -181,12 +183,17 @@ Public Class frm_NyNota
                         rs2.Update()
                         rs.MoveNext()
                     Loop
+                    rs.Close()
+                    rs2.Close()
+                    rs1.Close()
                     rs0.MoveNext()
                 Loop
             End If
+            rs0.Close()
         End If
         ' Taken only after all inserts so cmdOK_Click passes on the saved order's ID.
         ID = rs4.Fields("ID").Value
+        rs4.Close()
         Skjema.OppTimebok(ID)
     End Sub
 
@@ -409,6 +416,7 @@ Public Class frm_NyNota
                     ' With no match, a patient picked earlier no longer applies to the typed text.
                     PasientID = 0
                 End If
+                If rs2.State = ObjectStateEnum.adStateOpen Then rs2.Close()
             Catch ex As Exception
 
             End Try
