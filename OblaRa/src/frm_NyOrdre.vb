@@ -92,6 +92,7 @@ Public Class frm_NyOrdre
             objJournal.Fields("Jobbnr").Value = objRs.Fields("Jobbnr").Value
             objJournal.Fields("TSkjemaID").Value = objRs.Fields("ID").Value
             objJournal.Update()
+            objJournal.Close()
         End If
 
         ' Template lines are copied only when a standard order is chosen. The first list entry
@@ -138,7 +139,7 @@ Public Class frm_NyOrdre
                     objRs2.Update()
 
                     Dim objRsM1 As New ADODB.Recordset
-                    objRsM1.Open("Select * From JournalMatr Where TSkjemaID=" & CLng(BNum(txtID.Text)), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+                    objRsM1.Open("Select * From JournalMatr Where TSkjemaID=" & CLng(BNum(txtID.Text)) & " And LinkID=" & CLng(objRsStd.Fields("ID").Value), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
                     While objRsM1.EOF = False
                         objMatr.AddNew()
@@ -169,16 +170,21 @@ Public Class frm_NyOrdre
                         objMatr.Update()
                         objRsM1.MoveNext()
                     End While
+                    objRsM1.Close()
+                    objMatr.Close()
+                    objRs2.Close()
 
                     objRsStd.MoveNext()
                 End While
 
             End If
+            objRsStd.Close()
         End If
 
         ' The key is read from the stored row so that cmdOK_Click can hand it back. The
         ' appointment book is updated only after all rows are written.
         ID = objRs.Fields("ID").Value
+        objRs.Close()
         Skjema.OppTimebok(ID)
 
     End Sub
@@ -206,6 +212,7 @@ Public Class frm_NyOrdre
                 txtSted.Text = FinnPostSted(objRs.Fields("Post").Value)
             End If
         End If
+        objRs.Close()
     End Sub
 
     Private Sub txtKNr_ButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKNr.ButtonClick
@@ -266,8 +273,8 @@ Public Class frm_NyOrdre
                 lstArbeid.Items.Add(New VB6.ListBoxItem(Strings.Left(objRs.Fields("JobbNr").Value & "      ", 6) & " " & objRs.Fields("Arbeid").Value, objRs.Fields("ID").Value))
                 objRs.MoveNext()
             End While
-            objRs.Close()
         End If
+        objRs.Close()
         lstArbeid.SelectedIndex = 0
 
         ' With no customer passed in, OK stays disabled until one is picked.
@@ -341,6 +348,7 @@ Public Class frm_NyOrdre
                 txtPasNavn.Text = ""
                 PasientID = 0
             End If
+            objRs.Close()
             ' The shared value is reset so that a later cancelled search is not read as a pick.
             SokPasID = 0
         End If
@@ -361,6 +369,9 @@ Public Class frm_NyOrdre
             LabCon.Execute("Update TSkjema Set StandardOrdre=0 Where ID=" & CLng(BNum(txtID.Text)))
             System.Threading.Thread.Sleep(1000)
             Set_cbo()
+            Dim iValgt As Integer = lstArbeid.SelectedIndex
+            lstArbeid.SelectedIndex = 0
+            lstArbeid.Items.RemoveAt(iValgt)
         End If
     End Sub
 End Class
