@@ -82,7 +82,7 @@ Friend Class frm_Oms
             ' one without the other splits groups.
             sOrderBy = " ORDER BY Journal.Dato"
         ElseIf optVis1.Checked Then
-            sOrderBy = " ORDER BY Kontakt.Firma"
+            sOrderBy = " ORDER BY Kontakt.Firma, Journal.KID"
         End If
 
         If chkBankDato.Checked Then
@@ -228,6 +228,7 @@ Friend Class frm_Oms
                     sDato = CDate(dFormat(oRs.Fields("Dato").Value))
                 ElseIf optVis1.Checked Then
                     sFirma = BStr(oRs.Fields("Firma").Value)
+                    lKID = BNum(oRs.Fields("KID").Value)
                 End If
 
                 ' A line without a form, where StatusID is NULL from the left join, is treated as
@@ -344,7 +345,7 @@ Friend Class frm_Oms
                         bJaNei = True
                         oRs.MovePrevious()
                     Else
-                        If Not BStr(sFirma) = BStr(oRs.Fields("Firma").Value) Then
+                        If Not BStr(sFirma) = BStr(oRs.Fields("Firma").Value) Or lKID <> BNum(oRs.Fields("KID").Value) Then
                             bJaNei = True
                             oRs.MovePrevious()
                         End If
@@ -459,6 +460,7 @@ Friend Class frm_Oms
             'Setter kilden til GridEx'en til tabellen
             oGrid.DataSource = oTable
         End If
+        oRs.Close()
         Exit Sub
 ERROR_Renamed:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
