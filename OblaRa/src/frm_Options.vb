@@ -169,6 +169,7 @@ Friend Class frm_Options
         End If
 
         cmdClose.Enabled = True
+        If DestinationFylke_skalaRst.State <> 0 Then DestinationFylke_skalaRst.Close()
         OptCon.Close()
 
         ' On success execution falls into Err_, where Err.Number is 0 and nothing happens.
@@ -180,6 +181,7 @@ Err_:
         If Err.Number Then
             MsgBox(ErrorToString(Err.Number))
             Err.Clear()
+            If Not OptCon Is Nothing AndAlso OptCon.State <> 0 Then OptCon.Close()
             Me.Close()
         End If
     End Sub
@@ -200,12 +202,15 @@ Err_:
 	Private Sub frm_Options_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 		' With FirstTime set, both visible registers run without the confirm prompt. Oppdater then
 		' closes the form.
-		If FirstTime = True Then
+		Static Busy As Boolean
+		If FirstTime = True And Not Busy Then
+			Busy = True
 			chkReg(0).CheckState = System.Windows.Forms.CheckState.Checked
 			chkReg(1).CheckState = System.Windows.Forms.CheckState.Checked
 			cmdOK.Enabled = False
 			cmdClose.Enabled = False
 			Oppdater()
+			Busy = False
 		End If
 	End Sub
 
