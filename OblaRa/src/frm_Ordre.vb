@@ -23,8 +23,8 @@ Public Class frm_Ordre
     Private Sub frm_Ordre_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' When a credit note is to be made, closing writes nothing from this form.
         If IsKreditNota Then
-        Else    'Lagring av rutinen
-            ' Saves on every close unless IsKreditNota is set, whether or not IsDirty was raised.
+        ElseIf rsNota IsNot Nothing Then    'Lagring av rutinen
+            ' Saves on every close of an opened order unless IsKreditNota is set, whether or not IsDirty was raised.
             Lagre()
         End If
 
@@ -32,6 +32,7 @@ Public Class frm_Ordre
         bUpdateNotaoversikt = True
         ' The half-second pause runs on the UI thread and delays the close.
         System.Threading.Thread.Sleep(500)
+        If rsNota IsNot Nothing Then rsNota.Close()
     End Sub
 
     Private Sub frm_Ordre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -61,6 +62,7 @@ Public Class frm_Ordre
                             ' here as the one extra item the selection loop below can match.
                             cboStatus.Items.Add(New VB6.ListBoxItem(rs1.Fields("Status").Value, rs1.Fields("StatusID").Value))
                         End If
+                        rs1.Close()
                         'Skru av alle tillatelser til endring
                         cmdPDelete.Enabled = False
                         cmdPEdit.Enabled = False
@@ -84,6 +86,7 @@ Public Class frm_Ordre
                         If Not rs1.EOF Then
                             cboStatus.Items.Add(New VB6.ListBoxItem(rs1.Fields("Status").Value, rs1.Fields("StatusID").Value))
                         End If
+                        rs1.Close()
                         Me.Text = "Kreditert nota - " & BNum(rsNota.Fields("Jobbnr").Value) & " [" & Kunde.KundeNavnAvID(rsNota.Fields("KID").Value) & "]"
 
                     Case Else
@@ -229,6 +232,7 @@ Public Class frm_Ordre
             txtKNr.Text = rsKunde.Fields("KundeNr").Value
             If Not IsDBNull(rsKunde.Fields("Firma").Value) Then txtNavn.Text = rsKunde.Fields("Firma").Value
         End If
+        rsKunde.Close()
     End Sub
 
     ''' <summary>
@@ -243,6 +247,7 @@ Public Class frm_Ordre
             If Not IsDBNull(rsPas.Fields("Ref").Value) Then txtPasRef.Text = rsPas.Fields("Ref").Value
             If Not IsDBNull(rsPas.Fields("Navn").Value) Then txtPasNavn.Text = rsPas.Fields("Navn").Value
         End If
+        rsPas.Close()
     End Sub
 
     ''' <summary>
@@ -263,6 +268,7 @@ Public Class frm_Ordre
         ' This needs at least one status row, since setting SelectedIndex 0 on an empty list
         ' throws.
         cboStatus.SelectedIndex = 0
+        rs.Close()
 
         cboAnsatt0.Items.Clear()
         cboAnsatt1.Items.Clear()
@@ -286,6 +292,7 @@ Public Class frm_Ordre
         cboAnsatt1.SelectedIndex = 0
         cboAnsatt2.SelectedIndex = 0
         cboAnsatt3.SelectedIndex = 0
+        rs.Close()
 
         cboAvd0.Items.Clear()
         cboAvd1.Items.Clear()
@@ -421,7 +428,7 @@ Public Class frm_Ordre
         On Error Resume Next
         ' Only orders below the invoiced status can be edited by double-click. This reads rsNota,
         ' which is opened only for an existing order.
-        If rsNota.Fields("StatusID").Value < Ordrestatus.nFakturert Then
+        If rsNota IsNot Nothing AndAlso rsNota.Fields("StatusID").Value < Ordrestatus.nFakturert Then
             L_RowData = GridM.GetRowData(GridM.Row)
             txtMID.Text = L_RowData.Value(1)
             f.ID = txtMID.Text
@@ -441,7 +448,7 @@ Public Class frm_Ordre
         Dim L_RowData As GridEX20.JSRowData, f As New frm_ProduktNotaEndre()
 
         On Error Resume Next
-        If rsNota.Fields("StatusID").Value < Ordrestatus.nFakturert Then
+        If rsNota IsNot Nothing AndAlso rsNota.Fields("StatusID").Value < Ordrestatus.nFakturert Then
 
             L_RowData = GridP.GetRowData(GridP.Row)
             txtPID.Text = L_RowData.Value(1)
@@ -619,6 +626,7 @@ Public Class frm_Ordre
         Else
             rsNota.Fields("Sum").Value = 0
         End If
+        rs1.Close()
         rsNota.Fields("Bok").Value = txtTimebok.Text
         rsNota.Fields("Arbeid").Value = BStr(txtArbBesk.Text)
         rsNota.Fields("PasNavn").Value = BStr(txtPasNavn.Text)
@@ -640,7 +648,12 @@ Public Class frm_Ordre
 
         ' The row update runs inside the transaction opened at the top, so both are committed
         ' together.
-        rsNota.Update()
+        Try
+            rsNota.Update()
+        Catch
+            LabCon.RollbackTrans()
+            Throw
+        End Try
         LabCon.CommitTrans()
         ' Runs after the commit so it reads the saved Ferdig and Ut values.
         Skjema.OppTimebok(ID)
@@ -771,16 +784,16 @@ Public Class frm_Ordre
                         'Fakturert eller Kreditert
                         Pris = IIf(IsDBNull(rs1.Fields("Pris").Value), 0, rs1.Fields("Pris").Value)
                         Ant = IIf(IsDBNull(rs1.Fields("Ant").Value), 0, rs1.Fields("Ant").Value)
-                        Rabatt = rs1.Fields("Rabatt").Value
+                        Dim LinjeRabatt As Single = rs1.Fields("Rabatt").Value
                         If rs1.Fields("Mva").Value <> 0 Then
                             If rs1.Fields("Rabatt").Value > 0 Then
-                                HonMva = HonMva + ((Ant * Pris) - ((Ant * Pris) / 100) * Rabatt)
+                                HonMva = HonMva + ((Ant * Pris) - ((Ant * Pris) / 100) * LinjeRabatt)
                             Else
                                 HonMva = HonMva + rs1.Fields("Hon").Value
                             End If
                         Else
                             If rs1.Fields("Rabatt").Value > 0 Then
-                                HonNetto = HonNetto + ((Ant * Pris) - ((Ant * Pris) / 100) * Rabatt)
+                                HonNetto = HonNetto + ((Ant * Pris) - ((Ant * Pris) / 100) * LinjeRabatt)
                             Else
                                 HonNetto = HonNetto + rs1.Fields("Hon").Value
                             End If
@@ -830,6 +843,7 @@ Public Class frm_Ordre
                     rs1.MoveNext()
                 Loop
             End If
+            rs1.Close()
             txtNetto.Text = HonMva + HonNetto
             txtRabatt.Text = RabattBel
             ' VAT is a percentage of the VAT-liable sum only. For example, HonMva 900 at a rate of
