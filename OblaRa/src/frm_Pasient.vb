@@ -47,6 +47,7 @@ Public Class frm_Pasient
    End Sub
 
    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+      rs.Close()
       Close()
    End Sub
 
@@ -95,8 +96,14 @@ Public Class frm_Pasient
          rs.Fields("Post").Value = IIf(txtPost.Text = "", "", txtPost.Text)
          rs.Fields("Sluttet").Value = chkSluttet.Checked
 
-         rs.Update()
-         LabCon.CommitTrans()
+         Try
+            rs.Update()
+            LabCon.CommitTrans()
+         Catch
+            rs.CancelUpdate()
+            LabCon.RollbackTrans()
+            Throw
+         End Try
 
          If FraOrdre Then
             ' Read after Update so a newly added row's ID is available. It is passed on through
@@ -105,6 +112,7 @@ Public Class frm_Pasient
          End If
       End If
 
+      rs.Close()
       Close()
 
    End Sub
