@@ -62,7 +62,7 @@ Public Class frm_PasientSok
         row = Grid.GetRowData(Grid.Row)
 
         txtID.Text = row.Value(1)
-        If txtID.Text > 0 Then
+        If Err.Number = 0 AndAlso txtID.Text > 0 Then
             SokPasID = CLng(txtID.Text)
             Me.Close()
         End If
