@@ -32,6 +32,7 @@ Public Class frm_PasientVelg
         Dim fPas As New frm_Pasient
         fPas.ID = 0
         fPas.ShowDialog()
+        fPas.Dispose()
 
         ' Rebinding reruns the full list, so a patient added in frm_Pasient shows up.
         Grid.HoldFields()
