@@ -14,14 +14,15 @@ Friend Class frm_Password
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         On Error GoTo Feil
         Dim tmpPW As Object
+        Dim inTrans As Boolean
 
         tmpPW = ""
 
-        If Len(OldPassword) Then _
-            tmpPW = oEncrypt.EncryptMD5(OldPassword)
+        If Len(txtPW(0).Text) Then _
+            tmpPW = oEncrypt.EncryptMD5(txtPW(0).Text)
 
         If Wkr.UserAccess > 0 Then
-            If txtPW(0).Text <> tmpPW Then
+            If tmpPW <> OldPassword Then
                 MsgBox("Gammelt passord er feil.", MsgBoxStyle.Exclamation)
                 txtPW(0).Focus()
                 Exit Sub
@@ -48,9 +49,11 @@ Friend Class frm_Password
             tmpPW = oEncrypt.EncryptMD5(txtPW(1).Text)
 
         LabCon.BeginTrans()
+        inTrans = True
         rs.Fields("Passord").Value = tmpPW
         rs.Update()
         LabCon.CommitTrans()
+        inTrans = False
         rs.Close()
         rs = Nothing
         MsgBox("Passord er byttet.", MsgBoxStyle.Information)
@@ -60,6 +63,19 @@ Friend Class frm_Password
 Feil:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
         Err.Clear()
+        If inTrans Then
+            On Error Resume Next
+            rs.CancelUpdate()
+            LabCon.RollbackTrans()
+            Err.Clear()
+        End If
+    End Sub
+
+    Private Sub frm_Password_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not rs Is Nothing Then
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+            rs = Nothing
+        End If
     End Sub
 
     Private Sub frm_Password_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -71,6 +87,8 @@ Feil:
 
         If rs.EOF Then
             MsgBox("Bruker finnes ikke.", MsgBoxStyle.Critical)
+            rs.Close()
+            rs = Nothing
             Me.Close()
             Exit Sub
         End If
