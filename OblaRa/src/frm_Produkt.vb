@@ -35,6 +35,7 @@ Public Class frm_Produkt
             rs.Update()
             ' The ID is read back only after Update, when the database has assigned it.
             ID = rs.Fields("ID").Value
+            rs.Close()
             rs = New ADODB.Recordset
             ' Reopening by ID makes rs point at the stored row, so later saves update it in place.
             rs.Open("Select * From Vare Where ID=" & ID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -172,6 +173,7 @@ Public Class frm_Produkt
                 tots3 = tots3 + IIf(IsDBNull(trs.Fields("Pris3").Value), 0, trs.Fields("Pris3").Value)
                 trs.MoveNext()
             End While
+            trs.Close()
             txtPris1.Text = VB6.Format(tots1, "Standard")
             txtPris2.Text = VB6.Format(tots2, "Standard")
             txtPris3.Text = VB6.Format(tots3, "Standard")
@@ -287,6 +289,7 @@ Public Class frm_Produkt
             End If
             Me.Close()
         End If
+        trs.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
