@@ -38,6 +38,7 @@ Public Class frm_ProduktProsedyre
 
         rsT = New ADODB.Recordset
         ' This query serves only to get an updatable recordset on lnkVarePros for AddNew.
+        Try
         rsT.Open("Select * From lnkVarePros Where ID=0", mod_Main.ConStr, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rsT.AddNew()
         rsT.Fields("VareID").Value = VareID
@@ -55,10 +56,16 @@ Public Class frm_ProduktProsedyre
         Else
             Prio = 1
         End If
+        rs2.Close()
         rsT.Fields("Prioritet").Value = Prio
 
         rsT.Update()
-        rsT.Close()
+        Finally
+            If rsT.State = ADODB.ObjectStateEnum.adStateOpen Then
+                If rsT.EditMode <> ADODB.EditModeEnum.adEditNone Then rsT.CancelUpdate()
+                rsT.Close()
+            End If
+        End Try
         Me.Close()
     End Sub
 End Class
