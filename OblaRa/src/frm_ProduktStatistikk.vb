@@ -47,6 +47,7 @@ Public Class frm_ProduktStatistikk
 		r.Item("Tekst") = ""
 		dt.Rows.Add(r)
 
+		rsVare.Close()
 		rsVare = New ADODB.Recordset
 		rsVare.Open("Select * From Vare Order By VareNr, Tekst", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -74,6 +75,7 @@ Public Class frm_ProduktStatistikk
 		cboTilkunde.Items.Clear()
 
 		''Kundene i Kartoteket
+		rsVare.Close()
 		rsVare = New ADODB.Recordset
 		rsVare.Open("Select ID, KundeNr, Firma From Kontakt Order By KundeNr", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
@@ -96,6 +98,7 @@ Public Class frm_ProduktStatistikk
 
 		End If
 
+		rsVare.Close()
 
 	End Sub
 
@@ -116,6 +119,8 @@ Public Class frm_ProduktStatistikk
 			VareNavn = ""
 		End If
 
+		rs.Close()
+
 	End Function
 	Private Function VareNr(ByVal ID As Long) As String
 
@@ -131,6 +136,12 @@ Public Class frm_ProduktStatistikk
 			VareNr = ""
 		End If
 
+		rs.Close()
+
+	End Function
+
+	Private Function KundeFilter() As String
+		Return " AND (Journal.KID IN (SELECT ID FROM Kontakt WHERE KundeNr BETWEEN (SELECT KundeNr FROM Kontakt WHERE ID=?) AND (SELECT KundeNr FROM Kontakt WHERE ID=?)))"
 	End Function
 
 	Private Sub cboVFra_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboVFra.ValueChanged
@@ -181,7 +192,7 @@ Public Class frm_ProduktStatistikk
 					" FROM Vare INNER JOIN" & _
 					" Journal ON Vare.ID = Journal.VareID" & _
 					" WHERE (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " AND " & sqlDato(cboTil.Value) & ")" & _
-					" AND (Journal.KID BETWEEN " & cboFraKunde.Items(cboFraKunde.SelectedIndex).Value & " AND " & cboTilkunde.Items(cboTilkunde.SelectedIndex).Value & ")" & _
+					KundeFilter() & _
 					" GROUP BY Vare.ID, Vare.VareNr, Vare.Tekst" & _
 					" ORDER BY Vare.VareNr, Vare.Tekst"
 
@@ -191,7 +202,7 @@ Public Class frm_ProduktStatistikk
 					" FROM Vare INNER JOIN" & _
 					" Journal ON Vare.ID = Journal.VareID" & _
 					" WHERE (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " AND " & sqlDato(cboTil.Value) & ")" & _
-					" AND (Journal.KID BETWEEN " & cboFraKunde.Items(cboFraKunde.SelectedIndex).Value & " AND " & cboTilkunde.Items(cboTilkunde.SelectedIndex).Value & ")" & _
+					KundeFilter() & _
 					" GROUP BY Vare.ID, Vare.VareNr, Vare.Tekst" & _
 					" ORDER BY Vare.VareNr, Vare.Tekst"
 
@@ -201,7 +212,7 @@ Public Class frm_ProduktStatistikk
 					" FROM Vare INNER JOIN" & _
 					" Journal ON Vare.ID = Journal.VareID" & _
 					" WHERE (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " AND " & sqlDato(cboTil.Value) & ")" & _
-					" AND (Journal.KID BETWEEN " & cboFraKunde.Items(cboFraKunde.SelectedIndex).Value & " AND " & cboTilkunde.Items(cboTilkunde.SelectedIndex).Value & ")" & _
+					KundeFilter() & _
 					" GROUP BY Vare.ID, Vare.VareNr, Vare.Tekst" & _
 					" HAVING (Vare.VareNr BETWEEN N'" & Replace(txtFraNr.Text, "'", "''") & "' AND N'" & Replace(txtTilNr.Text, "'", "''") & "')" & _
 					" ORDER BY Vare.VareNr, Vare.Tekst"
@@ -211,7 +222,7 @@ Public Class frm_ProduktStatistikk
 				" FROM Vare INNER JOIN" & _
 				" Journal ON Vare.ID = Journal.VareID" & _
 				" WHERE (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " AND " & sqlDato(cboTil.Value) & ")" & _
-				" AND (Journal.KID BETWEEN " & cboFraKunde.Items(cboFraKunde.SelectedIndex).Value & " AND " & cboTilkunde.Items(cboTilkunde.SelectedIndex).Value & ")" & _
+				KundeFilter() & _
 				" GROUP BY Vare.ID, Vare.VareNr, Vare.Tekst" & _
 				" HAVING (Vare.VareNr BETWEEN N'" & Replace(txtFraNr.Text, "'", "''") & "' AND N'" & Replace(txtTilNr.Text, "'", "''") & "')" & _
 				" ORDER BY Vare.VareNr, Vare.Tekst"
@@ -223,7 +234,12 @@ Public Class frm_ProduktStatistikk
 
 			Dim r As New ADODB.Recordset()
 
-			r.Open(SQL, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+			Dim Cmd As New ADODB.Command
+			Cmd.ActiveConnection = LabCon
+			Cmd.CommandText = SQL
+			Cmd.Parameters.Append(Cmd.CreateParameter("FraKunde", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, cboFraKunde.Items(cboFraKunde.SelectedIndex).Value))
+			Cmd.Parameters.Append(Cmd.CreateParameter("TilKunde", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, cboTilkunde.Items(cboTilkunde.SelectedIndex).Value))
+			r.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
 			da = New OleDb.OleDbDataAdapter()
 			ds = New DataSet()
@@ -259,6 +275,17 @@ Public Class frm_ProduktStatistikk
 
 	End Sub
 
+	Private pSide As Integer
+
+	Private Sub pGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pGridPrint.BeginPrint
+		pSide = 0
+	End Sub
+
+	Private Sub pGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles pGridPrint.QueryPageSettings
+		pSide += 1
+		pGridPrint.PageFooterRight = "Side " & pSide
+	End Sub
+
 	Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
 
 		Dim grdExporter As New GridEXExporter
@@ -282,14 +309,16 @@ Public Class frm_ProduktStatistikk
 				' FileMode.Create overwrites an existing file with the same name.
 				Dim fs As New IO.FileStream(sfd.FileName, IO.FileMode.Create)
 
-				grdExporter.Export(fs)
-
-				fs.Close()
+				Try
+					grdExporter.Export(fs)
+				Finally
+					fs.Close()
+				End Try
 
 			End If
 
 		Catch ex As Exception
-
+			MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 		End Try
 
