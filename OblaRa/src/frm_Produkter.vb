@@ -20,6 +20,7 @@ Public Class frm_Produkter
          newProduct = New frm_Produkt
          newProduct.ID = txtID.Text
          newProduct.ShowDialog()
+         newProduct.Dispose()
          txtID.Text = 0
          HentData()
       End If
@@ -32,6 +33,7 @@ Public Class frm_Produkter
       ' ID 0 opens the product form for a new product.
       newProduct.ID = 0
       newProduct.ShowDialog()
+      newProduct.Dispose()
       txtID.Text = 0
       HentData()
    End Sub
@@ -55,6 +57,7 @@ Public Class frm_Produkter
          newProduct = New frm_Produkt
          newProduct.ID = 0
          newProduct.ShowDialog()
+         newProduct.Dispose()
          txtID.Text = 0
          HentData()
       ElseIf e.Tool.Key = "Endre produkt" Then
@@ -64,6 +67,7 @@ Public Class frm_Produkter
             newProduct = New frm_Produkt
             newProduct.ID = txtID.Text
             newProduct.ShowDialog()
+            newProduct.Dispose()
             txtID.Text = 0
             HentData()
          End If
@@ -108,15 +112,19 @@ Public Class frm_Produkter
       Dim myGroup As GridEXSelectedItem
       Dim newProduct As frm_Produkt
 
-      ' Errors are skipped, and txtID keeps the last opened ID afterwards.
-      On Error Resume Next
+      ' Errors are shown to the user, and txtID keeps the last opened ID afterwards.
+      On Error GoTo VisFeil
       For Each myGroup In pGrid.SelectedItems
          txtID.Text = myGroup.GetRow.Cells(0).Value
          newProduct = New frm_Produkt
          newProduct.ID = txtID.Text
          newProduct.ShowDialog()
+         newProduct.Dispose()
          HentData()
       Next
+      Exit Sub
+VisFeil:
+      MessageBox.Show(Err.Description, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
    End Sub
 
    Private Sub HentData()
