@@ -128,6 +128,7 @@ Public Class frm_Saldo
         Else
             sGrid.DataSource = ""
         End If
+        rs.Close()
     End Sub
     ''' <summary>
     ''' Opening balance for one customer: the sum of Hon on undeleted journal postings with the
@@ -166,6 +167,7 @@ Public Class frm_Saldo
             IB = 0.0
 
         End If
+        rs.Close()
         GetIB = IB
     End Function
     ''' <summary>
@@ -232,6 +234,7 @@ Public Class frm_Saldo
             BEV = BEV + IIf(IsNumeric(rs.Fields("Hon").Value), rs.Fields("Hon").Value, 0)
             rs.MoveNext()
         Loop
+        rs.Close()
         GetBev = BEV
     End Function
 
