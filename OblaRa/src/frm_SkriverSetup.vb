@@ -135,10 +135,10 @@ PROC_ERR:
                                 SaveSetting(AppName, GetRegName(Y), "PaperBin", 0)
                                 ' Takes the first paper whose text contains A4, ignoring case. If
                                 ' none matches, PaperSize is not written and later reads as 0.
-                                For intCounter As Integer = 0 To cboArk.Items.Count - 1
+                                For intCounter As Integer = 0 To If(IsNothing(Ark), -1, UBound(Ark))
                                     'Find value by using Instr command.
-                                    If InStr(cboArk.Items(intCounter).Text, "A4", CompareMethod.Text) Then
-                                        SaveSetting(AppName, GetRegName(Y), "PaperSize", cboArk.Items(intCounter).Value)
+                                    If Ark(intCounter).ID = Skrivere(x).ID AndAlso InStr(Ark(intCounter).Navn, "A4", CompareMethod.Text) Then
+                                        SaveSetting(AppName, GetRegName(Y), "PaperSize", Ark(intCounter).Nr)
                                         Exit For
                                     End If
                                 Next
@@ -167,11 +167,10 @@ PROC_ERR:
 
     Private Sub cboSkriver_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSkriver.Leave
         On Error GoTo PROC_ERR
-        ' Saves only a name that matches an installed printer's DeviceName. With fewer than two
-        ' list items the loop body never runs.
-        For x As Integer = 1 To cboSkriver.Items.Count - 1
+        ' Saves only a name that matches an installed printer's DeviceName and a list item.
+        For x As Integer = 0 To cboSkriver.Items.Count - 1
             For Each Item As Printer In Printers
-                If Item.DeviceName = cboSkriver.Text Then
+                If Item.DeviceName = cboSkriver.Text AndAlso cboSkriver.Items(x).Text = cboSkriver.Text Then
                     SaveSetting(AppName, strKey, "PrinterName", cboSkriver.Text)
                     Exit For
                 End If
