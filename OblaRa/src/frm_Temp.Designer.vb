@@ -24,6 +24,7 @@ Partial Class frm_Temp
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Temp))
         Me.Axctl_Tenner1 = New AxTechTeethctrl.Axctl_Tenner
+        Me.Button1 = New System.Windows.Forms.Button
         CType(Me.Axctl_Tenner1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -36,9 +37,17 @@ Partial Class frm_Temp
         Me.Axctl_Tenner1.Size = New System.Drawing.Size(565, 176)
         Me.Axctl_Tenner1.TabIndex = 0
         '
+        'Button1
+        '
+        Me.Button1.Name = "Button1"
+        Me.Button1.TabIndex = 1
+        Me.Button1.Text = "Button1"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
         'frm_Temp
         '
         Me.ClientSize = New System.Drawing.Size(836, 558)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Axctl_Tenner1)
         Me.Name = "frm_Temp"
         CType(Me.Axctl_Tenner1, System.ComponentModel.ISupportInitialize).EndInit()
