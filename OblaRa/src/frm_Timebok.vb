@@ -61,6 +61,7 @@ Public Class frm_Timebok
                 rs.MoveNext()
             Loop
         End If
+        rs.Close()
 
         ' If no entry matches Wkr.ID, the selection stays on "<Alle>".
         cboBeh.SelectedIndex = 0
@@ -113,6 +114,7 @@ Public Class frm_Timebok
         ' Only a lower date bound is set. Rows after the last visible day are dropped by
         ' HarKolonne, so that check must stay.
         SQL = SQL & " AND Dato >=" & sqlDato(StartDato) & " Order By Dato;"
+        If Not rsTid Is Nothing AndAlso rsTid.State = ADODB.ObjectStateEnum.adStateOpen Then rsTid.Close()
         rsTid = New ADODB.Recordset
         rsTid.Open(SQL, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
