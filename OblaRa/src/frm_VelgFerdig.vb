@@ -62,6 +62,7 @@ Public Class frm_VelgFerdig
             Me.Kal.Dates.Add(Me.cboDato.Value)
             Me.Kal.Appointments.Clear()
         End If
+        rs.Close()
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
