@@ -35,6 +35,7 @@ Friend Class frm_rptArbeidAnsatt
 			cbo.Items.Add(New VB6.ListBoxItem(rs.Fields("Navn").Value, rs.Fields("ID").Value))
 			rs.MoveNext()
 		Loop 
+		rs.Close()
 		
 		cbo.SelectedIndex = 0
 		
