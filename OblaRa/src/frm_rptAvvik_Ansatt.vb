@@ -19,6 +19,7 @@ Public Class frm_rptAvvik_Ansatt
             cbo.Items.Add(New VB6.ListBoxItem(rs.Fields("Navn").Value, rs.Fields("ID").Value))
             rs.MoveNext()
         Loop
+        rs.Close()
 
         cbo.SelectedIndex = 0
     End Sub
