@@ -21,6 +21,7 @@ Public Class frm_rptAvvik_Avvik
             cbo.Items.Add(New VB6.ListBoxItem(rs.Fields("Tekst").Value, rs.Fields("ID").Value))
             Call rs.MoveNext()
         Loop
+        rs.Close()
         ' Keeps SelectedIndex off -1, so GetItemData in cmdOK_Click always finds an item.
         cbo.SelectedIndex = 0
 
