@@ -20,6 +20,7 @@ Public Class frm_rptAvvik_Kunde
                                     rs.Fields("ID").Value))
             rs.MoveNext()
         End While
+        rs.Close()
 
         ' Starts on <Alle>.
         cbo.SelectedIndex = 0
@@ -28,6 +29,7 @@ Public Class frm_rptAvvik_Kunde
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
+        If cbo.SelectedIndex < 0 Then Exit Sub
         Me.Hide()
         Cursor.Current = Cursors.WaitCursor
         ' Passes the Kontakt ID held with the selected entry, or 0 for <Alle>.
