@@ -34,6 +34,7 @@ Partial Friend Class frm_rptFaktKunde
 
         rs.Open("Select ID, Navn From Worker Order By Navn", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, _
                 ADODB.LockTypeEnum.adLockOptimistic)
+        rs.Close()
 
     End Sub
 End Class
