@@ -8,10 +8,10 @@ Module mod_Batch
     ''' </summary>
     Public Function GetOpenBatch(ByVal MatrID As Long) As String
         Dim sRes As String = ""
+        Dim repRes As New ADODB.Recordset
         Try
 
             Dim sSQL As String
-            Dim repRes As New ADODB.Recordset
             ' Ordering by opening date makes the first row the oldest matching batch when several
             ' exist.
             sSQL = "Select * From VareMatrBatch Where MatrTypeID =" & MatrID & " And Status=2 Order by AapnetDato"
@@ -31,6 +31,8 @@ Module mod_Batch
             End With
         Catch ex As Exception
             sRes = ""
+        Finally
+            If repRes.State = ObjectStateEnum.adStateOpen Then repRes.Close()
         End Try
 
         GetOpenBatch = sRes
@@ -42,16 +44,16 @@ Module mod_Batch
     ''' </summary>
     Public Function GetOpenBatchID(ByVal MatrID As Long) As Long
         Dim sRes As String = ""
+        Dim repRes As New ADODB.Recordset
         Try
 
             Dim sSQL As String
-            Dim repRes As New ADODB.Recordset
             sSQL = "Select * From VareMatrBatch Where MatrTypeID =" & MatrID & " And Status=2 Order by AapnetDato"
 
             Call repRes.Open(sSQL, LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
             With repRes
                 If Not .EOF Then
-                    If Not IsDBNull(repRes.Fields("BatchTekst").Value) Then
+                    If Not IsDBNull(repRes.Fields("ID").Value) Then
                         sRes = BStr(repRes.Fields("ID").Value)
                     Else
                         sRes = 0
@@ -63,6 +65,8 @@ Module mod_Batch
             End With
         Catch ex As Exception
             sRes = 0
+        Finally
+            If repRes.State = ObjectStateEnum.adStateOpen Then repRes.Close()
         End Try
 
         GetOpenBatchID = sRes
