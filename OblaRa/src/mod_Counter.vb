@@ -222,6 +222,7 @@ Module mod_Counter
             ' If the highest stored customer number is 1523, this returns 1524.
             NesteKundeNr = BNum(rs.Fields("MaxOfKundeNr").Value) + 1
         End If
+        rs.Close()
     End Function
 
 End Module
