@@ -46,6 +46,8 @@ Partial Module mod_CreateDB_ADO
         CreateTable_VareGruppe(Cat)
         CreateTable_Worker(Cat)
 
+        Cat.ActiveConnection.Close()
+
     End Sub
 
     Public Sub CreateTable_Avdeling(ByVal Cat As ADOX.Catalog)

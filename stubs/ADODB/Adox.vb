@@ -21,6 +21,12 @@ Namespace ADOX
         Friend Cn As ADODB.Connection
         Public ReadOnly Property Tables As Tables
 
+        Public ReadOnly Property ActiveConnection As ADODB.Connection
+            Get
+                Return Cn
+            End Get
+        End Property
+
         Public Sub New()
             Tables = New Tables(Me)
         End Sub
