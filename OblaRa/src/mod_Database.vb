@@ -162,7 +162,7 @@ Module mod_Database
 #Region "Oppdater databasen"
     Private Sub Sub_005()
 
-        ' An error stops the loop without a message, and StartBase still records version 5.
+        ' An error stops the loop and is passed on, so StartBase does not record version 5.
         Try
             Dim rs As New ADODB.Recordset
             rs.Open("Select * From Kontakt Order By ID", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -186,7 +186,7 @@ Module mod_Database
                 rs.MoveNext()
             Loop
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -285,6 +285,7 @@ Module mod_Database
 
     Private Sub Sub_011()
 
+        LabCon.BeginTrans()
         Try
             Dim rs As New ADODB.Recordset
             ' This filter lets through every row with a non-null NotaTekst. The Len check below
@@ -311,8 +312,10 @@ Module mod_Database
 
 
         Catch ex As Exception
-
+            LabCon.RollbackTrans()
+            Throw
         End Try
+        LabCon.CommitTrans()
     End Sub
 
     Public Sub OppdaterPostnr(Optional ByVal _auto As Boolean = True)
@@ -349,16 +352,18 @@ Module mod_Database
                     rsOpt.MoveNext()
                 End While
 
-                Application.UseWaitCursor = False
-                Application.DoEvents()
-                ' The message is shown only when the update is started with _auto = False.
-                If _auto = False Then MessageBox.Show("Oppdatering av postnr register ferdig", "Oppdater", MessageBoxButtons.OK)
-
             End If
+
+            Application.UseWaitCursor = False
+            Application.DoEvents()
+            ' The message is shown only when the update is started with _auto = False.
+            If _auto = False Then MessageBox.Show("Oppdatering av postnr register ferdig", "Oppdater", MessageBoxButtons.OK)
 
         Catch ex As Exception
             Application.UseWaitCursor = False
             Application.DoEvents()
+            If _auto Then Throw
+            MessageBox.Show(ex.Message, "Oppdater", MessageBoxButtons.OK)
         End Try
     End Sub
 
