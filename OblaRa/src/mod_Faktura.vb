@@ -257,7 +257,7 @@ Module mod_Faktura
     Function strzero(ByVal tall As Double, ByVal lengde As Integer, ByVal desimaler As Integer) As String
         Dim wHeltall, wDesimal As Long
         Dim i As Integer
-        Dim ddesimal As Long
+        Dim ddesimal As String
         Dim blank As String = ""
         Dim retStr As String = ""
         For i = 1 To lengde
@@ -268,9 +268,9 @@ Module mod_Faktura
             tall = 0.0
         End If
 
-        wHeltall = tall
-        wDesimal = Mid(CStr(tall - wHeltall), 3)
-        wDesimal = Left(CStr(wDesimal) & blank, desimaler)
+        wHeltall = Fix(tall)
+        wDesimal = Val(Mid(CStr(tall - wHeltall), 3))
+        wDesimal = Val(Left(CStr(wDesimal) & blank, desimaler))
         If desimaler = 0 Then
             blank = Right(blank & CStr(wHeltall), lengde - desimaler)
         Else
@@ -426,26 +426,33 @@ Module mod_Faktura
             If rst.Fields("RabSamle").Value <> 0 Then
                 If Hon >= rst.Fields("Rabmin1").Value And Hon <= rst.Fields("Rabmax1").Value Then
                     FinnKundeRabatt = rst.Fields("Rabatt1").Value
+                    rst.Close()
                     Exit Function
                 ElseIf Hon >= rst.Fields("Rabmin2").Value And Hon <= rst.Fields("Rabmax2").Value Then
                     FinnKundeRabatt = rst.Fields("Rabatt2").Value
+                    rst.Close()
                     Exit Function
                 ElseIf Hon >= rst.Fields("Rabmin3").Value And Hon <= rst.Fields("Rabmax3").Value Then
                     FinnKundeRabatt = rst.Fields("Rabatt3").Value
+                    rst.Close()
                     Exit Function
                 ElseIf Hon >= rst.Fields("Rabmin4").Value And Hon <= rst.Fields("Rabmax4").Value Then
                     FinnKundeRabatt = rst.Fields("Rabatt4").Value
+                    rst.Close()
                     Exit Function
                 ElseIf Hon >= rst.Fields("Rabmin5").Value And Hon <= rst.Fields("Rabmax5").Value Then
                     FinnKundeRabatt = rst.Fields("Rabatt5").Value
+                    rst.Close()
                     Exit Function
                 End If
                 rst.Close()
             Else
                 FinnKundeRabatt = 0.0
+                rst.Close()
             End If
         Else
             FinnKundeRabatt = 0.0
+            rst.Close()
         End If
     End Function
 
