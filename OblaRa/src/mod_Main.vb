@@ -156,6 +156,7 @@ Module mod_Main
         Else
             FinnPostSted = ""
         End If
+        RsPostSted.Close()
     End Function
 
     ''' <summary>
@@ -172,6 +173,7 @@ Module mod_Main
         Else
             FinnNesteNr = 0
         End If
+        RsNeste.Close()
     End Function
 
     ''' <summary>
@@ -192,6 +194,7 @@ Module mod_Main
                 Rs.Fields("Knapp").Value = i
                 Rs.Update()
             End If
+            Rs.Close()
         Next
         Rs = Nothing
     End Sub
@@ -424,6 +427,7 @@ L0:
         RsCheck = New ADODB.Recordset
         RsCheck.Open("Select * From PostNr", LabCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockOptimistic)
         If RsCheck.EOF Then FirstTime = True
+        RsCheck.Close()
 
         If FirstTime Then
             MsgBox("Programmet vil nå oppdatere databasen med en del faste data." & vbCrLf & vbCrLf & "Dette kan ta litt tid.", MsgBoxStyle.Information)
