@@ -70,7 +70,7 @@ Module mod_Options
     ''' straight to the file name, so it must end with a path separator.
     ''' </summary>
     Public Sub StartOptions()
-        On Error Resume Next
+        On Error GoTo 0
         OptCon = New ADODB.Connection
         OptCon.ConnectionString = "Provider=MSDataShape;Data Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path() & "Options.mdb;Persist Security Info=False"
         OptCon.Open()
