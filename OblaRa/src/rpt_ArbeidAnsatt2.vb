@@ -280,7 +280,7 @@ Public Class rpt_ArbeidAnsatt2
         kilde.ConnectionString = ConStr
         ' Only work codes 110000 and 120000 for the employee in WID are listed, sorted by text;
         ' Between keeps entries dated on both Fra and Til.
-        kilde.SQL = "SELECT Journal.JobbNr, Journal.Dato, Journal.Ant, Journal.Tekst AS Tekst FROM Journal WHERE (((Journal.Kode)=110000 Or (Journal.Kode)=120000) AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.WID)= " & WID & ")) ORDER BY Journal.Tekst;"
+        kilde.SQL = "SELECT Journal.JobbNr, Journal.Dato, Journal.Ant, Journal.Tekst AS Tekst, Journal.Tekst AS Gruppe FROM Journal WHERE (((Journal.Kode)=110000 Or (Journal.Kode)=120000) AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.WID)= " & WID & ")) ORDER BY Journal.Tekst;"
         Me.DataSource = kilde
     End Sub
 
