@@ -37,9 +37,9 @@ ErrorHandler:
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
-        ' Line sum is quantity times price, read back from the formatted text boxes; for example 3
-        ' × 125.50 gives 376.50.
-        txtSum.Text = Format(BNum(txtSumOfAnt.Text) * BNum(txtSumOfHon.Text), "Fixed")
+        ' Line sum is the group's summed Hon, since each entry's Hon already holds its quantity
+        ' times price; for example 3 × 125.50 gives 376.50.
+        txtSum.Text = Format(BNum(txtSumOfHon.Value), "Fixed")
         ' The total adds the two-decimal text just shown, so it matches the sum of the printed
         ' lines.
         TotalSum = TotalSum + BNum(txtSum.Text)
