@@ -625,7 +625,7 @@ Public Class rpt_AvviksKort
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' Advances one Avvik row per detail section; the EOF check keeps MoveNext from running
         ' past the last row, which ADO rejects with an error.
-        If rs.EOF = False Then
+        If rs IsNot Nothing AndAlso rs.EOF = False Then
             rs.MoveNext()
             Application.DoEvents()
         End If
@@ -652,6 +652,7 @@ Public Class rpt_AvviksKort
         End If
 
         'Detalj Avvik
+        rs.Close()
         rs = New ADODB.Recordset
         rs.Open("Select * From Avvik Where TSkjemaID=" & TSkjemaID & " Order By ID;", LabCon, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Exit Sub
