@@ -916,10 +916,13 @@ Public Class rpt_Avvikskort2
 
             ' Order number, work, dentist and patient come from the TSkjema row. Everything below
             ' comes from the Avvik row.
-            txtNotaNr.Text = BStr(Rst2.Fields("JobbNr").Value)
-            txtArbeid.Text = BStr(Rst2.Fields("Arbeid").Value)
-            txtTannlege.Text = Kunde.KundeNavnAvID(Rst2.Fields("KID").Value)
-            txtPasient.Text = BStr(Rst2.Fields("PasNavn").Value)
+            If Not Rst2.EOF Then
+                txtNotaNr.Text = BStr(Rst2.Fields("JobbNr").Value)
+                txtArbeid.Text = BStr(Rst2.Fields("Arbeid").Value)
+                txtTannlege.Text = Kunde.KundeNavnAvID(Rst2.Fields("KID").Value)
+                txtPasient.Text = BStr(Rst2.Fields("PasNavn").Value)
+            End If
+            Rst2.Close()
             txtBeh.Text = Wkr.NavnAvID(Rst.Fields("WID").Value)
             txtAvdeling.Text = Wkr.AvdNavnAvID(Rst.Fields("AvdelingID").Value)
             txtDato.Text = dFormat(Rst.Fields("Dato").Value)
@@ -987,6 +990,7 @@ Public Class rpt_Avvikskort2
                 optNei.Checked = False
             End If
         End If
+        Rst.Close()
 
     End Sub
 
