@@ -53,7 +53,7 @@ ErrorHandler:
         ' Each Detail format takes one row and advances the cursor; at EOF the text boxes keep
         ' their previous values.
         If Not rs.EOF Then
-            txtTid.Text = Format(rs("Fra").Value, "hh:nn")
+            txtTid.Text = Format(rs("Fra").Value, "HH:mm")
             txtJobbnr.Text = BStr(rs("Jobbnr").Value)
             txtPasNr.Text = BStr(rs("PasNr").Value)
             txtPasNavn.Text = BStr(rs("PasNavn").Value)
