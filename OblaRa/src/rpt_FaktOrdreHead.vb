@@ -345,8 +345,8 @@ Public Class rpt_FaktOrdreHead
     Private Sub rpt_FaktOrdreHead_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
 
         Try 'Slett bildefil fra disk
-            ' Bitmap.FromFile keeps the file open while the image lives, so deletion can fail
-            ' here. The Try also covers an empty DiskFile when no logo was found.
+            ' The logo is copied when loaded, so the file is not held open here.
+            ' The Try also covers an empty DiskFile when no logo was found.
             Kill(DiskFile)
         Catch ex As Exception
             'Do Nothing
@@ -364,7 +364,9 @@ Public Class rpt_FaktOrdreHead
             ' With no logo, the text column moves to the logo's left edge (0) instead of leaving a
             ' 2.1 inch gap.
             If Len(DiskFile) > 0 Then
-                Me.imgLogo.Image = System.Drawing.Bitmap.FromFile(DiskFile)
+                Using bmp As System.Drawing.Image = System.Drawing.Bitmap.FromFile(DiskFile)
+                    Me.imgLogo.Image = New System.Drawing.Bitmap(bmp)
+                End Using
             Else
                 imgLogo.Visible = False
                 C1.Left = imgLogo.Left
@@ -447,6 +449,7 @@ Public Class rpt_FaktOrdreHead
                 C5.Text = C6.Text
                 C6.Text = ""
             End If
+            Rs.Close()
             Rs = New ADODB.Recordset
             ' KID picks the contact row and must be set before the report runs.
             Rs.Open("Select * From Kontakt Where ID=" & KID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -504,6 +507,7 @@ Public Class rpt_FaktOrdreHead
 
             End If
         End If
+        Rs.Close()
 
     End Sub
 End Class
