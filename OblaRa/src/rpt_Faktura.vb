@@ -1146,8 +1146,8 @@ Public Class rpt_Faktura
                 End If
             End If
         End If
-        ' A discount of zero or less is blanked so the column stays empty. Any positive discount
-        ' switches on the discount heading at report end.
+        ' A discount of zero or less is blanked so the column stays empty. The discount heading
+        ' is switched on in ReportStart when any line has a positive discount.
         If BNum(txtRabatt.Text) > 0 Then
             HarRabatt = True
         Else
@@ -1217,6 +1217,7 @@ Feil:
         Else
             FaktHon = 0
         End If
+        rs.Close()
         rs = New ADODB.Recordset
         rs.Open("Select ID, KID From Faktura Where ID=" & FaktID, _
             LabCon, ADODB.CursorTypeEnum.adOpenKeyset, _
@@ -1226,6 +1227,12 @@ Feil:
         Else
             KID = 0
         End If
+        rs.Close()
+        rs = rsAvID("SELECT Count(*) AS AntRab FROM Journal WHERE Journal.FaktID=?" & _
+                " AND Journal.Rabatt > 0 AND (Journal.Kode=" & oKodeVare & " OR Journal.Kode=" & oKodeRab & ")", FaktID)
+        If rs.EOF = False Then HarRabatt = (CLng(rs.Fields("AntRab").Value) > 0)
+        rs.Close()
+        lblRab.Visible = HarRabatt
         If FaktHon <> 0 Then RabPro = 0
 
         C12.Text = BStr(Firm.Navn)
@@ -1235,12 +1242,11 @@ Feil:
 
         ds.ConnectionString = ConStr
         ' GroupHeader1 starts a new group whenever JobbNr changes from one row to the next.
-        ' Because rows are ordered by Journal.ID first, an order whose lines are not consecutive
-        ' prints as several groups.
+        ' Rows are ordered by JobbNr first, so all lines of one order stay together in one group.
         ds.SQL = "SELECT Journal.ID AS JournalID, Kontakt.KundeNr, Kontakt.Firma, Kontakt.Adr1, Kontakt.Adr2, Kontakt.Post, PostNr.Poststedsnavn, TSkjema.PasNavn, Journal.VareNr, Journal.Batch, Journal.Tekst, Journal.Ant, Journal.Pris, Journal.Hon, Journal.Rabatt, Journal.Mva, Faktura.ID, Faktura.Nr, Faktura.Dato, Faktura.Forfall, Faktura.Ocr, Journal.Kode, Journal.FaktID, TSkjema.JobbNr" & _
         " FROM PostNr INNER JOIN Kontakt INNER JOIN Faktura INNER JOIN Journal ON Faktura.ID = Journal.FaktID ON Kontakt.ID = Faktura.KID ON PostNr.Postnr = Kontakt.Post INNER JOIN TSkjema ON Journal.TSkjemaID = TSkjema.ID" & _
         " WHERE (Journal.Kode = " & oKodeVare & " OR Journal.Kode = " & oKodeRab & ") AND (Journal.FaktID = " & FaktID & ")" & _
-        " ORDER BY Journal.ID, TSkjema.JobbNr"
+        " ORDER BY TSkjema.JobbNr, Journal.ID"
 
         DataSource = ds
     End Sub
