@@ -17,7 +17,9 @@ Public Class rpt_FirmaInfo
 
         ' An empty path leaves the logo blank.
         If Len(Diskfile) > 0 Then
-            imgLogo.Image = Image.FromFile(Diskfile)
+            Using tmpLogo As Image = Image.FromFile(Diskfile)
+                imgLogo.Image = New Bitmap(tmpLogo)
+            End Using
         End If
 
         Rs = New Recordset
@@ -60,5 +62,6 @@ Public Class rpt_FirmaInfo
             End If
             C5.Text = Str
         End If
+        Rs.Close()
     End Sub
 End Class
