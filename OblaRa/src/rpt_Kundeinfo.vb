@@ -251,6 +251,8 @@ Public Class rpt_Kundeinfo
 Feil:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
         Err.Clear()
+        If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        rs = Nothing
 
     End Sub
 
