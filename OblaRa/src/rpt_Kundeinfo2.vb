@@ -53,5 +53,7 @@ feil:
         ' Lines filled before the error keep their text.
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
         Err.Clear()
+        If Not rs Is Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+        rs = Nothing
     End Sub
 End Class
