@@ -15,6 +15,7 @@ Partial Public Class rpt_Nota
         txtDato.Text = dFormat(Rs.Fields("Ferdig").Value)
         txtRef.Text = BStr(Rs.Fields("Referanse").Value)
         txtNo.Text = BStr(Rs.Fields("JobbNr").Value)
+        Rs.Close()
 
         txtKundenr.Text = Kunde.KundeNrAvTSkjemaID(TSkjemaID)
 
@@ -104,6 +105,8 @@ Partial Public Class rpt_Nota
             Label5.Visible = True
             TextBox3.Visible = True
             System.Windows.Forms.Application.DoEvents()
+        Else
+            TextBox3.Visible = False
         End If
 
         ' A line goes into exactly one of the two sums, depending on its VAT checkbox.
