@@ -224,6 +224,7 @@ Partial Public Class rpt_Nota
             ' forever.
             oRs.MoveNext()
         End While
+        oRs.Close()
     End Sub
 
 End Class
