@@ -62,7 +62,7 @@ Err_:
 
             rsLinje = New ADODB.Recordset
             rsLinje.Open("SELECT Count(Journal.TSkjemaID) AS CountOfTSkjemaID " & _
-            "From Journal WHERE (((Journal.Kode)=4000) AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.KID)=" & rsKunde.Fields("ID").Value & "));", _
+            "From Journal WHERE (((Journal.Kode)=4000) AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.KID)=" & rsKunde.Fields("ID").Value & ") AND ((Journal.Slettet)=0));", _
             LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLinje.EOF = False Then
                 txtArb.Text = Format(BNum(rsLinje.Fields("CountOfTSkjemaID").Value), "Fixed")
@@ -72,11 +72,12 @@ Err_:
             ' The "Fixed" text, such as "12.00", is converted back to a number when it is added to
             ' the total.
             SumSkjema = SumSkjema + txtArb.Text
+            rsLinje.Close()
 
             rsLinje = New ADODB.Recordset
             rsLinje.Open("SELECT Count(Avvik.Omgjoring) AS CountOfOmgjoring " & _
             "FROM Journal LEFT JOIN Avvik ON Journal.TSkjemaID = Avvik.TSkjemaID " & _
-            "WHERE (((Journal.Kode)=4000) AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.KID)=" & rsKunde.Fields("ID").Value & "));", _
+            "WHERE (((Journal.Kode)=4000) AND ((Journal.Dato) Between " & sqlDato(Fra) & " And " & sqlDato(Til) & ") AND ((Journal.KID)=" & rsKunde.Fields("ID").Value & ") AND ((Journal.Slettet)=0));", _
             LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLinje.EOF = False Then
                 txtOmg.Text = Format(BNum(rsLinje.Fields("CountOfOmgjoring").Value), "Fixed")
@@ -85,6 +86,7 @@ Err_:
             End If
 
             SumAvvik = SumAvvik + txtOmg.Text
+            rsLinje.Close()
             ' The percentage is set only when there are remakes. With 8 jobs and 2 remakes it is
             ' (100 / 8) * 2 = 25.00.
             If txtOmg.Text > 0 Then
