@@ -30,7 +30,7 @@ Public Class rpt_OrdreLevert
     Private Firma As DataDynamics.ActiveReports.TextBox
     ''' <summary>
     ''' Fra and Til must be set before the report runs. They set the title and the Ferdig range,
-    ''' from Fra 00:00:01 to Til 23:59:59.
+    ''' from Fra 00:00:00 to Til 23:59:59.
     ''' </summary>
     Public Fra As Date
     Public Til As Date
@@ -432,7 +432,7 @@ Public Class rpt_OrdreLevert
             & "TSkjema.PasNavn, SUM(Journal.Hon) AS SumOfHon " _
             & "FROM TSkjema LEFT OUTER JOIN Journal ON TSkjema.ID = Journal.TSkjemaID " _
             & "GROUP BY TSkjema.ID, TSkjema.JobbNr, TSkjema.Ferdig, CONVERT(nvarchar(4000), TSkjema.Arbeid), TSkjema.PasNavn, TSkjema.FaktID, Journal.Kode " _
-            & "HAVING (TSkjema.Ferdig BETWEEN " & sqlDatoTid(Fra & " 00:00:01") & " AND " & sqlDatoTid(Til & " 23:59:59") & ") " _
+            & "HAVING (TSkjema.Ferdig BETWEEN " & sqlDatoTid(Fra & " 00:00:00") & " AND " & sqlDatoTid(Til & " 23:59:59") & ") " _
             & "AND (TSkjema.FaktID > 0) AND (Journal.Kode = 4000) " _
             & "ORDER BY TSkjema.JobbNr"
         Me.DataSource = ds
