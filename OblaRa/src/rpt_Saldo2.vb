@@ -44,6 +44,12 @@ Public Class rpt_Saldo2
         End If
 
     End Sub
+    Private Sub rpt_Saldo2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If rs IsNot Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then
+            rs.Close()
+        End If
+        rs = Nothing
+    End Sub
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Dim KID As Long
         If Not rs.EOF Then
