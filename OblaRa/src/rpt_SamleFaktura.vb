@@ -39,7 +39,7 @@ Public Class rpt_SamleFaktura
         Dim rs As ADODB.Recordset
         Dim Akonto As Double
         Dim FantRabPro As Boolean = False
-        Dim RabPro As Integer
+        Dim RabPro As Single
         txtFakturaTekst.Text = Firm.FakturaTekst(Firm.ID)
         txtDekl.Text = Firm.Deklarasjon(Firm.ID)
         rs = New ADODB.Recordset
@@ -48,7 +48,7 @@ Public Class rpt_SamleFaktura
         ' found.
         While rs.EOF = False And FantRabPro = False
             If BNum(rs.Fields("RabPro").Value) > 0 Then
-                ' Assigning to the Integer local rounds a fractional percentage. This local hides
+                ' The Single local keeps a fractional percentage. This local hides
                 ' the Single field of the same name.
                 RabPro = BNum(rs.Fields("RabPro").Value)
                 FantRabPro = True
@@ -57,6 +57,7 @@ Public Class rpt_SamleFaktura
         End While
         KID = Kunde.KundeIDAvFaktID(FaktID)
         Akonto = 0
+        rs.Close()
         rs = New ADODB.Recordset
         ' Prepayments are the Journal rows with Kode 1030 and CodeX 1 for this invoice. A zero sum
         ' hides the line.
@@ -74,17 +75,18 @@ Public Class rpt_SamleFaktura
             txtAkonto.Visible = False
             txtAkonto.Text = "0"
         End If
+        rs.Close()
         rs = New ADODB.Recordset
         rs.Open("SELECT SUM(MvaHon) AS MvaHon, SUM(NonMvaHon) AS NonMvahon, SUM(MvaRabBel) AS MvaRabBel, SUM(NonMvaRabBel) AS NonMvaRabBel FROM SamleFaktura WHERE (FaktID = " & FaktID & ")", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
             txtNetto.Text = Format(BNum(rs.Fields("MvaHon").Value) + BNum(rs.Fields("NonMvaHon").Value), "Fixed")
-            ' Format returns text, and multiplying by -1 turns it back into a number, so the
-            ' two-decimal format is lost: 12.50 becomes -12.5.
-            txtMvaRabBel.Text = Format(BNum(rs.Fields("MvaRabBel").Value), "Fixed") * (-1)
-            txtNonMvaRabBel.Text = Format(BNum(rs.Fields("NonMvaRabBel").Value), "Fixed") * (-1)
+            ' The amount is negated before Format, so the
+            ' two-decimal format is kept: 12.50 becomes -12.50.
+            txtMvaRabBel.Text = Format(BNum(rs.Fields("MvaRabBel").Value) * (-1), "Fixed")
+            txtNonMvaRabBel.Text = Format(BNum(rs.Fields("NonMvaRabBel").Value) * (-1), "Fixed")
             txtRab.Text = Format((BNum(rs.Fields("MvaRabBel").Value) + BNum(rs.Fields("NonMvaRabBel").Value)) * (-1), "Fixed")
-            ' This is the VAT on the discount. Example: MvaRabBel 50 with MvaSats 25 gives -12.5.
-            txtMvaBel.Text = Format(BNum(rs.Fields("MvaRabBel").Value) / 100 * Firm.MvaSats, "Fixed") * (-1)
+            ' This is the VAT on the discount. Example: MvaRabBel 50 with MvaSats 25 gives -12.50.
+            txtMvaBel.Text = Format(BNum(rs.Fields("MvaRabBel").Value) / 100 * Firm.MvaSats * (-1), "Fixed")
             txtRabSum.Text = Format(BNum(txtMvaRabBel.Text) + BNum(txtNonMvaRabBel.Text) + BNum(txtMvaBel.Text), "Fixed")
             ' Both terms are negated and then subtracted, so RabSum and Akonto are added as they
             ' stand. TextBox4 is the group subtotal of TotalSum. Example: 1000 + (-62.50) + 0 =
@@ -123,6 +125,7 @@ Public Class rpt_SamleFaktura
             txtMvaBel.Visible = False
             txtRabSum.Visible = False
         End If
+        rs.Close()
         rs = New ADODB.Recordset
         ' Only the first fee row is used. There is no MoveNext.
         rs.Open("Select * From Journal Where FaktID=" & FaktID & " AND Kode=" & oKodeGebyr, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -138,6 +141,8 @@ Public Class rpt_SamleFaktura
                 txtGebyrBel.Visible = False
                 txtGebyrBel.Text = 0
                 txtGebyrNonMvaBel.Text = Format(BNum(rs.Fields("Hon").Value), "Fixed")
+                txtGebyrMvaBel.Text = Format(BNum(rs.Fields("MvaBel").Value), "Fixed")
+                txtGebyrSum.Text = Format(BNum(rs.Fields("Hon").Value) + BNum(rs.Fields("MvaBel").Value), "Fixed")
             Else
                 txtGebyrNonMvaBel.Visible = False
                 txtGebyrNonMvaBel.Text = 0
@@ -149,6 +154,7 @@ Public Class rpt_SamleFaktura
             TotalSum = TotalSum + BNum(rs.Fields("Hon").Value) + BNum(rs.Fields("MvaBel").Value)
             txtTotalsum.Text = Format(TotalSum, "Fixed")
         End If
+        rs.Close()
 
     End Sub
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
