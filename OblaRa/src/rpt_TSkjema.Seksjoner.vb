@@ -17,7 +17,7 @@ Partial Public Class rpt_TSkjema
         Rs = New ADODB.Recordset
         Rs.Open("Select TannMerk From TSkjema Where ID=" & CStr(TSkjemaID), LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' If no TSkjema row exists, no tooth images are changed.
-        If Rs.EOF = True Then Exit Sub
+        If Rs.EOF = True Then Rs.Close() : Exit Sub
         Pos = 1
         ' TannMerk holds one character per tooth, read by position: 1 to 4 fill Tann1_1 to
         ' Tann1_4, and 5 to 8 fill Tann2_1 to Tann2_4. Each character goes through CBool, so a
@@ -52,9 +52,11 @@ Partial Public Class rpt_TSkjema
         Pos = Pos + 1
         Tann2Valgt(3) = CBool(Mid(CStr(Rs.Fields("TannMerk").Value), Pos, 1))
         If Tann2Valgt(3) = True Then Tann2_4.Image = VB6.LoadResPicture(175, VB6.LoadResConstants.ResBitmap) Else Tann2_4.Image = VB6.LoadResPicture(171, VB6.LoadResConstants.ResBitmap)
+        Rs.Close()
         Exit Sub
 feil:
         Err.Clear()
+        If Not Rs Is Nothing AndAlso Rs.State = ObjectStateEnum.adStateOpen Then Rs.Close()
     End Sub
 
 
@@ -332,7 +334,7 @@ feil:
             intCount = intCount + 1
             If Suppress = False Then
                 Me.LayoutAction = LayoutAction.MoveLayout Or LayoutAction.NextRecord
-            ElseIf intCount = 4 Then
+            ElseIf intCount > 4 Then
                 Me.LayoutAction = LayoutAction.MoveLayout Or LayoutAction.NextRecord Or LayoutAction.PrintSection
             End If
         Loop
