@@ -83,6 +83,7 @@ ErrRutine:
             ' The sum is read back from the formatted text, so totals add the rounded two-decimal
             ' value: a sum of 12.345 shows as 12.35, and 12.35 is what gets added.
             kLev = txtLev.Text
+            rsLinje.Close()
 
             'Fakturert
             rsLinje = New ADODB.Recordset
@@ -96,6 +97,7 @@ ErrRutine:
                 txtFakt.Text = "0,00"
             End If
             kFakt = txtFakt.Text
+            rsLinje.Close()
 
             'Ikke fakt.
             rsLinje = New ADODB.Recordset
@@ -107,6 +109,7 @@ ErrRutine:
                 txtIFakt.Text = "0,00"
             End If
             kIFakt = txtIFakt.Text
+            rsLinje.Close()
 
 
             rsKunde.MoveNext()
