@@ -383,7 +383,8 @@ Public Class rpt_VareList
             ' Gruppe changes, so rows sharing a group must arrive next to each other.
             .SQL = "SELECT VGTekst.Tekst AS Gruppe, Vare.VareNr, Vare.Batch, Vare.Tekst, Vare.KostPris, Vare.Pris " & _
                    "FROM VGTekst INNER JOIN Vare ON VGTekst.ID = Vare.VareGruppeID " & _
-                   "GROUP BY VGTekst.Tekst, Vare.VareNr, Vare.Batch, Vare.Tekst, Vare.KostPris, Vare.Pris;"
+                   "GROUP BY VGTekst.Tekst, Vare.VareNr, Vare.Batch, Vare.Tekst, Vare.KostPris, Vare.Pris " & _
+                   "ORDER BY VGTekst.Tekst, Vare.VareNr, Vare.Batch, Vare.Tekst, Vare.KostPris, Vare.Pris;"
         End With
     End Sub
 End Class
