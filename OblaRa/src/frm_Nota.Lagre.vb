@@ -264,7 +264,12 @@ Partial Public Class frm_Nota
 
         ' The row update runs inside the transaction opened at the top, so both are committed
         ' together.
-        rsNota.Update()
+        Try
+            rsNota.Update()
+        Catch
+            LabCon.RollbackTrans()
+            Throw
+        End Try
         LabCon.CommitTrans()
         ' Runs after the commit so it reads the saved Ferdig and Ut values.
         Skjema.OppTimebok(ID)
