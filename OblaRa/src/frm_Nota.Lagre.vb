@@ -49,6 +49,7 @@ Partial Public Class frm_Nota
         bUpdateNotaoversikt = True
         ' Closing waits half a second on the UI thread.
         Threading.Thread.Sleep(500)
+        If rsNota IsNot Nothing AndAlso rsNota.State = ObjectStateEnum.adStateOpen Then rsNota.Close()
     End Sub
 
     ''' <summary>
@@ -65,6 +66,7 @@ Partial Public Class frm_Nota
             txtKNr.Text = rsKunde.Fields("KundeNr").Value
             If Not IsDBNull(rsKunde.Fields("Firma").Value) Then txtNavn.Text = rsKunde.Fields("Firma").Value
         End If
+        rsKunde.Close()
     End Sub
 
     ''' <summary>
@@ -81,6 +83,7 @@ Partial Public Class frm_Nota
             If Not IsDBNull(rsPas.Fields("Navn").Value) Then txtPasNavn.Text = rsPas.Fields("Navn").Value
         End If
         GettingData = False
+        rsPas.Close()
     End Sub
 
     ''' <summary>
@@ -101,6 +104,7 @@ Partial Public Class frm_Nota
         ' This needs at least one status row, since setting SelectedIndex 0 on an empty list
         ' throws.
         cboStatus.SelectedIndex = 0
+        rs.Close()
 
         cboAnsatt0.Items.Clear()
         cboAnsatt1.Items.Clear()
@@ -128,6 +132,7 @@ Partial Public Class frm_Nota
         cboAnsatt2.SelectedIndex = 0
         cboAnsatt3.SelectedIndex = 0
         cboAnsvarlig.SelectedIndex = 0
+        rs.Close()
 
         cboAvd0.Items.Clear()
         cboAvd1.Items.Clear()
@@ -185,6 +190,7 @@ Partial Public Class frm_Nota
                     rs1.MoveNext()
                 Loop
             End If
+            rs1.Close()
             txtNetto.Text = HonMva + HonNetto
             txtRabatt.Text = RabattBel
             ' VAT is a percentage of the VAT-liable sum only. For example, HonMva 900 at a rate of
@@ -237,6 +243,7 @@ Partial Public Class frm_Nota
         Else
             rsNota.Fields("Sum").Value = 0
         End If
+        rs1.Close()
         rsNota.Fields("Bok").Value = txtTimebok.Text
         rsNota.Fields("Arbeid").Value = BStr(txtArbBesk.Text)
         rsNota.Fields("PasNavn").Value = BStr(txtPasNavn.Text)
