@@ -167,6 +167,17 @@ ErrorHandler:
         End Select
     End Sub
 
+    Private kSide As Integer
+
+    Private Sub kGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles kGridPrint.BeginPrint
+        kSide = 0
+    End Sub
+
+    Private Sub kGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles kGridPrint.QueryPageSettings
+        kSide += 1
+        kGridPrint.PageFooterRight = "Side " & kSide
+    End Sub
+
     Private Sub cboKundeGruppe_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboKundeGruppe.SelectedIndexChanged
         ' Before the items exist there is no selected index for HentData to read item data from.
         If IsLoaded = True Then
