@@ -84,6 +84,17 @@ Public Class frm_Produkter
       End If
    End Sub
 
+   Private pSide As Integer
+
+   Private Sub pGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pGridPrint.BeginPrint
+      pSide = 0
+   End Sub
+
+   Private Sub pGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles pGridPrint.QueryPageSettings
+      pSide += 1
+      pGridPrint.PageFooterRight = "Side " & pSide
+   End Sub
+
    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
       If txtID.Text > 0 Then
          If MessageBox.Show("Ønsker du å slette dette produkt?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = System.Windows.Forms.DialogResult.Yes Then
