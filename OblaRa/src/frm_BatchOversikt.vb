@@ -269,4 +269,14 @@ Public Class frm_BatchOversikt
         txtBatch.Text = ""
     End Sub
 
+    Private bSide As Integer
+
+    Private Sub PrintGrid_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintGrid.BeginPrint
+        bSide = 0
+    End Sub
+
+    Private Sub PrintGrid_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintGrid.QueryPageSettings
+        bSide += 1
+        PrintGrid.PageFooterRight = "Side " & bSide
+    End Sub
 End Class
