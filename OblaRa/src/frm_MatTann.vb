@@ -232,4 +232,15 @@ L0:
         End If
         txtID.Text = 0
     End Sub
+
+	Private mSide As Integer
+
+	Private Sub mGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles mGridPrint.BeginPrint
+		mSide = 0
+	End Sub
+
+	Private Sub mGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles mGridPrint.QueryPageSettings
+		mSide += 1
+		mGridPrint.PageFooterRight = "Side " & mSide
+	End Sub
 End Class
