@@ -324,6 +324,30 @@ Public Class FakturaTests
         Assert.Equal(2.0, Tall("Select Count(*) From Journal Where Kode=100000 And Tekst Like 'Endret forfall%'"))
     End Sub
 
+    ''' <summary>On a reminded invoice Endre forfall compares with the reminder's due date, not the
+    ''' invoice's: a new date equal to Forfall is saved and logged with the date it replaces, and OK
+    ''' with the date unchanged logs nothing.</summary>
+    <Fact>
+    Sub EndreForfallPåPurretFakturaSammenlignerMedPurreforfallet()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim K As Integer = NyKunde(1000)
+        Dim P As Integer = Ny("Faktura", "KID", K, "Nr", 1, "Dato", Today, "Forfall", Today, "PurreForfall", Today.AddDays(10), "Status", 1, "Hon", 500, "RestBel", 500)
+        Dim Q As Integer = Ny("Faktura", "KID", K, "Nr", 2, "Dato", Today, "Forfall", Today, "PurreForfall", Today.AddDays(10), "Status", 1, "Hon", 500, "RestBel", 500)
+        Dim f As frm_Innbetaling = Innbetaling(K)
+        For Each ID As Integer In {P, Q}
+            Velg(f, f.iGrid, "ID", ID)
+            SvarNesteDialog(DialogResult.OK, Sub(d)
+                                                 If ID = P Then CType(d, frm_Innbetaling_Forfall).cboDato.Value = Today
+                                                 Kall(d, "cmdOK_Click", d, EventArgs.Empty)
+                                             End Sub)
+            Verktøy(f, f.Tbar, "Endre forfall")
+        Next
+        Assert.Equal(Today, Verdi("Select PurreForfall From Faktura Where ID=" & P))
+        Assert.Contains(dFormat(Today.AddDays(10)) & " til " & dFormat(Today), CStr(Verdi("Select Tekst From Journal Where Kode=100000 And FaktID=" & P)))
+        Assert.Null(Verdi("Select ID From Journal Where Tekst Like 'Endret forfall%' And FaktID=" & Q))
+    End Sub
+
     <Fact>
     Sub TapTapsførerRestenOgOrdrene()
         StartetDatabase()
@@ -465,6 +489,39 @@ Public Class FakturaTests
         Assert.Equal(400.0, R.Cells("Bank").Value)
         Assert.Equal(1112.5, R.Cells("Ute").Value)
         Assert.Equal(K, CInt(R.Cells("KID").Value))
+    End Sub
+
+    ''' <summary>Two customers with the same name get a row each, with their own totals.</summary>
+    <Fact>
+    Sub OmsetningsskjemaetSkillerKunderMedSammeNavn()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim A As Integer = NyKunde(1000), B As Integer = NyKunde(1001)
+        LabCon.Execute("Update Kontakt Set Firma='Tannlege Aas'")
+        NyOrdre(A, 1000)
+        NyOrdre(B, 1000)
+        Fakturer()
+        Dim f As New frm_Oms
+        f.Show(Hoved)
+        f.cboFra.Value = Today
+        f.cboTil.Value = Today
+        f.optVis1.Checked = True
+        Kall(f, "cmdHent_Click", f, EventArgs.Empty)
+        Dim Rader = Enumerable.Range(0, f.oGrid.RowCount).Select(Function(i) f.oGrid.GetRow(i)).Where(Function(R) R IsNot Nothing AndAlso R.Cells("Kunde").Value.Equals("Tannlege Aas"))
+        Assert.Equal({CDbl(A), CDbl(B)}, Rader.Select(Function(R) CDbl(R.Cells("KID").Value)).OrderBy(Function(x) x))
+        Assert.All(Rader, Sub(R) Assert.Equal(1250.0, R.Cells("FaktMva").Value))
+    End Sub
+
+    ''' <summary>A reminded invoice without a reminder due date is listed like the others.</summary>
+    <Fact>
+    Sub InnbetalingListerPurretFakturaUtenPurreforfall()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim K As Integer = NyKunde(1000)
+        Dim P As Integer = Ny("Faktura", "KID", K, "Nr", 1, "Dato", Today, "Forfall", Today, "Status", 1, "Hon", 500, "RestBel", 500)
+        Dim f As frm_Innbetaling = Innbetaling(K)
+        Assert.Equal(1, f.iGrid.RowCount)
+        Assert.Equal(CLng(P), f.iGrid.GetRow(0).Cells("ID").Value)
     End Sub
 
     <Fact>
