@@ -71,6 +71,26 @@ Public Class KomponentTests
         End Try
     End Sub
 
+    ''' <summary>The old text settings are converted per report: each report's Format from its own
+    ''' setting (Stående 1, Liggende 2).</summary>
+    <Fact>
+    Sub SkriveroppsettetGjørFormatTilTallForHverRapport()
+        Try
+            For Each S In {New With {.Rapport = "rptFaktura", .Format = "Liggende"}, New With {.Rapport = "rptStandard", .Format = "Stående"}}
+                SaveSetting(AppName, S.Rapport, "New", "False")
+                SaveSetting(AppName, S.Rapport, "Format", S.Format)
+            Next
+            Prn.UpdatePrinterReg()
+            Assert.Equal("2", GetSetting(AppName, "rptFaktura", "Format"))
+            Assert.Equal("1", GetSetting(AppName, "rptStandard", "Format"))
+        Finally
+            For Each Rapport As String In {"rptFaktura", "rptStandard"}
+                DeleteSetting(AppName, Rapport, "New")
+                DeleteSetting(AppName, Rapport, "Format")
+            Next
+        End Try
+    End Sub
+
     <Fact>
     Sub TannmerkerPåOrdrenVisesIgjenNårDenÅpnes()
         StartetDatabase()
