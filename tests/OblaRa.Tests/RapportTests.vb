@@ -127,6 +127,25 @@ Public Class RapportTests
         Assert.Contains(Format(5500, "#,##0.00"), Vist(0))
     End Sub
 
+    ''' <summary>An order finished at midnight on the period's first day belongs to the period.</summary>
+    <Fact>
+    Sub OrdreFerdigVedMidnattFørsteDagErMedIPerioden()
+        StartetDatabase()
+        Dim K As Integer = Kunde("Tannlege Aas", 1000)
+        For Each O In {New With {.Nr = 1, .Dager = -10, .Sum = 2500}, New With {.Nr = 2, .Dager = -4, .Sum = 3000}}
+            Dim ID As Integer = Ordre(K, 111111, O.Nr, Today.AddDays(O.Dager - 2), O.Sum, CInt(Ordrestatus.nFakturert))
+            LabCon.Execute("Update TSkjema Set FaktID=1 Where ID=" & ID)
+        Next
+        Dim Vist = Forhåndsvis(Sub()
+                                   Dim f As New frm_rptOrdreLevert
+                                   f.Show()
+                                   f.cboFra.Value = Today.AddDays(-10)
+                                   f.cmdOK.PerformClick()
+                               End Sub)
+        Assert.Contains("Pasient 1", Vist(0))
+        Assert.Contains(Format(5500, "#,##0.00"), Vist(0))
+    End Sub
+
     <Fact>
     Sub KontoutskriftViserKundensLinjerOgSaldo()
         StartetDatabase()
