@@ -45,6 +45,53 @@ Public Class BrukerTests
         End Try
     End Sub
 
+    ''' <summary>Editing a user without a new password keeps the stored password.</summary>
+    <Fact>
+    Sub EndretBrukerBeholderPassordet()
+        StartetDatabase()
+        Dim Kari As Integer = Ny("Worker", "ID", 222222, "Nr", "2", "FNavn", "Kari", "ENavn", "Nordmann", "Navn", "Kari Nordmann", "Passord", Hemmelig, "Access", 1, "Aktiv", True, "Grafikk", True)
+        Dim b As New frm_Bruker With {.ID = Kari}
+        b.Show()
+        b.txtGmlPassord.Text = "hemmelig"
+        b.txtStilling.Text = "Tekniker"
+        Kall(b, "btnOK_Click", b.btnOK, EventArgs.Empty)
+        Assert.Equal("Tekniker", Verdi("Select Stilling From Worker Where ID=" & Kari))
+        Assert.Equal(Hemmelig, Verdi("Select Passord From Worker Where ID=" & Kari))
+    End Sub
+
+    ''' <summary>A new user whose save was refused for a wrong old password is stored once when saved again.</summary>
+    <Fact>
+    Sub NyBrukerLagresÉnGangEtterAvvistLagring()
+        StartetDatabase()
+        Dim b As New frm_Bruker With {.ID = 0}
+        b.Show()
+        b.txtFNavn.Text = "Kari"
+        b.txtENavn.Text = "Nordmann"
+        b.txtPassord.Text = "hemmelig"
+        b.txtGjentaPassord.Text = "hemmelig"
+        b.txtGmlPassord.Text = "feil"
+        SvarNesteDialog(DialogResult.OK)
+        Kall(b, "btnOK_Click", b.btnOK, EventArgs.Empty)
+        b.txtGmlPassord.Text = ""
+        Kall(b, "btnOK_Click", b.btnOK, EventArgs.Empty)
+        Assert.Equal(1, CInt(Verdi("Select Count(*) From Worker Where FNavn='Kari'")))
+    End Sub
+
+    ''' <summary>OK in the login with no active users leaves the user as it was.</summary>
+    <Fact>
+    Sub InnloggingUtenBrukereIListenGirIkkeFeil()
+        StartetDatabase()
+        LabCon.Execute("Update Worker Set Aktiv=0")
+        Dim l As New frm_Login
+        l.Show()
+        Try
+            Kall(l, "btnOK_Click", l.btnOK, EventArgs.Empty)
+            Assert.Equal(111111, Wkr.ID)
+        Finally
+            l.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Sub BrukervalgetPåHovedvinduetByttesBareEtterBrukerensPassord()
         StartetDatabase()
@@ -89,6 +136,22 @@ Public Class BrukerTests
             Kall(p, "cmdOK_Click", p.cmdOK, EventArgs.Empty)
             Assert.Equal(If(Tilfelle.Godtatt, Tilfelle.ID, 0), CInt(Wkr.tmpID))
         Next
+    End Sub
+
+    ''' <summary>A user who gives the right old password and the new one twice gets the new password.</summary>
+    <Fact>
+    Sub PassordByttesEtterRettGammeltPassord()
+        StartetDatabase()
+        Dim Kari As Integer = Ny("Worker", "ID", 222222, "Nr", "2", "Navn", "Kari", "Passord", Hemmelig, "Access", 1, "Aktiv", True)
+        Wkr.SettBruker(Kari)
+        Dim p As New frm_Password
+        p.Show()
+        p.txtPW(0).Text = "hemmelig"
+        p.txtPW(1).Text = "nytt"
+        p.txtPW(2).Text = "nytt"
+        SvarNesteDialog(DialogResult.OK)
+        Kall(p, "cmdOK_Click", p.cmdOK, EventArgs.Empty)
+        Assert.Equal(oEncrypt.EncryptMD5("nytt"), Verdi("Select Passord From Worker Where ID=" & Kari))
     End Sub
 
     <Fact>
