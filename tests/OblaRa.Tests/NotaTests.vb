@@ -100,6 +100,23 @@ Public Class NotaTests
         Hoved.Close()
     End Sub
 
+    ''' <summary>A registered patient typed in, not picked from the list, is linked to the new order and not added again.</summary>
+    <Fact>
+    Sub NyOrdreKnyttesTilRegistrertPasientSomSkrivesInn()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim P17 As Integer = Ny("Pasient", "Ref", "P17", "Navn", "Kari Nordmann")
+        Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola")
+        Dim n As New frm_NyNota With {.KundeID = KID, .ID = 0}
+        n.Show()
+        n.txtPasRef.Text = "P17"
+        n.txtPasNavn.Text = "Kari Nordmann"
+        Knapp(n, "cmdOK_Click")
+        Assert.Equal(P17, CInt(Verdi("Select PasientID From TSkjema Where ID=" & Ordre.ID)))
+        Assert.Equal(1, CInt(Verdi("Select Count(*) From Pasient")))
+        Hoved.Close()
+    End Sub
+
     <Fact>
     Sub AvbrytSletterDenNyeOrdrenOgTimen()
         StartetDatabase()
@@ -212,6 +229,19 @@ Public Class NotaTests
         Assert.Equal(Ferdig, CDate(f.txtFerdigTid.Text))
         Assert.Equal(Format(Ferdig, "Short Time"), f.txtKlokke.Text)
         Assert.Equal({"P18", "Per Hansen"}, {f.txtPasRef.Text, f.txtPasNavn.Text})
+        Hoved.Close()
+    End Sub
+
+    ''' <summary>An order without a time book (Bok empty) opens and shows its finish date.</summary>
+    <Fact>
+    Sub OrdreUtenTimebokÅpnesMedFerdigdato()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim Ferdig As Date = Today.AddDays(3).AddHours(10)
+        Dim KID As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Tannlege Ola")
+        Dim O As Integer = Ny("TSkjema", "KID", KID, "WID", 111111, "StatusID", CInt(Ordrestatus.nInnmeldt), "Ferdig", Ferdig, "Bok", DBNull.Value)
+        Dim f As frm_Nota = Åpne(O)
+        Assert.Contains(Format(Ferdig, "Long Date"), f.txtFerdig.Text)
         Hoved.Close()
     End Sub
 
