@@ -358,6 +358,15 @@ Public Class RegisterTests
         f.Dispose()
     End Sub
 
+    ''' <summary>A material's opened batch is found even when it has no batch text.</summary>
+    <Fact>
+    Sub ÅpenBatchUtenBatchtekstFinnes()
+        StartetDatabase()
+        Dim Matr As Integer = Ny("VareMatr", "Tekst", "Zirkonia blank")
+        Dim Batch As Integer = Ny("VareMatrBatch", "MatrTypeID", Matr, "Status", 2, "AapnetDato", Today, "FargeKode", 0, "ArbStasjonID", 0)
+        Assert.Equal(CLng(Batch), GetOpenBatchID(Matr))
+    End Sub
+
     <Fact>
     Sub TimebokenFiltrererPåAnsattOgBlarEnUkeFrem()
         StartetDatabase()
