@@ -186,4 +186,25 @@ Public Class JanusTests
             f.Close()
         End Try
     End Sub
+
+    ''' <summary>The default customer range, by customer number, takes in every customer whatever order they were made in.</summary>
+    <Fact>
+    Sub ProduktstatistikkTarMedAlleKundeneIStandardutvalget()
+        StartetDatabase()
+        LukkVinduer()
+        Dim Berg As Integer = Ny("Kontakt", "KundeNr", 2000, "Firma", "Berg Kari")
+        Dim Hansen As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Hansen Ola")
+        Dim Krone As Integer = Ny("Vare", "VareNr", "K100", "Tekst", "Krone")
+        Ny("Journal", "KID", Berg, "VareID", Krone, "Kode", oKodeVare, "Dato", Today, "Ant", 1, "Hon", 1500)
+        Ny("Journal", "KID", Hansen, "VareID", Krone, "Kode", oKodeVare, "Dato", Today, "Ant", 2, "Hon", 3000)
+        Dim f As New frm_ProduktStatistikk
+        f.Show()
+        Try
+            Kall(f, "cmdSearch_Click", f.cmdSearch, EventArgs.Empty)
+            Assert.Equal(1, Poster(f.pGrid))
+            Assert.Equal(3.0, CDbl(f.pGrid.GetRow(0).Cells("Antall").Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
