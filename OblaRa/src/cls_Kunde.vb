@@ -141,7 +141,7 @@ Class cls_Kunde
         On Error GoTo NoGoTo
         ' ADO raises an error when Open is called on an already open recordset, so the previous
         ' selection is closed first.
-        If Not rs.State = 0 Then rs.Close()
+        If Not rs.State = ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         rs.Open("Select * From Kontakt Where ID=" & KID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         If Not rs.EOF Then
             ' ID changes only when the row exists; an unknown KID keeps the old ID.
@@ -196,7 +196,7 @@ NoGoTo:
     ''' afterwards.
     ''' </summary>
     Public Function PrisGruppe(ByVal KundeID As Long) As Integer
-        If Not rs.State = 0 Then rs.Close()
+        If Not rs.State = ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         rs = New ADODB.Recordset
         With rs
             .Open("Select ID, PrisGruppe From Kontakt Where ID=" & KundeID, LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)

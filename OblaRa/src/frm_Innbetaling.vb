@@ -197,7 +197,7 @@ err:
                     RS.Fields("Status").Value = 2
                     RS.Update()
 
-                    If RS.State <> 0 Then RS.Close()
+                    If RS.State <> ADODB.ObjectStateEnum.adStateClosed Then RS.Close()
                     RS.Open("Select * From Journal Where FaktID=" & txtID.Text & " And Kode=" & oKodeFaktura, LabCon, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                     If Not RS.EOF Then
                         Jr.rs.AddNew()
@@ -218,7 +218,7 @@ err:
                 End If
             End If
         End If
-        If RS.State <> 0 Then RS.Close()
+        If RS.State <> ADODB.ObjectStateEnum.adStateClosed Then RS.Close()
         txtID.Text = 0
     End Sub
     Private Sub cmdPurr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPurr.Click

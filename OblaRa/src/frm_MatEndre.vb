@@ -43,7 +43,7 @@ Public Class frm_MatEndre
         rs.Close()
     End Function
     Private Sub frm_MatEndre_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If Not rs Is Nothing AndAlso rs.State <> 0 Then rs.Close()
+        If Not rs Is Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         rs.Close()
@@ -65,7 +65,7 @@ Public Class frm_MatEndre
         LabCon.CommitTrans()
         Catch
             LabCon.RollbackTrans()
-            If rs.EditMode <> 0 Then rs.CancelUpdate()
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
             Throw
         End Try
         rs.Close()

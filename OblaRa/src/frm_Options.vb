@@ -42,14 +42,14 @@ Friend Class frm_Options
         If chkReg(0).CheckState = System.Windows.Forms.CheckState.Checked Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-            If Fylke_skalaRst.State <> 0 Then Fylke_skalaRst.Close()
+            If Fylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then Fylke_skalaRst.Close()
             Fylke_skalaRst.Open("Select * From Fylke;", OptCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             ' The county pass has no progress bar; only the postal code pass below drives Pb1.
             If Not Fylke_skalaRst.EOF Then
                 While Not Fylke_skalaRst.EOF
 
-                    If DestinationFylke_skalaRst.State <> 0 Then DestinationFylke_skalaRst.Close()
+                    If DestinationFylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then DestinationFylke_skalaRst.Close()
                     ' Doubling single quotes keeps a key containing ' inside the SQL literal. The
                     ' leading "" & turns a Null key into an empty string.
                     DestinationFylke_skalaRst.Open("Select * From Fylke Where Fylkenr='" & Replace("" & Fylke_skalaRst.Fields("Fylkenr").Value, "'", "''") & "'", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -71,7 +71,7 @@ Friend Class frm_Options
                 End While
             End If
 
-            If Fylke_skalaRst.State <> 0 Then Fylke_skalaRst.Close()
+            If Fylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then Fylke_skalaRst.Close()
             Fylke_skalaRst.Open("Select * From PostNr;", OptCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Not Fylke_skalaRst.EOF Then
 
@@ -90,7 +90,7 @@ Friend Class frm_Options
 
                 While Not Fylke_skalaRst.EOF
 
-                    If DestinationFylke_skalaRst.State <> 0 Then DestinationFylke_skalaRst.Close()
+                    If DestinationFylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then DestinationFylke_skalaRst.Close()
                     DestinationFylke_skalaRst.Open("Select * From PostNr Where PostNr='" & Replace("" & Fylke_skalaRst.Fields("PostNr").Value, "'", "''") & "'", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
                     If Not DestinationFylke_skalaRst.EOF Then
 
@@ -132,7 +132,7 @@ Friend Class frm_Options
         End If
         If chkReg(1).CheckState = System.Windows.Forms.CheckState.Checked Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-            If Fylke_skalaRst.State <> 0 Then Fylke_skalaRst.Close()
+            If Fylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then Fylke_skalaRst.Close()
             Fylke_skalaRst.Open("Select * From FargeSkala;", OptCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If Not Fylke_skalaRst.EOF Then
@@ -144,7 +144,7 @@ Friend Class frm_Options
                 Pb1.Value = 0
                 System.Windows.Forms.Application.DoEvents()
                 While Not Fylke_skalaRst.EOF
-                    If DestinationFylke_skalaRst.State <> 0 Then DestinationFylke_skalaRst.Close()
+                    If DestinationFylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then DestinationFylke_skalaRst.Close()
                     ' Type goes into the SQL unquoted, so it must be numeric. Farge is quoted like
                     ' the other keys.
                     DestinationFylke_skalaRst.Open("Select * From FargeSkala Where Type=" & Fylke_skalaRst.Fields("Type").Value & " And Farge ='" & Replace("" & Fylke_skalaRst.Fields("Farge").Value, "'", "''") & "'", mod_Main.LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -169,7 +169,7 @@ Friend Class frm_Options
         End If
 
         cmdClose.Enabled = True
-        If DestinationFylke_skalaRst.State <> 0 Then DestinationFylke_skalaRst.Close()
+        If DestinationFylke_skalaRst.State <> ADODB.ObjectStateEnum.adStateClosed Then DestinationFylke_skalaRst.Close()
         OptCon.Close()
 
         ' On success execution falls into Err_, where Err.Number is 0 and nothing happens.
@@ -181,7 +181,7 @@ Err_:
         If Err.Number Then
             MsgBox(ErrorToString(Err.Number))
             Err.Clear()
-            If Not OptCon Is Nothing AndAlso OptCon.State <> 0 Then OptCon.Close()
+            If Not OptCon Is Nothing AndAlso OptCon.State <> ADODB.ObjectStateEnum.adStateClosed Then OptCon.Close()
             Me.Close()
         End If
     End Sub
