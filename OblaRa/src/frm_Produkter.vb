@@ -77,7 +77,7 @@ Public Class frm_Produkter
          pGridPrint.DocumentName = "Produkter"
          pGridPrint.PageHeaderCenter = "Produkter"
          pGridPrint.PageFooterLeft = Firm.Navn
-         ' This text is built once before printing; with Page at 0 it reads "Side 1".
+         ' QueryPageSettings below renumbers this text for each printed page.
          pGridPrint.PageFooterRight = "Side " & pGridPrint.Page + 1
          pGridPrint.FitColumns = Janus.Windows.GridEX.FitColumnsMode.SizingColumns
          pGridPrint.Print()
