@@ -269,14 +269,7 @@ Public Class frm_BatchOversikt
         txtBatch.Text = ""
     End Sub
 
-    Private bSide As Integer
-
-    Private Sub PrintGrid_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintGrid.BeginPrint
-        bSide = 0
-    End Sub
-
     Private Sub PrintGrid_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintGrid.QueryPageSettings
-        bSide += 1
-        PrintGrid.PageFooterRight = "Side " & bSide
+        PrintGrid.PageFooterRight = "Side " & PrintGrid.Page + 1
     End Sub
 End Class

@@ -945,14 +945,7 @@ err:
         End If
     End Sub
 
-	Private iSide As Integer
-
-	Private Sub iGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles iGridPrint.BeginPrint
-		iSide = 0
-	End Sub
-
 	Private Sub iGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles iGridPrint.QueryPageSettings
-		iSide += 1
-		iGridPrint.PageFooterRight = "Side " & iSide
+		iGridPrint.PageFooterRight = "Side " & iGridPrint.Page + 1
 	End Sub
 End Class

@@ -476,14 +476,7 @@ ErrFinn:
         Me.Close()
     End Sub
 
-    Private sSide As Integer
-
-    Private Sub sGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles sGridPrint.BeginPrint
-        sSide = 0
-    End Sub
-
     Private Sub sGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles sGridPrint.QueryPageSettings
-        sSide += 1
-        sGridPrint.PageFooterRight = "Side " & sSide
+        sGridPrint.PageFooterRight = "Side " & sGridPrint.Page + 1
     End Sub
 End Class

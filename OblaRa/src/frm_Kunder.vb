@@ -167,15 +167,8 @@ ErrorHandler:
         End Select
     End Sub
 
-    Private kSide As Integer
-
-    Private Sub kGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles kGridPrint.BeginPrint
-        kSide = 0
-    End Sub
-
     Private Sub kGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles kGridPrint.QueryPageSettings
-        kSide += 1
-        kGridPrint.PageFooterRight = "Side " & kSide
+        kGridPrint.PageFooterRight = "Side " & kGridPrint.Page + 1
     End Sub
 
     Private Sub cboKundeGruppe_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboKundeGruppe.SelectedIndexChanged

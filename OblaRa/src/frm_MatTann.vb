@@ -170,23 +170,7 @@ L0:
 				txtID.Text = 0
 				
 			Case "Slett"
-				If CDbl(txtID.Text) > 0 Then 
-					If MsgBox("Ønsker du å slette denne posten?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then 
-						LabCon.BeginTrans()
-						Try
-							LabCon.Execute("Delete From VareMatr Where ID=" & txtID.Text)
-							LabCon.Execute("Delete From MatrTypePris Where MatrTypeID=" & txtID.Text)
-							LabCon.CommitTrans()
-						Catch
-							LabCon.RollbackTrans()
-							Throw
-						End Try
-						Call HentData()
-					End If
-				Else
-					MsgBox("Velg post for sletting.", MsgBoxStyle.Information)
-				End If
-				txtID.Text = 0
+				cmdDelete_Click(cmdDelete, New System.EventArgs())
 				
 			Case "Skriv ut"
 				mGridPrint.DocumentName = "Materialer"
@@ -233,14 +217,7 @@ L0:
         txtID.Text = 0
     End Sub
 
-	Private mSide As Integer
-
-	Private Sub mGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles mGridPrint.BeginPrint
-		mSide = 0
-	End Sub
-
 	Private Sub mGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles mGridPrint.QueryPageSettings
-		mSide += 1
-		mGridPrint.PageFooterRight = "Side " & mSide
+		mGridPrint.PageFooterRight = "Side " & mGridPrint.Page + 1
 	End Sub
 End Class

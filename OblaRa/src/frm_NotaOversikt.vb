@@ -627,14 +627,7 @@ Public Class frm_NotaOversikt
 
 #End Region
 
-    Private oSide As Integer
-
-    Private Sub oGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles oGridPrint.BeginPrint
-        oSide = 0
-    End Sub
-
     Private Sub oGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles oGridPrint.QueryPageSettings
-        oSide += 1
-        oGridPrint.PageFooterRight = "Side " & oSide
+        oGridPrint.PageFooterRight = "Side " & oGridPrint.Page + 1
     End Sub
 End Class

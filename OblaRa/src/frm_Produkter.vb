@@ -84,15 +84,8 @@ Public Class frm_Produkter
       End If
    End Sub
 
-   Private pSide As Integer
-
-   Private Sub pGridPrint_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pGridPrint.BeginPrint
-      pSide = 0
-   End Sub
-
    Private Sub pGridPrint_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles pGridPrint.QueryPageSettings
-      pSide += 1
-      pGridPrint.PageFooterRight = "Side " & pSide
+      pGridPrint.PageFooterRight = "Side " & pGridPrint.Page + 1
    End Sub
 
    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
