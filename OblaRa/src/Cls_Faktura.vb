@@ -165,7 +165,7 @@ Whoops:
         Else
             RevInnbet = False
         End If
-        Fakt.Close()
+        If Fakt.State <> ADODB.ObjectStateEnum.adStateClosed Then Fakt.Close()
         Jr.Close()
     End Function
     Public Function RevKvittering(ByVal KvittID As Integer) As Boolean
@@ -371,7 +371,7 @@ Whoops:
                 Ordre.Close()
                 If AktuellStatus = Ordrestatus.nKlarTilFakturering Then
                     Call SettNotaStatus(_OrdreID, Ordrestatus.nFakturert)
-                ElseIf AktuellStatus = Ordrestatus.nKreditert Then
+                ElseIf AktuellStatus = Ordrestatus.nKreditNota Then
                     Call SettNotaStatus(_OrdreID, Ordrestatus.nKreditert)
                 End If
             End If
@@ -415,7 +415,7 @@ Whoops:
         Else
             RevInnbet = False
         End If
-        RsFakt.Close()
+        If RsFakt.State <> ADODB.ObjectStateEnum.adStateClosed Then RsFakt.Close()
         RsFakt = Nothing
 
         RsJr.Close()

@@ -20,16 +20,15 @@ Public Class frm_KontoUtskrift
             ' With the timer off, bUpdateKontoutskrift does not reload this instance.
             Timer1.Enabled = False
 
-            ' HentKundeSaldo reads cboFra and cboTil. This first load therefore uses the
-            ' calendar-year range set above. The combos are moved to the journal date span
-            ' afterwards, without a reload.
-            HentKundeSaldo(ID)
+            ' HentKundeSaldo reads cboFra and cboTil, so the combos are moved to the journal
+            ' date span first.
             cboFra.Value = Jr.MinJournalDato(ID)
             cboTil.Value = Jr.MaxJournalDato(ID)
+            HentKundeSaldo(ID)
         Else
-            HentKundeSaldo(Kunde.ID)
             cboFra.Value = Jr.MinJournalDato(Kunde.ID)
             cboTil.Value = Jr.MaxJournalDato(Kunde.ID)
+            HentKundeSaldo(Kunde.ID)
         End If
     End Sub
 
@@ -111,6 +110,8 @@ Public Class frm_KontoUtskrift
             sRow("Kode") = 0
             sTable.Rows.Add(sRow)
         End If
+        PeriodeHon = SaldoHon
+        PeriodeRest = SaldoRest
 
         ' The period rows come from four branches. The first holds kept 3100, 3110 and 3120 lines
         ' with their RestBel. The second holds kept 1010 to 1040 lines without RestBel. The third
@@ -173,9 +174,8 @@ Public Class frm_KontoUtskrift
                     End If
                 End If
             End If
-            ' Utgående saldo is only the sum of the period rows, because the opening balance is
-            ' not added in. For example, with an opening Hon of 500 and period rows of 200 and
-            ' -50, the closing row shows 150.
+            ' Utgående saldo is the opening balance plus the period rows. For example, with an
+            ' opening Hon of 500 and period rows of 200 and -50, the closing row shows 650.
             PeriodeHon += sRow("Hon")
             PeriodeRest += sRow("Restbel")
             sTable.Rows.Add(sRow)
@@ -271,6 +271,7 @@ Public Class frm_KontoUtskrift
         Dim JID As Long = BNum(txtID.Text)
         Dim Kode As Long = BNum(txtKode.Text)
         Dim Msg As String
+        Dim inTrans As Boolean
 
         MLong = 1
         Dim Rs1 As New Recordset
@@ -380,6 +381,7 @@ Public Class frm_KontoUtskrift
                     If Kan100000 Then
                         If MsgBox("Skal linjen slettes?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
                             LabCon.BeginTrans()
+                            inTrans = True
 
                             If Rs1.Fields("Kode").Value = oKodeArbeid Then
                                 If MsgBox("Er du helt sikker på at dette kombinasjonsarbeid samt alle tilhørende linjer skal slettes?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
@@ -396,6 +398,7 @@ Public Class frm_KontoUtskrift
                                 LabCon.Execute("Delete * From Journal Where ID=" & Rs1.Fields("ID").Value)
                             End If
                             LabCon.CommitTrans()
+                            inTrans = False
                         End If
                     End If
 
@@ -426,6 +429,8 @@ Public Class frm_KontoUtskrift
 
 ErrFinn:
         Err.Clear()
+        ' A failed step inside the delete transaction undoes the transaction and stops.
+        If inTrans Then LabCon.RollbackTrans() : Exit Sub
         Resume Next
 
     End Sub

@@ -493,6 +493,7 @@ Public Class frm_NotaOversikt
                     If JournalDs.Fields("Rabatt").Value > 0 Then
                         JournalDs.Fields("Rabatt").Value = 0
                         JournalDs.Fields("Pris").Value = JournalDs.Fields("Hon").Value / JournalDs.Fields("Ant").Value
+                        JournalDs.Update()
                     End If
                     If RabPro > 0 Then
                         JournalDs.Fields("ProduktPris").Value = 1

@@ -118,10 +118,12 @@ Friend Class frm_NyFaktura
         Dim cn As Connection
         Dim QID As Integer
 
-        ' On any error a message is shown and the form stays open.
+        ' On any error a message is shown, the receipt and paid marks are rolled back and the
+        ' form stays open.
         On Error GoTo Gjenta
 
         QID = NesteKvitt()
+        LabCon.BeginTrans()
 
         cn = New Connection
         cn.ConnectionString = ConStr
@@ -129,7 +131,7 @@ Friend Class frm_NyFaktura
         cn.Open()
 
         Rs = New Recordset
-        Rs.Open("Select * From Journal Where Slettet=0", cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        Rs.Open("Select * From Journal Where Slettet=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         Rs.AddNew()
 
         Rs.Fields("WID").Value = Wkr.ID
@@ -165,13 +167,14 @@ Friend Class frm_NyFaktura
         For I = 1 To UBound(jID)
             SettBetalt(jID(I), QID)
         Next
+        LabCon.CommitTrans()
         Rpt.Kvittering(QID)
         Me.Close()
         Exit Sub
 Gjenta:
         On Error Resume Next
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
-        cn.RollbackTrans()
+        LabCon.RollbackTrans()
         Rs.Close()
         cn.Close()
         Exit Sub

@@ -776,14 +776,16 @@ feil:
                     If BNum(Fakt.Fields("StatusID").Value) = mod_Main.Ordrestatus.nKlarTilFakturering Then '03.03
                         ' The loop position i is passed, not the order ID. LagSamleFaktura2 and
                         ' LagFaktura2 both read jID at that position themselves.
-                        LagSamleFaktura2(i) 'Sjekker først rabatt
-                        Ja = True
-                        ' The order is set to Fakturert here, in the first pass. Its combined
-                        ' invoice is only created in the second pass below.
-                        Call SettNotaStatus(OrdreID, Ordrestatus.nFakturert)
-                        k = k + 1
-                        ReDim Preserve OrdreFakt(k)
-                        OrdreFakt(k).OrdreID = OrdreID
+                        If LagSamleFaktura2(i) Then 'Sjekker først rabatt
+                            Ja = True
+                            ' The order is set to Fakturert here, in the first pass. Its combined
+                            ' invoice is only created in the second pass below. An order whose
+                            ' staging failed keeps its status.
+                            Call SettNotaStatus(OrdreID, Ordrestatus.nFakturert)
+                            k = k + 1
+                            ReDim Preserve OrdreFakt(k)
+                            OrdreFakt(k).OrdreID = OrdreID
+                        End If
                     ElseIf BNum(Fakt.Fields("StatusID").Value) = mod_Main.Ordrestatus.nKreditNota Then
 
                         LagFaktura2(i)
@@ -1398,7 +1400,7 @@ feil:
     ''' un-invoiced code 110000 amounts split into VAT-liable and VAT-free parts, plus the VAT
     ''' amount and the total. SjekkOgLagFaktura groups these rows by KID later.
     ''' </summary>
-    Private Sub LagSamleFaktura2(ByVal Pos As Integer)
+    Private Function LagSamleFaktura2(ByVal Pos As Integer) As Boolean
         '*************Ta opp sum av faktisk Fakturaen aktuelle kunden
         Dim FaktTot As Double
         Dim k As Integer
@@ -1475,14 +1477,14 @@ feil:
             End If
         End If
 
-        Exit Sub
+        Return True
 
 feil:
 
         MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical)
         Err.Clear()
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Creates an empty invoice for one customer and returns its Faktura ID. The number is drawn

@@ -97,6 +97,7 @@ Public Class frm_ProduktNotaEndre
             ' The price is the sum of each material's quantity times price, before discount.
             txtPris.Text = xpris
             xpris = xpris * BNum(txtAntall.Text)
+            Rab = Rab * BNum(txtAntall.Text)
             If Rab <> 0 Then
                 ' Shown as the effective percent of the line total, e.g. one material 2 * 50 = 100
                 ' at 10% with line quantity 1 gives Rab 10, discount 10 and total 90.

@@ -184,8 +184,9 @@ Public Class frm_ProduktStatistikk
 		Dim SQL As String = ""
 
 		Try
-			' Product value 0 is the "<Alle>" row. Only when cboVTil is not 0 is the VareNr range
-			' added, taken from txtFraNr and txtTilNr, which the ValueChanged handlers fill.
+			' Product value 0 is the "<Alle>" row. When cboVTil is not 0 the VareNr range is
+			' added, taken from txtFraNr and txtTilNr, which the ValueChanged handlers fill; with
+			' only cboVFra set, products from txtFraNr on.
 			If cboVFra.Value = 0 And cboVTil.Value = 0 Then
 
 				SQL = "SELECT Vare.ID, Vare.VareNr, Vare.Tekst, SUM(Journal.Ant) AS Antall, SUM(Journal.Hon) AS Beløp" & _
@@ -204,6 +205,7 @@ Public Class frm_ProduktStatistikk
 					" WHERE (Journal.Dato BETWEEN " & sqlDato(cboFra.Value) & " AND " & sqlDato(cboTil.Value) & ")" & _
 					KundeFilter() & _
 					" GROUP BY Vare.ID, Vare.VareNr, Vare.Tekst" & _
+					" HAVING (Vare.VareNr >= ?)" & _
 					" ORDER BY Vare.VareNr, Vare.Tekst"
 
 			ElseIf cboVFra.Value = 0 And cboVTil.Value <> 0 Then
@@ -239,6 +241,7 @@ Public Class frm_ProduktStatistikk
 			Cmd.CommandText = SQL
 			Cmd.Parameters.Append(Cmd.CreateParameter("FraKunde", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, cboFraKunde.Items(cboFraKunde.SelectedIndex).Value))
 			Cmd.Parameters.Append(Cmd.CreateParameter("TilKunde", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, cboTilkunde.Items(cboTilkunde.SelectedIndex).Value))
+			If cboVFra.Value <> 0 And cboVTil.Value = 0 Then Cmd.Parameters.Append(Cmd.CreateParameter("FraNr", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 50, txtFraNr.Text))
 			r.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
 
 			da = New OleDb.OleDbDataAdapter()

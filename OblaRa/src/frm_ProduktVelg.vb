@@ -172,9 +172,9 @@ Public Class frm_ProduktVelg
                         From_rs.Fields("Ant").Value = BNum(txtAntall.Text)
                         From_rs.Fields("Mva").Value = chkMva.Checked
                         From_rs.Fields("MvaSats").Value = Firm.MvaSats
-                        ' VAT is taken from the net sum. Example: 270 at a rate of 25 gives 270 /
-                        ' 100 × 25 = 67.5.
-                        From_rs.Fields("MvaBel").Value = (BNum(txtSum.Text) / 100) * Firm.MvaSats
+                        ' VAT is taken from the net sum, and is 0 for a product without VAT.
+                        ' Example: 270 at a rate of 25 gives 270 / 100 × 25 = 67.5.
+                        From_rs.Fields("MvaBel").Value = IIf(chkMva.Checked, (BNum(txtSum.Text) / 100) * Firm.MvaSats, 0)
                         From_rs.Fields("ProduktPris").Value = chkProduktPris.Checked
 
                         If BNum(txtRabatt.Text) > 0 Then
@@ -319,7 +319,7 @@ Public Class frm_ProduktVelg
                     From_rs.Fields("Ant").Value = BNum(txtAntall.Text)
                     From_rs.Fields("Mva").Value = chkMva.Checked
                     From_rs.Fields("MvaSats").Value = Firm.MvaSats
-                    From_rs.Fields("MvaBel").Value = (BNum(txtSum.Text) / 100) * Firm.MvaSats
+                    From_rs.Fields("MvaBel").Value = IIf(chkMva.Checked, (BNum(txtSum.Text) / 100) * Firm.MvaSats, 0)
                     From_rs.Fields("ProduktPris").Value = chkProduktPris.Checked
 
                     If BNum(txtRabatt.Text) > 0 Then

@@ -12,6 +12,8 @@ Friend Class frm_Skrivere
 	Dim strKey As String
 	''' <summary>Win32 DeviceCapabilities (winspool): counts and names a printer's paper bins and sizes.</summary>
 	Private Declare Function DeviceCapabilities Lib "winspool.drv" Alias "DeviceCapabilitiesA" (ByVal lpDeviceName As String, ByVal lpPort As IntPtr, ByVal iIndex As Integer, ByVal lpOutput As String, ByVal lpDevMode As IntPtr) As Integer
+	''' <summary>The same call filling a number array from the element passed (bin or paper numbers).</summary>
+	Private Declare Function DeviceCapabilitiesArray Lib "winspool.drv" Alias "DeviceCapabilitiesA" (ByVal lpDeviceName As String, ByVal lpPort As IntPtr, ByVal iIndex As Integer, ByRef lpOutput As Short, ByVal lpDevMode As IntPtr) As Integer
 	
 	''' <summary>
 	''' Writes a full set of defaults for each document type whose PrinterName is empty, using the
@@ -154,7 +156,7 @@ Err_Handler:
 		ReDim lpBin(Ret)
 		' The bin-name buffer holds 24 characters for each bin counted by the first call.
 		Tmp1 = New String(vbNullChar, 24 * Ret)
-		Ret = DeviceCapabilities(Pr.DeviceName, 0, 6, CStr(lpBin(1)), 0)
+		Ret = DeviceCapabilitiesArray(Pr.DeviceName, 0, 6, lpBin(1), 0)
 
 		'-- Henting av tilgjengelige skuffer
 		Ret = DeviceCapabilities(Pr.DeviceName, 0, 12, Tmp1, 0)
@@ -194,9 +196,12 @@ Err_Handler:
 
 		'-- Fyll papirliste
 		cboArk.Items.Clear()
+		Ret = DeviceCapabilities(Pr.DeviceName, 0, 2, vbNullString, 0)
 		ReDim lpPaper(Ret)
 
 		Tmp1 = New String(vbNullChar, 64 * Ret)
+		Ret = DeviceCapabilitiesArray(Pr.DeviceName, 0, 2, lpPaper(1), 0)
+		Ret = DeviceCapabilities(Pr.DeviceName, 0, 16, Tmp1, 0)
 
 		For Temp = 1 To Ret
 
@@ -213,7 +218,7 @@ Err_Handler:
 				iSkuff = NyIdx
 			End If
 			If VB.Val(tmpStr) = 9 Then
-				iSkuff = NyIdx
+				iSkuff7 = NyIdx
 			End If
 		Next Temp
 		
@@ -361,7 +366,7 @@ Err_Handler:
 		UpdateReg()
 
 		For Each PP In Printers
-			cboSkriver.Items.Add(PP.DeviceName)
+			cboSkriver.Items.Add(New VB6.ListBoxItem(PP.DeviceName, cboSkriver.Items.Count))
 		Next 
 
 		If cboSkriver.Items.Count > 0 Then

@@ -13,7 +13,7 @@ Module modODBC
 	Public Const dbBoolean As Short = 1
 	Public Const dbByte As Short = 2
 	Public Const dbChar As Short = 18
-	Public Const dbCurrency As Short = 16
+	Public Const dbCurrency As Short = 5
 	Public Const dbDate As Short = 8
 	Public Const dbDecimal As Short = 20
 	Public Const dbDouble As Short = 7
@@ -166,12 +166,12 @@ ErrHandler:
     End Sub
     ''' <summary>
     ''' Prepares text for a single-quoted SQL literal, so it's becomes it''s. Each pipe is swapped
-    ''' for the text "' &amp; Chr(124) &amp; '", so a|b becomes a' &amp; Chr(124) &amp; 'b.
+    ''' for the text "' + CHAR(124) + '", so a|b becomes a' + CHAR(124) + 'b.
     ''' </summary>
     Public Function SQLFix(ByVal sSQL As String) As String
         Dim sTemp As String
         sTemp = Replace(sSQL, "'", "''")
-        SQLFix = Replace(sTemp, "|", "' & Chr(124) & '")
+        SQLFix = Replace(sTemp, "|", "' + CHAR(124) + '")
     End Function
 
 

@@ -623,10 +623,16 @@ Public Class rpt_AvviksKort
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
-        ' Advances one Avvik row per detail section; the EOF check keeps MoveNext from running
-        ' past the last row, which ADO rejects with an error.
+        ' Prints one Avvik row per detail section, then advances; the EOF check keeps MoveNext
+        ' from running past the last row, which ADO rejects with an error. The section repeats
+        ' while rows are left.
         If rs IsNot Nothing AndAlso rs.EOF = False Then
+            txtBesluttet.Text = Wkr.NavnAvID(BNum(rs.Fields("BesluttetID").Value))
+            txtTiltak.Text = Wkr.NavnAvID(BNum(rs.Fields("UtfortID").Value))
+            txtAvvikBesk.Text = BStr(rs.Fields("Besk").Value)
+            txtTiltakBesk.Text = BStr(rs.Fields("TiltakBesk").Value)
             rs.MoveNext()
+            If Not rs.EOF Then Me.LayoutAction = DataDynamics.ActiveReports.LayoutAction.MoveLayout Or DataDynamics.ActiveReports.LayoutAction.PrintSection
             Application.DoEvents()
         End If
     End Sub

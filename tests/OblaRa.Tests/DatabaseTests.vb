@@ -91,4 +91,11 @@ Public Class DatabaseTests
         LabCon.Execute("Delete * From Journal")
         Assert.Null(Verdi("Select ID From Journal"))
     End Sub
+
+    ''' <summary>The Jet type codes map a currency column to money, not to the big-integer type.</summary>
+    <Fact>
+    Sub ValutakolonneBlirMoney()
+        Assert.Equal(ADODB.DataTypeEnum.adCurrency, modODBC.jetDatatypeToADOX(modODBC.dbCurrency))
+        Assert.Equal(ADODB.DataTypeEnum.adInteger, modODBC.jetDatatypeToADOX(modODBC.dbBigInt))
+    End Sub
 End Class

@@ -542,4 +542,68 @@ Public Class FakturaTests
         Assert.Equal({1000.0, -300.0, 700.0}, {RA.Cells("IB").Value, RA.Cells("Bevegelse").Value, RA.Cells("UB").Value})
         Assert.Equal({0.0, 500.0, 500.0}, {RB.Cells("IB").Value, RB.Cells("Bevegelse").Value, RB.Cells("UB").Value})
     End Sub
+
+    ''' <summary>Kundekonto opens on the customer's whole journal span; over a later start date the
+    ''' closing balance is the opening balance plus the period.</summary>
+    <Fact>
+    Sub KundekontoViserJournalspennetOgUtgåendeSaldoMedInngående()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim K As Integer = NyKunde(1000)
+        Ny("Journal", "KID", K, "Kode", oKodeFaktura, "Dato", Today.AddYears(-1), "Hon", 500, "Pris", 500, "Tekst", "Faktura i fjor")
+        Ny("Journal", "KID", K, "Kode", oKodeBank, "Dato", Today, "Hon", -200, "Pris", -200, "Tekst", "Bank")
+        Global.OblaRa.mod_Main.Kunde.ID = K
+        Dim f As New frm_KontoUtskrift With {.MdiParent = Hoved, .Tag = "Kundekonto"}
+        f.Show()
+        Assert.Equal(500.0, CDbl(Rad(f.sGrid, "Tekst", "Faktura i fjor").Cells("Hon").Value))
+        f.cboFra.Value = Today
+        Kall(f, "cmdHent_Click", f.cmdHent, EventArgs.Empty)
+        Assert.Equal(500.0, CDbl(Rad(f.sGrid, "Tekst", "Inngående saldo").Cells("Hon").Value))
+        Assert.Equal(300.0, CDbl(Rad(f.sGrid, "Tekst", "Utgående saldo").Cells("Hon").Value))
+    End Sub
+
+    ''' <summary>Reversing a payment whose journal line is gone answers False in both forms.</summary>
+    <Fact>
+    Sub RevInnbetUtenJournallinjeSvarerNei()
+        StartetDatabase()
+        Assert.False(Fakt.RevInnbet(999, 1))
+        Assert.False(Fakt.RevInnbet(999L, 1L))
+    End Sub
+
+    ''' <summary>A credited line's own discount is taken off the credit note line.</summary>
+    <Fact>
+    Sub KrediteringFjernerLinjerabatten()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim O As Integer = NyOrdre(NyKunde(1000), 900)
+        LabCon.Execute("Update Journal Set Pris=1000, Rabatt=10 Where Kode=110000")
+        Dim KN As Long
+        Using Oversikt As New frm_NotaOversikt
+            KN = Kall(Oversikt, "LagKreditnota", CLng(O))
+        End Using
+        Assert.Equal({0.0, 900.0}, {Tall("Select Rabatt From Journal Where Kode=110000 And TSkjemaID=" & KN), Tall("Select Pris From Journal Where Kode=110000 And TSkjemaID=" & KN)})
+    End Sub
+
+    ''' <summary>An order that can't be staged for the collective invoice keeps its status.</summary>
+    <Fact>
+    Sub OrdreSomIkkeKanSamlesBeholderStatus()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim O As Integer = NyOrdre(NyKunde(1000), 1000)
+        LabCon.Execute("Update Journal Set Mva=NULL Where Kode=110000")
+        SvarNesteDialog(DialogResult.OK)
+        Fakturer()
+        Assert.Equal(CInt(Ordrestatus.nKlarTilFakturering), GetNotaStatus(O))
+    End Sub
+
+    ''' <summary>The invoice class's own credit run sets a credit note order to Kreditert.</summary>
+    <Fact>
+    Sub KreditnotaFraFakturaklassenSetterOrdrenKreditert()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim O As Integer = NyOrdre(NyKunde(1000), -1000, Status:=CInt(Ordrestatus.nKreditNota))
+        Fakt.LagKreditnota(O)
+        Assert.Equal(-1250.0, Tall("Select Hon From Faktura Where Kredit<>0"))
+        Assert.Equal(CInt(Ordrestatus.nKreditert), GetNotaStatus(O))
+    End Sub
 End Class

@@ -207,4 +207,26 @@ Public Class JanusTests
             f.Close()
         End Try
     End Sub
+
+    ''' <summary>A 'from' product with the 'to' product left at all gives the products from that number on.</summary>
+    <Fact>
+    Sub ProduktstatistikkFraEtProduktTarProdukteneFraDetNummeret()
+        StartetDatabase()
+        LukkVinduer()
+        Dim Hansen As Integer = Ny("Kontakt", "KundeNr", 1000, "Firma", "Hansen Ola")
+        Dim Krone As Integer = Ny("Vare", "VareNr", "K100", "Tekst", "Krone")
+        Dim Bro As Integer = Ny("Vare", "VareNr", "B200", "Tekst", "Bro")
+        Ny("Journal", "KID", Hansen, "VareID", Krone, "Kode", oKodeVare, "Dato", Today, "Ant", 2, "Hon", 3000)
+        Ny("Journal", "KID", Hansen, "VareID", Bro, "Kode", oKodeVare, "Dato", Today, "Ant", 1, "Hon", 1000)
+        Dim f As New frm_ProduktStatistikk
+        f.Show()
+        Try
+            f.cboVFra.SelectedIndex = Enumerable.Range(0, f.cboVFra.Items.Count).First(Function(i) BNum(CType(f.cboVFra.Items(i), DataRowView)("ID")) = Krone)
+            Kall(f, "cmdSearch_Click", f.cmdSearch, EventArgs.Empty)
+            Assert.Equal(1, Poster(f.pGrid))
+            Assert.Equal("K100", f.pGrid.GetRow(0).Cells("VareNr").Value)
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class

@@ -341,7 +341,23 @@ Public Class NotaTests
         Assert.Equal(-50.0, CDbl(Verdi("Select MvaBel From Journal Where Kode=1060")))
         Assert.Equal(-100.0, CDbl(Verdi("Select Hon From Journal Where Kode=1070")))
         Assert.Equal(0.0, CDbl(Verdi("Select MvaBel From Journal Where Kode=1070")))
+        ' A product without VAT carries no VAT amount.
+        Assert.Equal(0.0, CDbl(Verdi("Select MvaBel From Journal Where VareNr='M1'")))
         Assert.Equal(2, CInt(Verdi("Select Count(*) From Journal Where Kode In (1060, 1070)")))
+    End Sub
+
+    ''' <summary>A line priced from its materials takes each material's discount once per unit of
+    ''' the line, as it takes the price.</summary>
+    <Fact>
+    Sub AvledetPrisTrekkerMaterialrabattenForHverEnhet()
+        StartetDatabase()
+        Dim L As Integer = Linje(NyOrdre(), "K1", 2, 0, 0, True)
+        LabCon.Execute("Update Journal Set ProduktPris=0 Where ID=" & L)
+        Ny("JournalMatr", "LinkID", L, "Tekst", "Legering", "Ant", 2, "Pris", 50, "Rabatt", 10, "Hon", 90)
+        Using f As New frm_ProduktNotaEndre With {.ID = L}
+            f.Show()
+            Assert.Equal({"100", "10", "180"}, {f.txtPris.Text, f.txtRabatt.Text, f.txtHon.Text})
+        End Using
     End Sub
 
     <Fact>

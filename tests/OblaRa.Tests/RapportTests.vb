@@ -304,4 +304,22 @@ Public Class RapportTests
         Assert.Equal(2, Enkel.Count(Function(L) L = "Gate 1000"))
         Assert.Contains("Kopi sendt", Vist(1))
     End Sub
+
+    ''' <summary>The deviation card prints each of the order's deviations with its descriptions
+    ''' and who decided and carried out the measure.</summary>
+    <Fact>
+    Sub AvvikskortetViserHvertAvvik()
+        StartetDatabase()
+        Dim K As Integer = Kunde("Tannlege Aas", 1000)
+        Dim O As Integer = Ordre(K, 111111, 41, #12/1/2026#, 1000)
+        Dim W As Integer = Ny("Worker", "ID", 222222, "Navn", "Per Tekniker")
+        Ny("Avvik", "TSkjemaID", O, "Besk", "Feil farge", "TiltakBesk", "Ny brenning", "BesluttetID", W, "UtfortID", W)
+        Ny("Avvik", "TSkjemaID", O, "Besk", "Sprekk", "TiltakBesk", "Ny krone")
+        Dim r As New rpt_AvviksKort With {.TSkjemaID = O}
+        r.Run()
+        Dim Tekst As String = String.Join(vbLf, r.Document.Pages.SelectMany(Function(P) P.Items).Where(Function(I) I.Text IsNot Nothing).Select(Function(I) I.Text))
+        For Each T In {"Feil farge", "Ny brenning", "Per Tekniker", "Sprekk", "Ny krone"}
+            Assert.Contains(T, Tekst)
+        Next
+    End Sub
 End Class
