@@ -115,7 +115,6 @@ Friend Class frm_NyFaktura
     Private Sub LagKvittering()
         Dim I As Short
         Dim Rs As Recordset
-        Dim cn As Connection
         Dim QID As Integer
 
         ' On any error a message is shown, the receipt and paid marks are rolled back and the
@@ -124,11 +123,6 @@ Friend Class frm_NyFaktura
 
         QID = NesteKvitt()
         LabCon.BeginTrans()
-
-        cn = New Connection
-        cn.ConnectionString = ConStr
-        cn.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        cn.Open()
 
         Rs = New Recordset
         Rs.Open("Select * From Journal Where Slettet=0", LabCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
@@ -161,7 +155,6 @@ Friend Class frm_NyFaktura
 
         Rs.Update()
         Rs.Close()
-        cn.Close()
 
         ' Each paid line gets the receipt number and leaves the open list.
         For I = 1 To UBound(jID)
@@ -176,7 +169,6 @@ Gjenta:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical)
         LabCon.RollbackTrans()
         Rs.Close()
-        cn.Close()
         Exit Sub
 
     End Sub
