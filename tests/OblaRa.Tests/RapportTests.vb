@@ -266,7 +266,8 @@ Public Class RapportTests
     <Fact>
     Sub UtenForhåndsvisningKommerRapportenSomPdf()
         StartetDatabase()
-        Dim Navn As String = "Tannlege " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        ' Digits only: the PDF's text gives a letter pair such as "ff" as one ligature character.
+        Dim Navn As String = "Tannlege " & New Random().Next(10000000, 99999999)
         Kunde(Navn, 1000)
         Dim Hjem As String = IO.File.ReadAllLines("/etc/passwd").Select(Function(L) L.Split(":"c)).First(Function(F) F(0) = Environment.UserName)(5)
         Dim Mappe As String = IO.Path.Combine(Hjem, "PDF")
