@@ -269,8 +269,6 @@ Public Class RapportTests
         ' Digits only: the PDF's text gives a letter pair such as "ff" as one ligature character.
         Dim Navn As String = "Tannlege " & New Random().Next(10000000, 99999999)
         Kunde(Navn, 1000)
-        Dim Hjem As String = IO.File.ReadAllLines("/etc/passwd").Select(Function(L) L.Split(":"c)).First(Function(F) F(0) = Environment.UserName)(5)
-        Dim Mappe As String = IO.Path.Combine(Hjem, "PDF")
         Dim Før As Date = Now.AddSeconds(-1)
         SaveSetting(AppName, "rptStandard", "Vis", "False")
         SaveSetting(AppName, "rptStandard", "VisDialog", "False")
