@@ -326,6 +326,7 @@ Whoops:
                 Jr.Fields("Dato").Value = dFormat(Now)
                 Jr.Fields("Ant").Value = 1
                 Jr.Fields("Pris").Value = 0
+                Jr.Fields("Hon").Value = SumKreditnota
                 Jr.Fields("Pris").Value = SumKreditnota
                 Jr.Fields("KID").Value = KID
 

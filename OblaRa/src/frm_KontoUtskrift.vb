@@ -243,7 +243,7 @@ Public Class frm_KontoUtskrift
             Case "Skriv ut"
                 sGridPrint.DocumentName = "Kontoutskrift"
                 ' This header includes the date range. The header set by cmdPrint_Click does not.
-                sGridPrint.PageHeaderCenter = "Kontoutskrift " & Kunde.KundeNavnAvID(Kunde.ID) & " " & dFormat(cboFra.Value) & " - " & dFormat(cboTil.Value)
+                sGridPrint.PageHeaderCenter = "Kontoutskrift " & Kunde.KundeNavnAvID(IIf(ID > 0, ID, Kunde.ID)) & " " & dFormat(cboFra.Value) & " - " & dFormat(cboTil.Value)
                 sGridPrint.PageFooterLeft = Firm.Navn
                 sGridPrint.PageFooterRight = "Side " & (sGridPrint.Page + 1)
                 sGridPrint.FitColumns = FitColumnsMode.SizingColumns
@@ -462,15 +462,16 @@ ErrFinn:
     End Sub
 
     ''' <summary>
-    ''' Reloads for Kunde.ID, not the ID field, using the dates currently in cboFra and cboTil.
+    ''' Reloads for the ID field, or Kunde.ID without one, using the dates currently in cboFra
+    ''' and cboTil.
     ''' </summary>
     Private Sub cmdHent_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHent.Click
-        HentKundeSaldo(Kunde.ID)
+        HentKundeSaldo(IIf(ID > 0, ID, Kunde.ID))
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         sGridPrint.DocumentName = "Kontoutskrift"
-        sGridPrint.PageHeaderCenter = "Kontoutskrift " & Kunde.KundeNavnAvID(Kunde.ID)
+        sGridPrint.PageHeaderCenter = "Kontoutskrift " & Kunde.KundeNavnAvID(IIf(ID > 0, ID, Kunde.ID))
         sGridPrint.PageFooterLeft = Firm.Navn
         sGridPrint.PageFooterRight = "Side " & (sGridPrint.Page + 1)
         sGridPrint.FitColumns = FitColumnsMode.SizingColumns

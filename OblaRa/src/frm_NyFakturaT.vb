@@ -291,6 +291,7 @@ feil:
                     Jrn.Fields("Dato").Value = dFormat(Now)
                     Jrn.Fields("Ant").Value = 1
                     Jrn.Fields("Pris").Value = 0
+                    Jrn.Fields("Hon").Value = FaktTot
                     Jrn.Fields("Pris").Value = FaktTot
                     Jrn.Fields("KID").Value = KID
                     Fakt.Fields("KID").Value = KID
@@ -636,6 +637,7 @@ feil:
                 Jrn.Fields("Dato").Value = dFormat(Now)
                 Jrn.Fields("Ant").Value = 1
                 Jrn.Fields("Pris").Value = 0
+                Jrn.Fields("Hon").Value = FaktTot
                 Jrn.Fields("Pris").Value = FaktTot
                 Jrn.Fields("KID").Value = KID
                 Fakt.Fields("KID").Value = KID
@@ -1194,13 +1196,13 @@ feil:
                 Do While Not Jrn2.EOF
                     If Jrn2.Fields("Mva").Value <> 0 Then
                         If Jrn2.Fields("Rabatt").Value > 0 Then
-                            ' Example with Ant 2, Pris 100 and Hon 180: (200 - 180) * -1 = -20.
-                            ' The rabatt line further down then books Hon +20.
-                            SamleRabatt = SamleRabatt + (Jrn2.Fields("Ant").Value * Jrn2.Fields("Pris").Value - Jrn2.Fields("Hon").Value) * -1
+                            ' Example with Ant 2, Pris 100 and Hon 180: 200 - 180 = 20.
+                            ' The rabatt line further down then books Hon -20.
+                            SamleRabatt = SamleRabatt + (Jrn2.Fields("Ant").Value * Jrn2.Fields("Pris").Value - Jrn2.Fields("Hon").Value)
                         End If
                     Else
                         If Jrn2.Fields("Rabatt").Value > 0 Then
-                            NonMvaRabHon = NonMvaRabHon + (Jrn2.Fields("Ant").Value * Jrn2.Fields("Pris").Value - Jrn2.Fields("Hon").Value) * -1
+                            NonMvaRabHon = NonMvaRabHon + (Jrn2.Fields("Ant").Value * Jrn2.Fields("Pris").Value - Jrn2.Fields("Hon").Value)
                         End If
                     End If
                     Jrn2.MoveNext()
@@ -1325,7 +1327,7 @@ feil:
                     Jrn.Fields("Status").Value = "F"
                     Jrn.Fields("Dato").Value = dFormat(Now)
                     Jrn.Fields("Hon").Value = SamleRabatt * -1
-                    ' Example with SamleRabatt -20 and MvaSats 25: Hon is 20 and MvaBel is 5.
+                    ' Example with SamleRabatt 20 and MvaSats 25: Hon is -20 and MvaBel is -5.
                     Jrn.Fields("MvaBel").Value = (SamleRabatt / 100 * Firm.MvaSats) * -1
                     Jrn.Fields("KID").Value = KID
                     Jrn.Fields("Kode").Value = oKodeMvaRab

@@ -78,7 +78,7 @@ Err_Handler:
 		
 		On Error GoTo Err_Handler
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av navn på skriver samt papirstørrelse
@@ -104,7 +104,7 @@ Err_Handler:
 		
 		On Error GoTo Err_Handler
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av navn på skriver samt papirretning
@@ -240,7 +240,7 @@ Err_Handler:
 		
 		On Error GoTo Err_Handler
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av navn på skriver
@@ -266,7 +266,7 @@ Err_Handler:
 		
 		On Error GoTo Err_Handler
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av navn på skriver samt papirskuff
@@ -292,7 +292,7 @@ Err_Handler:
 		
 		On Error GoTo Err_Handler
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av avgivelse av egenskapsdialog
@@ -318,7 +318,7 @@ Err_Handler:
 		
 		On Error GoTo Err_Handler
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av avgivelse av forhåndsvisning
@@ -358,7 +358,8 @@ Err_Handler:
 		lst.Items.Add(New VB6.ListBoxItem("Arbeidskort", 3))
 		lst.Items.Add(New VB6.ListBoxItem("Avvikskort", 4))
 		' This raises lst_SelectedIndexChanged while the printer and format lists are still empty.
-		' Only strKey is set then, and the selection loops find nothing.
+		' Only strKey is set then, and the selection loops find nothing. The call at the end runs it
+		' again once the lists are filled, to select the saved values.
 		lst.SelectedIndex = 0
 
 		' Must run after lst is filled, because it loops over lst.Items and GetRegName reads their
@@ -381,6 +382,7 @@ Err_Handler:
 		cboFormat.Items.Add(New VB6.ListBoxItem("Liggende", 2))
 		cboFormat.SelectedIndex = 0
 		'Hack - Se lst_SelectedIndexChanged() for oppsett.
+		lst_SelectedIndexChanged(lst, New System.EventArgs())
 		
 		Exit Sub
 
@@ -410,7 +412,7 @@ Err_Handler:
 			Exit Sub
 		End If
 
-		For A = 1 To cboSkriver.Items.Count - 1
+		For A = 0 To cboSkriver.Items.Count - 1
 			For Each PP In Printers
 				If PP.DeviceName = cboSkriver.Text Then
 					'-- Lagring av antall kopier

@@ -562,6 +562,38 @@ Public Class FakturaTests
         Assert.Equal(300.0, CDbl(Rad(f.sGrid, "Tekst", "Utgående saldo").Cells("Hon").Value))
     End Sub
 
+    ''' <summary>Kundekonto opened for one customer, as Omsetning opens it, fetches and prints that
+    ''' customer, not the one chosen elsewhere.</summary>
+    <Fact>
+    Sub KundekontoForEnKundeHenterOgSkriverUtDenKunden()
+        StartetDatabase()
+        NyttHovedvindu()
+        Dim K As Integer = NyKunde(1000)
+        Ny("Journal", "KID", K, "Kode", oKodeBank, "Dato", Today, "Hon", -200, "Pris", -200, "Tekst", "Bank")
+        Global.OblaRa.mod_Main.Kunde.ID = NyKunde(1001)
+        Dim f As New frm_KontoUtskrift With {.ID = K}
+        f.Show()
+        Kall(f, "cmdHent_Click", f.cmdHent, EventArgs.Empty)
+        Assert.Equal(-200.0, CDbl(Rad(f.sGrid, "Tekst", "Bank").Cells("Hon").Value))
+        Dim Start As Date = Now
+        Kall(f, "cmdPrint_Click", f.cmdPrint, EventArgs.Empty)
+        Assert.NotEqual("", Utskrift(Start, "Kontoutskrift Tannlege 1000"))
+        Verktøy(f, f.tBar, "Skriv ut")
+        Assert.NotEqual("", Utskrift(Start, "Kontoutskrift Tannlege 1000 " & dFormat(f.cboFra.Value)))
+    End Sub
+
+    ''' <summary>A credit note order's line discount is booked as a reduction, as the collective
+    ''' invoice books its discount.</summary>
+    <Fact>
+    Sub LinjerabattPåKreditnotaordreFøresSomFradrag()
+        StartetDatabase()
+        NyttHovedvindu()
+        NyOrdre(NyKunde(1000), 180, Status:=CInt(Ordrestatus.nKreditNota))
+        LabCon.Execute("Update Journal Set Ant=2, Pris=100, Rabatt=10 Where Kode=110000")
+        Fakturer()
+        Assert.Equal({-20.0, -5.0}, {Tall("Select Hon From Journal Where Kode=" & oKodeMvaRab), Tall("Select MvaBel From Journal Where Kode=" & oKodeMvaRab)})
+    End Sub
+
     ''' <summary>Reversing a payment whose journal line is gone answers False in both forms.</summary>
     <Fact>
     Sub RevInnbetUtenJournallinjeSvarerNei()
@@ -604,6 +636,7 @@ Public Class FakturaTests
         Dim O As Integer = NyOrdre(NyKunde(1000), -1000, Status:=CInt(Ordrestatus.nKreditNota))
         Fakt.LagKreditnota(O)
         Assert.Equal(-1250.0, Tall("Select Hon From Faktura Where Kredit<>0"))
+        Assert.Equal(-1250.0, Tall("Select Hon From Journal Where Kode=" & oKodeKreditnota))
         Assert.Equal(CInt(Ordrestatus.nKreditert), GetNotaStatus(O))
     End Sub
 End Class

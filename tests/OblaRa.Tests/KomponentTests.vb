@@ -71,6 +71,27 @@ Public Class KomponentTests
         End Try
     End Sub
 
+    ''' <summary>Skrivere with one printer shows the first document type's saved orientation, and
+    ''' saves a changed one.</summary>
+    <Fact>
+    Sub SkrivereViserOgLagrerOppsettetMedEnSkriver()
+        Try
+            SaveSetting(AppName, "rptFaktura", "PrinterName", New PrinterSettings().PrinterName)
+            SaveSetting(AppName, "rptFaktura", "Format", "2")
+            Dim f As New frm_Skrivere
+            SvarAlle(Sub() f.Show())
+            Assert.Equal("Liggende", f.cboFormat.Text)
+            f.cboFormat.SelectedIndex = 0
+            Kall(f, "cboFormat_Leave", f.cboFormat, EventArgs.Empty)
+            Assert.Equal("1", GetSetting(AppName, "rptFaktura", "Format"))
+            f.Close()
+        Finally
+            For Each Rapport As String In {"rptFaktura", "rptStandard", "rptOrdre", "rptArbeidskort", "rptAvvikskort"}
+                DeleteSetting(AppName, Rapport)
+            Next
+        End Try
+    End Sub
+
     ''' <summary>The old text settings are converted per report: each report's Format from its own
     ''' setting (Stående 1, Liggende 2).</summary>
     <Fact>
